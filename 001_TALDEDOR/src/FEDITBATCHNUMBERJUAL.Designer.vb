@@ -1,0 +1,468 @@
+Namespace TALDEDOR
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FEDITBATCHNUMBERJUAL
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FEDITBATCHNUMBERJUAL))
+        Me.Bar2 = New DevExpress.XtraBars.Bar()
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar3 = New DevExpress.XtraBars.Bar()
+        Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
+        Me.LPBATCHNUMBER = New DevExpress.XtraEditors.LookUpEdit()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.BatchNumber = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.TanggalProduksi = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.TanggalExpired = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Qty = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Satuan = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Konversi = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.lpbarang = New DevExpress.XtraEditors.LookUpEdit()
+        Me.dttanggalproduksi = New System.Windows.Forms.DateTimePicker()
+        Me.dttanggalexp = New System.Windows.Forms.DateTimePicker()
+        Me.txtqty = New DevExpress.XtraEditors.TextEdit()
+        Me.cbosatuan = New System.Windows.Forms.ComboBox()
+        Me.Root = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LookUpEdit1item = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.DateTimePicker1item = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.DateTimePicker2item = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.TextEdit2item = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.ComboBox1item = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.LayoutControl1.SuspendLayout()
+        CType(Me.LPBATCHNUMBER.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lpbarang.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtqty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LookUpEdit1item, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateTimePicker1item, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateTimePicker2item, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextEdit2item, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ComboBox1item, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Bar2
+        '
+        Me.Bar2.BarName = "Main menu"
+        Me.Bar2.DockCol = 0
+        Me.Bar2.DockRow = 0
+        Me.Bar2.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar2.OptionsBar.MultiLine = True
+        Me.Bar2.OptionsBar.UseWholeRow = True
+        Me.Bar2.Text = "Main menu"
+        '
+        'BarManager1
+        '
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar3})
+        Me.BarManager1.DockControls.Add(Me.barDockControlTop)
+        Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
+        Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
+        Me.BarManager1.DockControls.Add(Me.barDockControlRight)
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2})
+        Me.BarManager1.MainMenu = Me.Bar3
+        Me.BarManager1.MaxItemId = 2
+        '
+        'Bar3
+        '
+        Me.Bar3.BarName = "Main menu"
+        Me.Bar3.DockCol = 0
+        Me.Bar3.DockRow = 0
+        Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem2)})
+        Me.Bar3.OptionsBar.MultiLine = True
+        Me.Bar3.OptionsBar.UseWholeRow = True
+        Me.Bar3.Text = "Main menu"
+        '
+        'BarButtonItem1
+        '
+        Me.BarButtonItem1.Caption = "SAVE"
+        Me.BarButtonItem1.Id = 0
+        Me.BarButtonItem1.ImageOptions.SvgImage = Nothing
+        Me.BarButtonItem1.Name = "BarButtonItem1"
+        Me.BarButtonItem1.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarButtonItem2
+        '
+        Me.BarButtonItem2.Caption = "CLOSE"
+        Me.BarButtonItem2.Id = 1
+        Me.BarButtonItem2.ImageOptions.SvgImage = Nothing
+        Me.BarButtonItem2.Name = "BarButtonItem2"
+        Me.BarButtonItem2.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Manager = Me.BarManager1
+        Me.barDockControlTop.Size = New System.Drawing.Size(961, 49)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 557)
+        Me.barDockControlBottom.Manager = Me.BarManager1
+        Me.barDockControlBottom.Size = New System.Drawing.Size(961, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 49)
+        Me.barDockControlLeft.Manager = Me.BarManager1
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 508)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(961, 49)
+        Me.barDockControlRight.Manager = Me.BarManager1
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 508)
+        '
+        'LayoutControl1
+        '
+        Me.LayoutControl1.Controls.Add(Me.LPBATCHNUMBER)
+        Me.LayoutControl1.Controls.Add(Me.GridControl1)
+        Me.LayoutControl1.Controls.Add(Me.lpbarang)
+        Me.LayoutControl1.Controls.Add(Me.dttanggalproduksi)
+        Me.LayoutControl1.Controls.Add(Me.dttanggalexp)
+        Me.LayoutControl1.Controls.Add(Me.txtqty)
+        Me.LayoutControl1.Controls.Add(Me.cbosatuan)
+        Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LayoutControl1.Location = New System.Drawing.Point(0, 49)
+        Me.LayoutControl1.Name = "LayoutControl1"
+        Me.LayoutControl1.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Nullable(Of System.Drawing.Rectangle)(New System.Drawing.Rectangle(1185, 128, 975, 600))
+        Me.LayoutControl1.Root = Me.Root
+        Me.LayoutControl1.Size = New System.Drawing.Size(961, 508)
+        Me.LayoutControl1.TabIndex = 4
+        Me.LayoutControl1.Text = "LayoutControl1"
+        '
+        'LPBATCHNUMBER
+        '
+        Me.LPBATCHNUMBER.Location = New System.Drawing.Point(11, 71)
+        Me.LPBATCHNUMBER.MenuManager = Me.BarManager1
+        Me.LPBATCHNUMBER.Name = "LPBATCHNUMBER"
+        Me.LPBATCHNUMBER.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.LPBATCHNUMBER.Size = New System.Drawing.Size(208, 32)
+        Me.LPBATCHNUMBER.StyleController = Me.LayoutControl1
+        Me.LPBATCHNUMBER.TabIndex = 8
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Location = New System.Drawing.Point(11, 107)
+        Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.Size = New System.Drawing.Size(939, 390)
+        Me.GridControl1.TabIndex = 7
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
+        '
+        'GridView1
+        '
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.BatchNumber, Me.TanggalProduksi, Me.TanggalExpired, Me.Qty, Me.Satuan, Me.Konversi})
+        Me.GridView1.GridControl = Me.GridControl1
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsView.ShowFooter = True
+        Me.GridView1.OptionsView.ShowGroupPanel = False
+        '
+        'BatchNumber
+        '
+        Me.BatchNumber.Caption = "BatchNumber"
+        Me.BatchNumber.FieldName = "BatchNumber"
+        Me.BatchNumber.MinWidth = 30
+        Me.BatchNumber.Name = "BatchNumber"
+        Me.BatchNumber.UnboundDataType = GetType(String)
+        Me.BatchNumber.Visible = True
+        Me.BatchNumber.VisibleIndex = 0
+        Me.BatchNumber.Width = 150
+        '
+        'TanggalProduksi
+        '
+        Me.TanggalProduksi.Caption = "TanggalProduksi"
+        Me.TanggalProduksi.FieldName = "TanggalProduksi"
+        Me.TanggalProduksi.MinWidth = 30
+        Me.TanggalProduksi.Name = "TanggalProduksi"
+        Me.TanggalProduksi.UnboundDataType = GetType(Date)
+        Me.TanggalProduksi.Visible = True
+        Me.TanggalProduksi.VisibleIndex = 1
+        Me.TanggalProduksi.Width = 158
+        '
+        'TanggalExpired
+        '
+        Me.TanggalExpired.Caption = "TanggalExpired"
+        Me.TanggalExpired.FieldName = "TanggalExpired"
+        Me.TanggalExpired.MinWidth = 30
+        Me.TanggalExpired.Name = "TanggalExpired"
+        Me.TanggalExpired.UnboundDataType = GetType(Date)
+        Me.TanggalExpired.Visible = True
+        Me.TanggalExpired.VisibleIndex = 2
+        Me.TanggalExpired.Width = 177
+        '
+        'Qty
+        '
+        Me.Qty.Caption = "Qty"
+        Me.Qty.FieldName = "Qty"
+        Me.Qty.MinWidth = 30
+        Me.Qty.Name = "Qty"
+        Me.Qty.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Qty", "SUM={0:0.##}")})
+        Me.Qty.UnboundDataType = GetType(Decimal)
+        Me.Qty.Visible = True
+        Me.Qty.VisibleIndex = 3
+        Me.Qty.Width = 149
+        '
+        'Satuan
+        '
+        Me.Satuan.Caption = "Satuan"
+        Me.Satuan.FieldName = "Satuan"
+        Me.Satuan.MinWidth = 30
+        Me.Satuan.Name = "Satuan"
+        Me.Satuan.UnboundDataType = GetType(String)
+        Me.Satuan.Visible = True
+        Me.Satuan.VisibleIndex = 4
+        Me.Satuan.Width = 153
+        '
+        'Konversi
+        '
+        Me.Konversi.Caption = "Konversi"
+        Me.Konversi.FieldName = "Konversi"
+        Me.Konversi.MinWidth = 30
+        Me.Konversi.Name = "Konversi"
+        Me.Konversi.UnboundDataType = GetType(Integer)
+        Me.Konversi.Width = 112
+        '
+        'lpbarang
+        '
+        Me.lpbarang.Location = New System.Drawing.Point(178, 11)
+        Me.lpbarang.Name = "lpbarang"
+        Me.lpbarang.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.lpbarang.Size = New System.Drawing.Size(772, 32)
+        Me.lpbarang.StyleController = Me.LayoutControl1
+        Me.lpbarang.TabIndex = 0
+        '
+        'dttanggalproduksi
+        '
+        Me.dttanggalproduksi.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dttanggalproduksi.Location = New System.Drawing.Point(223, 71)
+        Me.dttanggalproduksi.Name = "dttanggalproduksi"
+        Me.dttanggalproduksi.Size = New System.Drawing.Size(173, 27)
+        Me.dttanggalproduksi.TabIndex = 3
+        '
+        'dttanggalexp
+        '
+        Me.dttanggalexp.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dttanggalexp.Location = New System.Drawing.Point(400, 71)
+        Me.dttanggalexp.Name = "dttanggalexp"
+        Me.dttanggalexp.Size = New System.Drawing.Size(199, 27)
+        Me.dttanggalexp.TabIndex = 4
+        '
+        'txtqty
+        '
+        Me.txtqty.EditValue = "0"
+        Me.txtqty.Location = New System.Drawing.Point(603, 71)
+        Me.txtqty.Name = "txtqty"
+        Me.txtqty.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.txtqty.Size = New System.Drawing.Size(166, 32)
+        Me.txtqty.StyleController = Me.LayoutControl1
+        Me.txtqty.TabIndex = 5
+        '
+        'cbosatuan
+        '
+        Me.cbosatuan.FormattingEnabled = True
+        Me.cbosatuan.Location = New System.Drawing.Point(773, 71)
+        Me.cbosatuan.Name = "cbosatuan"
+        Me.cbosatuan.Size = New System.Drawing.Size(177, 27)
+        Me.cbosatuan.TabIndex = 6
+        '
+        'Root
+        '
+        Me.Root.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Root.GroupBordersVisible = False
+        Me.Root.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LookUpEdit1item, Me.DateTimePicker1item, Me.DateTimePicker2item, Me.TextEdit2item, Me.ComboBox1item, Me.LayoutControlItem1, Me.LayoutControlItem2})
+        Me.Root.Name = "Root"
+        Me.Root.Size = New System.Drawing.Size(961, 508)
+        Me.Root.TextVisible = False
+        '
+        'LookUpEdit1item
+        '
+        Me.LookUpEdit1item.Control = Me.lpbarang
+        Me.LookUpEdit1item.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.LookUpEdit1item.CustomizationFormText = "ITEM BARANG"
+        Me.LookUpEdit1item.Location = New System.Drawing.Point(0, 0)
+        Me.LookUpEdit1item.Name = "LookUpEdit1item"
+        Me.LookUpEdit1item.Size = New System.Drawing.Size(943, 36)
+        Me.LookUpEdit1item.Text = "ITEM BARANG"
+        Me.LookUpEdit1item.TextLocation = DevExpress.Utils.Locations.Left
+        Me.LookUpEdit1item.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'DateTimePicker1item
+        '
+        Me.DateTimePicker1item.Control = Me.dttanggalproduksi
+        Me.DateTimePicker1item.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.DateTimePicker1item.CustomizationFormText = "TANGGAL PRODUKSI"
+        Me.DateTimePicker1item.Location = New System.Drawing.Point(212, 36)
+        Me.DateTimePicker1item.Name = "DateTimePicker1item"
+        Me.DateTimePicker1item.Size = New System.Drawing.Size(177, 60)
+        Me.DateTimePicker1item.Text = "TANGGAL PRODUKSI"
+        Me.DateTimePicker1item.TextLocation = DevExpress.Utils.Locations.Top
+        Me.DateTimePicker1item.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'DateTimePicker2item
+        '
+        Me.DateTimePicker2item.Control = Me.dttanggalexp
+        Me.DateTimePicker2item.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.DateTimePicker2item.CustomizationFormText = "TANGGAL EXPIRED"
+        Me.DateTimePicker2item.Location = New System.Drawing.Point(389, 36)
+        Me.DateTimePicker2item.Name = "DateTimePicker2item"
+        Me.DateTimePicker2item.Size = New System.Drawing.Size(203, 60)
+        Me.DateTimePicker2item.Text = "TANGGAL EXPIRED"
+        Me.DateTimePicker2item.TextLocation = DevExpress.Utils.Locations.Top
+        Me.DateTimePicker2item.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'TextEdit2item
+        '
+        Me.TextEdit2item.Control = Me.txtqty
+        Me.TextEdit2item.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.TextEdit2item.CustomizationFormText = "QTY"
+        Me.TextEdit2item.Location = New System.Drawing.Point(592, 36)
+        Me.TextEdit2item.Name = "TextEdit2item"
+        Me.TextEdit2item.Size = New System.Drawing.Size(170, 60)
+        Me.TextEdit2item.Text = "QTY"
+        Me.TextEdit2item.TextLocation = DevExpress.Utils.Locations.Top
+        Me.TextEdit2item.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'ComboBox1item
+        '
+        Me.ComboBox1item.Control = Me.cbosatuan
+        Me.ComboBox1item.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.ComboBox1item.CustomizationFormText = "SATUAN"
+        Me.ComboBox1item.Location = New System.Drawing.Point(762, 36)
+        Me.ComboBox1item.Name = "ComboBox1item"
+        Me.ComboBox1item.Size = New System.Drawing.Size(181, 60)
+        Me.ComboBox1item.Text = "SATUAN"
+        Me.ComboBox1item.TextLocation = DevExpress.Utils.Locations.Top
+        Me.ComboBox1item.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.GridControl1
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 96)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(943, 394)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'LayoutControlItem2
+        '
+        Me.LayoutControlItem2.Control = Me.LPBATCHNUMBER
+        Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 36)
+        Me.LayoutControlItem2.Name = "LayoutControlItem2"
+        Me.LayoutControlItem2.Size = New System.Drawing.Size(212, 60)
+        Me.LayoutControlItem2.Text = "BATCH NUMBER"
+        Me.LayoutControlItem2.TextLocation = DevExpress.Utils.Locations.Top
+        Me.LayoutControlItem2.TextSize = New System.Drawing.Size(155, 19)
+        '
+        'FEDITBATCHNUMBERJUAL
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 19.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(961, 557)
+        Me.Controls.Add(Me.LayoutControl1)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "FEDITBATCHNUMBERJUAL"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "FEDITBATCHNUMBERJUAL"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.LayoutControl1.ResumeLayout(False)
+        CType(Me.LPBATCHNUMBER.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lpbarang.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtqty.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LookUpEdit1item, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateTimePicker1item, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateTimePicker2item, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextEdit2item, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ComboBox1item, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents Root As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lpbarang As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LookUpEdit1item As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents dttanggalproduksi As DateTimePicker
+    Friend WithEvents DateTimePicker1item As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents dttanggalexp As DateTimePicker
+    Friend WithEvents DateTimePicker2item As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtqty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit2item As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cbosatuan As ComboBox
+    Friend WithEvents ComboBox1item As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BatchNumber As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TanggalProduksi As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TanggalExpired As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Qty As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Satuan As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Konversi As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LPBATCHNUMBER As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+End Class
+End Namespace

@@ -257,7 +257,7 @@ Partial Public Class Form1
         ' Add any initialization after the InitializeComponent() call.
 
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         WAKTU.Caption = Format(Now, "HH:mm:ss")
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As CreateParams

@@ -10,9 +10,6 @@ Namespace TALDEDOR
 Partial Public Class Form1
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Const DefaultUpdateVersionUrl As String = "https://downloads.example/aposneo/version.txt"
-    Private Const DefaultUpdateZipUrl As String = "https://downloads.example/aposneo/TALDEDOR.zip"
-    Private Const DefaultUpdateZipSha256Url As String = "https://downloads.example/aposneo/sha256.txt"
     Private Const TOLERANSI_HBKONVERSI_CLOSE As Decimal = 0.01D
 
     Public Sub CheckUnbalancedJurnalNotificationForCurrentUser()
@@ -175,60 +172,60 @@ Partial Public Class Form1
         Process.Start(psi)
     End Sub
 
-    Private Sub BRMERK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRMERK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRMERK.ItemClick
         OpenIfAllowed(Of FLISTMERK)("MERK", True, Nothing)
     End Sub
 
-    Private Sub BRKATEGORI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRKATEGORI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKATEGORI.ItemClick
         OpenIfAllowed(Of FLISTKATEGORI)("KATEGORI", True, Nothing)
     End Sub
 
-    Private Sub BRBARANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRBARANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRBARANG.ItemClick
         WithWait(Sub()
                      OpenIfAllowed(Of FLISTBARANG)("BARANG", True, Nothing)
                  End Sub)
     End Sub
 
-    Private Sub BRSUPPLIER_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSUPPLIER_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSUPPLIER.ItemClick
         OpenIfAllowed(Of FLISTSUPPLIER)("SUPPLIER", True, Nothing)
     End Sub
 
-    Private Sub BRPELANGGAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPELANGGAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPELANGGAN.ItemClick
         OpenIfAllowed(Of FLISTPELANGGAN)("PELANGGAN", True, Nothing)
     End Sub
 
-    Private Sub BRJALURSALES_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRJALURSALES_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRJALURSALES.ItemClick
         OpenIfAllowed(Of FLISTJALURSALES)("JALUR SALES", True, Nothing)
     End Sub
 
-    Private Sub BRSALES_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSALES_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSALES.ItemClick
         OpenIfAllowed(Of FLISTSALESMAN)("SALES", True, Nothing)
     End Sub
 
-    Private Sub BRBARCODE_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRBARCODE_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRBARCODE.ItemClick
         OpenIfAllowed(Of FPREVIEWDATABARANG)("BARCODE", True, Nothing)
     End Sub
 
-    Private Sub BRDIVISI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRDIVISI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRDIVISI.ItemClick
         OpenIfAllowed(Of FLISTDIVISI)("DIVISI", True, Nothing)
     End Sub
 
-    Private Sub BRJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRJURNAL.ItemClick
         OpenIfAllowed(Of FLISTJURNAL)("LIST JURNAL", True, Nothing)
     End Sub
 
     ''' <summary>
     ''' Kas masuk, kas keluar and list jurnal all open FLISTJURNAL under the same LIST JURNAL right.
     ''' </summary>
-    Private Sub BRKASMASUK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRKASMASUK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKASMASUK.ItemClick
         OpenIfAllowed(Of FLISTJURNAL)("LIST JURNAL", True, Nothing)
     End Sub
 
-    Private Sub BRKASKELUAR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRKASKELUAR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKASKELUAR.ItemClick
         OpenIfAllowed(Of FLISTJURNAL)("LIST JURNAL", True, Nothing)
     End Sub
 
-    Private Sub BRLISTJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLISTJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLISTJURNAL.ItemClick
         OpenIfAllowed(Of FLISTJURNAL)("LIST JURNAL", True, Nothing)
     End Sub
 
@@ -240,30 +237,30 @@ Partial Public Class Form1
         OpenIfAllowed(Of FlistTipeJurnal)("TIPE JURNAL", True, Nothing)
     End Sub
 
-    Private Sub BRTUTUPJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRTUTUPJURNAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRTUTUPJURNAL.ItemClick
         OpenIfAllowed(Of FLISTTUTUPJURNAL)("TUTUP JURNAL", True, Nothing)
     End Sub
 
-    Private Sub BRSETUPAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSETUPAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSETUPAKUN.ItemClick
         OpenIfAllowed(Of FSETUPAKUNTRANSAKSI)("SETUP AKUN", True, Nothing)
     End Sub
 
     Private Sub BRSETUPAKUNSIMPANPINJAM_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSETUPAKUNSIMPANPINJAM.ItemClick
         OpenIfAllowed(Of FSETUPAKUNSIMPANPINJAM)("SETUP AKUN SIMPAN PINJAM", True, Nothing)
     End Sub
-    Private Sub BRORDERPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRORDERPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRORDERPEMBELIAN.ItemClick
         OpenIfAllowed(Of FLISTORDERPEMBELIAN)("ORDER PEMBELIAN", True, Nothing)
     End Sub
 
-    Private Sub BRPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBELIAN.ItemClick
         OpenIfAllowed(Of FLISTPEMBELIAN)("PEMBELIAN", True, Nothing)
     End Sub
 
-    Private Sub BRRETURPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRRETURPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRRETURPEMBELIAN.ItemClick
         OpenIfAllowed(Of FLISTRETURPEMBELIAN)("RETUR PEMBELIAN", True, Nothing)
     End Sub
 
-    Private Sub BRPEMBAYARANHUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPEMBAYARANHUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBAYARANHUTANG.ItemClick
         OpenIfAllowed(Of FLISTPEMBAYARANHUTANG)("PEMBAYARAN HUTANG", True, Nothing)
     End Sub
 
@@ -275,11 +272,11 @@ Partial Public Class Form1
         OpenIfAllowed(Of FLISTPENCAIRANBGKELUAR)("LIST PENCAIRAN BG KELUAR", True, Nothing)
     End Sub
 
-    Private Sub BRORDERPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRORDERPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRORDERPENJUALAN.ItemClick
         OpenIfAllowed(Of FLISTORDERPENJUALAN)("ORDER PENJUALAN", True, Nothing)
     End Sub
 
-    Private Sub BRPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPENJUALAN.ItemClick
         WithWait(Sub()
                      OpenIfAllowed(Of FLISTPENJUALAN)("PENJUALAN", True, Nothing)
                  End Sub)
@@ -291,65 +288,65 @@ Partial Public Class Form1
     Private Sub BarButtonItem40_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem40.ItemClick
         OpenIfAllowed(Of FLISTPENDING)("ORDER PENJUALAN", True, Nothing)
     End Sub
-    Private Sub BRRETURPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRRETURPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRRETURPENJUALAN.ItemClick
         OpenIfAllowed(Of FLISTRETURPENJUALAN)("RETUR PENJUALAN", True, Nothing)
     End Sub
 
-    Private Sub BRPEMBAYARANPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPEMBAYARANPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBAYARANPENJUALAN.ItemClick
         OpenIfAllowed(Of FLISTPEMBAYARANPIUTANG)("PEMBAYARAN PENJUALAN", True, Nothing)
     End Sub
 
-    Private Sub BRKASIR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRKASIR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKASIR.ItemClick
         ' Opened through ShowDlg with no right name passed, unlike the OpenIfAllowed screens.
         ShowDlg(Of FKASIR)(Nothing)
     End Sub
 
-    Private Sub BRKONSINYASI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRKONSINYASI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKONSINYASI.ItemClick
         OpenIfAllowed(Of FLISTKONSINYASIMASUK)("KONSINYASI", True, Nothing)
     End Sub
 
-    Private Sub BRPEMBAYARANKONSINYASI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPEMBAYARANKONSINYASI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBAYARANKONSINYASI.ItemClick
         OpenIfAllowed(Of FLISTPEMBAYARANKONSINYASI)("PEMBAYARAN KONSINYASI", True, Nothing)
     End Sub
 
-    Private Sub BRLPRPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRPEMBELIAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRPEMBELIAN.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANPEMBELIAN)("LAPORAN PEMBELIAN", True, Nothing)
     End Sub
 
-    Private Sub BRLPRPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRPENJUALAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRPENJUALAN.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANPENJUALAN)("LAPORAN PENJUALAN", True, Nothing)
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         OpenIfAllowed(Of ALLPENJUALAN)("ALL PENJUALAN", True, Nothing)
     End Sub
-    Private Sub BRLPRSTOCK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRSTOCK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRSTOCK.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANSTOCK)("LAPORAN STOCK", True, Nothing)
     End Sub
 
-    Private Sub BRLPRAKUNTANSI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRAKUNTANSI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRAKUNTANSI.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANAKUNTANSI)("LAPORAN AKUNTANSI", True, Nothing)
     End Sub
 
-    Private Sub BRLPRHUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRHUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRHUTANG.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANHUTANG)("LAPORAN HUTANG", True, Nothing)
     End Sub
 
-    Private Sub BRLPRPIUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRLPRPIUTANG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRPIUTANG.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANPIUTANG)("LAPORAN PIUTANG", True, Nothing)
     End Sub
 
     Private Sub BRLPRPENGIRIMAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRPENGIRIMAN.ItemClick
         OpenIfAllowed(Of FFILTERLAPORANPENGIRIMAN)("LAPORAN PENGIRIMAN", True, Nothing)
     End Sub
-    Private Sub BROPNAME_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BROPNAME_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BROPNAME.ItemClick
         OpenIfAllowed(Of FLISTOPNAME)("OPNAME", True, Nothing)
     End Sub
 
     Private Sub BRHITUNGFISIK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRHITUNGFISIK.ItemClick
         OpenIfAllowed(Of FLISTHITUNGFISIK)("HITUNG FISIK", True, Nothing)
     End Sub
-    Private Sub BRRAKITAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRRAKITAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRRAKITAN.ItemClick
         OpenIfAllowed(Of FLISTRAKITAN)("RAKITAN", True, Nothing)
     End Sub
     Private Sub BRSETTINGSTOCK_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSETTINGSTOCK.ItemClick
@@ -378,7 +375,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub BRPENGGUNA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPENGGUNA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPENGGUNA.ItemClick
         OpenIfAllowed(Of FLISTPENGGUNA)("PENGGUNA", True, Nothing)
     End Sub
 
@@ -386,15 +383,15 @@ Partial Public Class Form1
         OpenIfAllowed(Of FHAKAKSES)("HAK AKSES", True, Nothing)
     End Sub
 
-    Private Sub BRSETUPPERUSAHAAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSETUPPERUSAHAAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSETUPPERUSAHAAN.ItemClick
         ShowDlg(Of FSETUPPERUSAHAAN)(Nothing)
     End Sub
 
-    Private Sub BRSETUPDATABASE_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSETUPDATABASE_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSETUPDATABASE.ItemClick
         ShowDlg(Of FSETUPDATABASE)(Nothing)
     End Sub
 
-    Private Sub BarButtonItem44_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonItem44_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem44.ItemClick
         ' The confirmation appears only when saveskin reports success. A False result gives no
         ' message.
         If saveskin(UserLookAndFeel.Default.SkinName) = True Then
@@ -412,13 +409,13 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub iExit_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub iExit_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles iExit.ItemClick
         If MsgBox("Apakah Anda Yakin Ingin Keluar Dari Aplikasi APOS???", MsgBoxStyle.YesNo, "Perhatian") = MsgBoxResult.Yes Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub BarButtonItem48_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonItem48_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem48.ItemClick
         ' An OWNER sees the daily closing dialog before the form closes. Other roles close
         ' straight away. In both cases FormClosing can still cancel.
         If HAKAKSES.Caption = "OWNER" Then
@@ -472,15 +469,15 @@ Partial Public Class Form1
         OpenIfAllowed(Of FLISTBGMASUKKAN)("LIST BG MASUK", True, Nothing)
     End Sub
 
-    Private Sub BRJUDULAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRJUDULAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRJUDULAKUN.ItemClick
         OpenIfAllowed(Of FLISTJUDULAKUN)("JUDUL AKUN", True, Nothing)
     End Sub
 
-    Private Sub BRSUBJUDULAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRSUBJUDULAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSUBJUDULAKUN.ItemClick
         OpenIfAllowed(Of FLISTSUBJUDULAKUN)("SUB JUDUL AKUN", True, Nothing)
     End Sub
 
-    Private Sub BRNAMAAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRNAMAAKUN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRNAMAAKUN.ItemClick
         OpenIfAllowed(Of FLISTAKUN)("NAMA AKUNTANSI", True, Nothing)
     End Sub
 
@@ -499,7 +496,7 @@ Partial Public Class Form1
         OpenIfAllowed(Of FLISTPROMO)("PROMO", True, Nothing)
     End Sub
 
-    Private Sub BRPENITIP_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BRPENITIP_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPENITIP.ItemClick
         OpenIfAllowed(Of FLISTPENITIP)("PENITIP", True, Nothing)
     End Sub
     Private Sub BRJENISOUTLET_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRJENISOUTLET.ItemClick

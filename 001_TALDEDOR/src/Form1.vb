@@ -181,7 +181,7 @@ Partial Public Class Form1
     Friend WithEvents BarEditItem1 As BarEditItem
     Friend WithEvents RepositoryItemHyperLinkEdit1 As Repository.RepositoryItemHyperLinkEdit
     Friend WithEvents RepositoryItemHypertextLabel1 As Repository.RepositoryItemHypertextLabel
-    Friend WithEvents DIVISI As BarButtonItem
+    Friend WithEvents divisi As BarButtonItem
     ''' <summary>
     ''' DocumentManager hosts child windows as documents, and the TabbedView presents those
     ''' documents as tabs. Removing either one changes how every child window opens in this form.
@@ -203,7 +203,7 @@ Partial Public Class Form1
     ''' Holds a bare file name with no folder part. The directory it is started from is decided
     ''' wherever the name is used.
     ''' </summary>
-    Private Const UpdaterExeName As String = "APOSUpdater.exe"
+    Private Const UpdaterExeName As String = "TALDEDORUpdater.exe"
 
     Private Const hilangkan_close As Integer = &H200
 

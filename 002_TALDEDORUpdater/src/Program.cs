@@ -117,7 +117,14 @@ namespace TALDEDORUpdater
                         return;
                     }
 
-                    if (!process.WaitForExit(WaitTimeoutMs))
+                    // Mono cannot wait on a process it did not start (WaitForExit returns false at once), so poll.
+                    Stopwatch waited = Stopwatch.StartNew();
+                    while (!process.HasExited && waited.ElapsedMilliseconds < WaitTimeoutMs)
+                    {
+                        System.Threading.Thread.Sleep(200);
+                    }
+
+                    if (!process.HasExited)
                     {
                         throw new ApplicationException("Aplikasi utama belum tertutup. Update dibatalkan.");
                     }

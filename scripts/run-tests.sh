@@ -12,13 +12,13 @@ passed=0; failed=0
 for dll in tests/CsTests/bin/Debug/net48/CsTests.dll tests/VbTests/bin/Debug/net48/VbTests.dll; do
   [ -f "$dll" ] || continue
   out="$(dirname "$dll")/TestResult.xml"
-  mono "$runner" "$dll" --noheader --result="$out" --workers=1
-  read -r p f < <(python3 - "$out" <<'PY'
-import sys, xml.etree.ElementTree as ET
-r = ET.parse(sys.argv[1]).getroot()
-print(r.get('passed', 0), r.get('failed', 0))
-PY
-)
+  rm -f "$out"
+  timeout 1800 mono "$runner" "$dll" --noheader --result="$out" --workers=1
+  if [ -f "$out" ]; then
+    read -r p f < <(python3 -c 'import sys, xml.etree.ElementTree as E; r = E.parse(sys.argv[1]).getroot(); print(r.get("passed", 0), r.get("failed", 0))' "$out")
+  else
+    p=0; f=1; echo "no test results from $dll"
+  fi
   passed=$((passed + p)); failed=$((failed + f))
 done
 echo "$passed passed, $failed failed"

@@ -78,7 +78,12 @@ GRANT ALL PRIVILEGES ON $DB.* TO 'taldedor'@'127.0.0.1';"
 
 if [ -z "$(sql -N -e "SHOW DATABASES LIKE '$DB'")" ]; then
   sql -e "CREATE DATABASE $DB CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci"
-  if ! sql "$DB" < "$DIR/schema.sql" || ! sql "$DB" < "$DIR/seed.sql"; then
+  # schema.sql and seed.sql first, then the tables, views and rows of the other screens (every other *.sql, by name).
+  ok=1
+  for f in "$DIR/schema.sql" "$DIR/seed.sql" $(ls "$DIR"/*.sql | grep -v -e '/schema.sql$' -e '/seed.sql$' | sort); do
+    sql "$DB" < "$f" || { ok=0; echo "failed: $f" >&2; break; }
+  done
+  if [ "$ok" = 0 ]; then
     sql -e "DROP DATABASE IF EXISTS $DB"
     echo "loading the schema failed" >&2
     exit 1

@@ -12,7 +12,7 @@ Public Class FEDITBATCHNUMBERBELI
         Try
             bukaDB()
             Dim da As New MySqlDataAdapter("select a.batchnumber, a.tanggalproduksi, a.tanggalexpired, a.qty, a.satuan, a.konversi from msbarangbatchnumber a where a.kodetransaksi = @kodetransaksi and a.kodebarang = @kodebarang order by a.id", konek)
-            da.SelectCommand.Parameters.AddWithValue("@kodetransaksi", FEDITPEMBELIAN.txtkodepo.Text)
+            da.SelectCommand.Parameters.AddWithValue("@kodetransaksi", My.MyProject.Forms.FEDITPEMBELIAN.txtkodepo.Text)
             da.SelectCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
             da.Fill(dt)
 
@@ -87,7 +87,7 @@ Public Class FEDITBATCHNUMBERBELI
         ' 6 is the Yes answer. After closing, the grid's Qty sum is written to the purchase form.
         If MsgBox("Yakin Keluar Dari Input Batch Number?", vbYesNo + vbQuestion, "Exit") = 6 Then
             Me.Close()
-            FEDITPEMBELIAN.txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
+            My.MyProject.Forms.FEDITPEMBELIAN.txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
         End If
     End Sub
 
@@ -130,8 +130,8 @@ Public Class FEDITBATCHNUMBERBELI
             ' parse under the current culture.
             Dim dr As DataRow = dt.NewRow
             dr(0) = txtbatchnumber.Text
-            dr(1) = Format(dttanggalproduksi.Value, "dd-MM-yyy")
-            dr(2) = Format(dttanggalexp.Value, "dd-MM-yyyy")
+            dr(1) = Format(dttanggalproduksi.Value, "yyyy-MM-dd")
+            dr(2) = Format(dttanggalexp.Value, "yyyy-MM-dd")
             dr(3) = txtqty.Text
             dr(4) = cbosatuan.Text
             dr(5) = konversibatch
@@ -158,7 +158,7 @@ Public Class FEDITBATCHNUMBERBELI
             ' Saving replaces all batches for this purchase code and product: delete first, then
             ' one insert per grid row.
             sqlCommand = New MySqlCommand("delete from msbarangbatchnumber where kodetransaksi = @kodetransaksi and kodebarang = @kodebarang", sqlConnection)
-            sqlCommand.Parameters.AddWithValue("@kodetransaksi", FEDITPEMBELIAN.txtkodepo.Text)
+            sqlCommand.Parameters.AddWithValue("@kodetransaksi", My.MyProject.Forms.FEDITPEMBELIAN.txtkodepo.Text)
             sqlCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
             sqlReader = sqlCommand.ExecuteReader
             sqlReader.Read()
@@ -175,7 +175,7 @@ Public Class FEDITBATCHNUMBERBELI
                 bukaDB()
                 sqlCommand = New MySqlCommand("insert into msbarangbatchnumber (kodetransaksi, kodebarang, batchnumber, tanggalproduksi, tanggalexpired, qty, satuan, konversi, aktif, tanggalcreated, tanggaledit) values
                                                (@kodetransaksi, @kodebarang, @batchnumber, @tanggalproduksi, @tanggalexpired, @qty, @satuan, @konversi, @aktif, @tanggalcreated, @tanggaledit)", sqlConnection)
-                sqlCommand.Parameters.AddWithValue("@kodetransaksi", FEDITPEMBELIAN.txtkodepo.Text)
+                sqlCommand.Parameters.AddWithValue("@kodetransaksi", My.MyProject.Forms.FEDITPEMBELIAN.txtkodepo.Text)
                 sqlCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
                 sqlCommand.Parameters.AddWithValue("@batchnumber", GridView1.GetRowCellValue(i, "BatchNumber"))
                 sqlCommand.Parameters.AddWithValue("@tanggalproduksi", Convert.ToDateTime(GridView1.GetRowCellValue(i, "TanggalProduksi")))
@@ -197,12 +197,12 @@ Public Class FEDITBATCHNUMBERBELI
         Next
         ' Passes the summed quantity back to the purchase form and refreshes its lists and
         ' subtotal.
-        With FEDITPEMBELIAN
+        With My.MyProject.Forms.FEDITPEMBELIAN
             .txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
             .isibatchnumberedit()
             .isitabel()
             .bersihdetail()
-            .lblitem.Text = FEDITPEMBELIAN.ListView1.Items.Count
+            .lblitem.Text = My.MyProject.Forms.FEDITPEMBELIAN.ListView1.Items.Count
             .hitungsub()
         End With
         Me.Close()

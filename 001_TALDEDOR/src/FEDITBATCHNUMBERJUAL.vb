@@ -6,13 +6,21 @@ Public Class FEDITBATCHNUMBERJUAL
     Private dt As DataTable
     Private konversibatch As Decimal
     Private qtybatch As Decimal
+    ''' <summary>The sale that opened this form (FEDITPENJUALAN sets itself); Nothing means the cashier FKASIR2.</summary>
+    Public pemanggil As Form
+
+    ''' <summary>The document the batches are stored under: the opening invoice's number, else the cashier's.</summary>
+    Private Function kodetransaksi() As String
+        If TypeOf pemanggil Is FEDITPENJUALAN Then Return DirectCast(pemanggil, FEDITPENJUALAN).txtkodepo.Text
+        Return My.MyProject.Forms.FKASIR2.kodekasir
+    End Function
 
     Sub isibatchnumberedit()
         Try
             bukaDB()
             Dim da As New MySqlDataAdapter("select a.batchnumber, a.tanggalproduksi, a.tanggalexpired, a.qty, a.satuan, a.konversi from msbarangbatchnumber a where a.kodetransaksi = @kodetransaksi and a.kodebarang = @kodebarang order by a.id", konek)
             ' Lines come back in insertion order because the query sorts by id.
-            da.SelectCommand.Parameters.AddWithValue("@kodetransaksi", FEDITPENJUALAN.txtkodepo.Text)
+            da.SelectCommand.Parameters.AddWithValue("@kodetransaksi", kodetransaksi())
             da.SelectCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
             da.Fill(dt)
             GridControl1.DataSource = dt
@@ -118,7 +126,7 @@ Public Class FEDITBATCHNUMBERJUAL
             ' replaces the set instead of adding duplicates. Each insert below has its own Try, so
             ' a failing row shows a message and the loop goes on with the next one.
             sqlCommand = New MySqlCommand("delete from msbarangbatchnumber where kodetransaksi = @kodetransaksi and kodebarang = @kodebarang", sqlConnection)
-            sqlCommand.Parameters.AddWithValue("@kodetransaksi", FKASIR2.kodekasir)
+            sqlCommand.Parameters.AddWithValue("@kodetransaksi", kodetransaksi())
             sqlCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
             sqlReader = sqlCommand.ExecuteReader
             sqlReader.Read()
@@ -132,7 +140,7 @@ Public Class FEDITBATCHNUMBERJUAL
                 bukaDB()
                 sqlCommand = New MySqlCommand("insert into msbarangbatchnumber (kodetransaksi, kodebarang, batchnumber, tanggalproduksi, tanggalexpired, qty, satuan, konversi, aktif, tanggalcreated, tanggaledit) values
                                                (@kodetransaksi, @kodebarang, @batchnumber, @tanggalproduksi, @tanggalexpired, @qty, @satuan, @konversi, @aktif, @tanggalcreated, @tanggaledit)", sqlConnection)
-                sqlCommand.Parameters.AddWithValue("@kodetransaksi", FKASIR2.kodekasir)
+                sqlCommand.Parameters.AddWithValue("@kodetransaksi", kodetransaksi())
                 sqlCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
                 sqlCommand.Parameters.AddWithValue("@batchnumber", GridView1.GetRowCellValue(b, "BatchNumber"))
                 sqlCommand.Parameters.AddWithValue("@tanggalproduksi", Convert.ToDateTime(GridView1.GetRowCellValue(b, "TanggalProduksi")))
@@ -153,12 +161,18 @@ Public Class FEDITBATCHNUMBERJUAL
                 MsgBox(ex.ToString)
             End Try
         Next
-        With FKASIR2
+        If TypeOf pemanggil Is FEDITPENJUALAN Then
+            ' The invoice takes the summed quantity and goes on with the line's price.
+            DirectCast(pemanggil, FEDITPENJUALAN).txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
+            DirectCast(pemanggil, FEDITPENJUALAN).txtharga.Focus()
+        Else
+        With My.MyProject.Forms.FKASIR2
             ' The cashier quantity is the footer SUM of the Qty column, in the units as entered
             ' and not multiplied by Konversi. Rows of 2 and 3 give 5.
             .txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
             .isitabel()
         End With
+        End If
         Me.Close()
     End Sub
 
@@ -181,6 +195,8 @@ Public Class FEDITBATCHNUMBERJUAL
         dt.Columns.Add("Satuan")
         dt.Columns.Add("Konversi")
         GridControl1.ForceInitialize()
+        ' The item being sold.
+        If kodebarang <> "" Then lpbarang.EditValue = kodebarang
     End Sub
 
     Private Sub lpbarang_EditValueChanged(sender As Object, e As EventArgs) Handles lpbarang.EditValueChanged
@@ -203,7 +219,7 @@ Public Class FEDITBATCHNUMBERJUAL
                 ' run before the row is built.
                 isikonversi()
                 Dim row As DataRow = dt.NewRow()
-                row(0) = LPBATCHNUMBER.EditValue
+                row(0) = LPBATCHNUMBER.GetColumnValue("batchnumber")
                 row(1) = Format(dttanggalproduksi.Value, "dd-MM-yyy")
                 row(2) = Format(dttanggalexp.Value, "dd-MM-yyyy")
                 row(3) = txtqty.Text
@@ -248,6 +264,8 @@ Public Class FEDITBATCHNUMBERJUAL
     End Sub
 
     Private Sub LPBATCHNUMBER_EditValueChanged(sender As Object, e As EventArgs) Handles LPBATCHNUMBER.EditValueChanged
+        ' Cleared after a line is added (no batch chosen): nothing to show.
+        If LPBATCHNUMBER.EditValue Is Nothing Then Exit Sub
         dttanggalproduksi.Value = CDate(LPBATCHNUMBER.GetColumnValue("tanggalproduksi").ToString)
         dttanggalexp.Value = CDate(LPBATCHNUMBER.GetColumnValue("tanggalexpired").ToString)
         qtybatch = CDec(LPBATCHNUMBER.GetColumnValue("qty").ToString)

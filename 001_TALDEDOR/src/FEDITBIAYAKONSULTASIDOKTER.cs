@@ -1632,6 +1632,7 @@ namespace TALDEDOR
 				bukti_KONSULTASI_DOKTER.alamat.Visible = false;
 				bukti_KONSULTASI_DOKTER.kasir.Visible = false;
 				bukti_KONSULTASI_DOKTER.CreateDocument(true);
+				bukti_KONSULTASI_DOKTER.Print("");
 				base.Cursor = Cursors.Default;
 			}
 			catch (Exception ex)

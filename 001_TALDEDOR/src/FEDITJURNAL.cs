@@ -1434,6 +1434,10 @@ namespace TALDEDOR
             {
                 return;
             }
+            if (!this.PeriodeTerbuka())
+            {
+                return;
+            }
             Koneksi.bukaDB();
             Koneksi.sqlCommand = new MySqlCommand("Select * from trjurnalheader where kodejurnal = @kodejurnal", Koneksi.sqlConnection);
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
@@ -1446,14 +1450,14 @@ namespace TALDEDOR
                 {
                     Koneksi.sqlCommand = new MySqlCommand("insert into trjurnalheader(kodejurnal, tanggal, tanggalcreated,  keterangan, D, K, kodepengguna, subjek, tanggaledit, jurnal, tipe, kodedivisi) values(@kodejurnal, @tanggal, @tanggalcreated, @keterangan, @D, @K, @kodepengguna, @subjek, @tanggaledit, @jurnal, @tipe, '')", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(this.DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy=MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(this.DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@keterangan", this.txtketerangan.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@D", Conversions.ToDecimal(this.txtjumlahdebet.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@K", Conversions.ToDecimal(this.txtjumlahkredit.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepengguna", MyProject.Forms.Form1.KODE.Caption);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@subjek", this.ComboBox1.Text);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@jurnal", this.ComboBox2.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tipe", this.ComboBox3.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
@@ -1538,13 +1542,13 @@ namespace TALDEDOR
                 try
                 {
                     Koneksi.sqlCommand = new MySqlCommand("update trjurnalheader set tanggal = @tanggal, keterangan = @keterangan, D = @D, K = @K, kodepengguna = @kodepengguna, subjek = @subjek, tanggaledit = @tanggaledit, jurnal = @jurnal, tipe = @tipe where kodejurnal = @kodejurnal", Koneksi.sqlConnection);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(this.DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(this.DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@keterangan", this.txtketerangan.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@D", Conversions.ToDecimal(this.txtjumlahdebet.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@K", Conversions.ToDecimal(this.txtjumlahkredit.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepengguna", MyProject.Forms.Form1.KODE.Caption);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@subjek", this.ComboBox1.Text);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@jurnal", this.ComboBox2.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tipe", this.ComboBox3.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);

@@ -2319,6 +2319,32 @@ namespace TALDEDOR
 
         public void cekbatchnumber()
         {
+            if (Operators.CompareString(bnumber, "N", false) == 0)
+                return;
+            try
+            {
+                Koneksi.bukaDB();
+                using (var cmd = new MySqlCommand("select batchnumber from msbarang where kodebarang = @kodebarang", Koneksi.sqlConnection))
+                {
+                    cmd.Parameters.AddWithValue("@kodebarang", Koneksi.kodebarang);
+                    bnumber = Operators.CompareString(Convert.ToString(cmd.ExecuteScalar()), "Y", false) == 0 ? "Y" : "";
+                }
+                Koneksi.TutupDB();
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Koneksi.TutupDB();
+                Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
+                ProjectData.ClearProjectError();
+            }
+            if (Operators.CompareString(bnumber, "Y", false) == 0)
+            {
+                var batch = My.MyProject.Forms.FEDITBATCHNUMBERBELI;
+                batch.Show();
+                batch.lpbarang.EditValue = Koneksi.kodebarang;
+                batch.isibatchnumberedit();
+            }
         }
 
         public void isilookupgudang()
@@ -2463,6 +2489,9 @@ namespace TALDEDOR
                     txtnmbarang.Focus();
                     return;
                 }
+                cekbatchnumber();
+                if (Operators.CompareString(bnumber, "Y", false) == 0)
+                    return;
                 isitabel();
                 bersihdetail();
                 lblitem.Text = Conversions.ToString(ListView1.Items.Count);
@@ -2934,6 +2963,7 @@ namespace TALDEDOR
                         itemcool[kolom] = Koneksi.ds.Tables[0].Rows[baris][kolom].ToString();
                     }
                     item = new ListViewItem(itemcool);
+                    hitung_hpp(item);
                     ListView1.Items.Add(item);
                 }
                 Koneksi.TutupDB();
@@ -3273,7 +3303,7 @@ namespace TALDEDOR
                     Koneksi.bukaDB();
                     Koneksi.sqlCommand = new MySqlCommand("update trpoheader set kodepi = @kodepi where kodepo = @kodepo", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepi", txtkodepo.Text);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", kodepo);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
                     Koneksi.TutupDB();

@@ -60,7 +60,7 @@ namespace TALDEDOR
             {
                 Koneksi.bukaDB();
 
-                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, format(qty,0), satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, format(qty,0), satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, '' as kodeakunpotongan, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 
@@ -660,6 +660,7 @@ namespace TALDEDOR
         {
             double selisih = 0;
             Koneksi.sqlReader.Close();
+            Koneksi.bukaDB();
 
             //mencari tanggal nota pertama kredit yang belum lunas
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
@@ -900,6 +901,7 @@ namespace TALDEDOR
                 edittrhistori();
             }
             Koneksi.sqlReader.Close();
+            tutupSO();
             My.MyProject.Forms.FLISTPENJUALAN.data_record();
             if (CheckBox1.Checked)
             {
@@ -1014,12 +1016,15 @@ namespace TALDEDOR
             }
             Koneksi.sr.Close();
 
+            if (File.Exists(Koneksi.myPath + "footnote.ini"))
+            {
             Koneksi.sr = File.OpenText(Koneksi.myPath + "footnote.ini");
             while (Koneksi.sr.Peek() != -1)
             {
                 footnote = Koneksi.sr.ReadLine().Trim();
             }
             Koneksi.sr.Close();
+            }
             Koneksi.sqlReader.Close();
 
             Koneksi.sqlConnection = new MySqlConnection("SERVER = '" + Koneksi.namaserver + "';USERID = '" + Koneksi.userid + "'; PASSWORD = '" + Koneksi.password + "';DATABASE = '" + Koneksi.database + "'; Convert Zero Datetime = True; Allow Zero Datetime = True;");

@@ -2033,7 +2033,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 		Koneksi.sqlReader.Close();
 		Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 		Koneksi.sqlCommand.CommandType = CommandType.Text;
-		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PEMBELIAN' and deskripsi = 'KODE AKUN BIAYA'";
+		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PENJUALAN' and deskripsi = 'KODE AKUN BIAYA'";
 		Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 		if (Koneksi.sqlReader.HasRows)
 		{
@@ -2045,7 +2045,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 		Koneksi.sqlReader.Close();
 		Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 		Koneksi.sqlCommand.CommandType = CommandType.Text;
-		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PEMBELIAN' and deskripsi = 'KODE AKUN PPN'";
+		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PENJUALAN' and deskripsi = 'KODE AKUN PPN'";
 		Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 		if (Koneksi.sqlReader.HasRows)
 		{
@@ -2057,7 +2057,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 		Koneksi.sqlReader.Close();
 		Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 		Koneksi.sqlCommand.CommandType = CommandType.Text;
-		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PEMBELIAN' and deskripsi = 'KODE AKUN BAYAR'";
+		Koneksi.sqlCommand.CommandText = "select * from mssetupakun where form = 'RETUR PENJUALAN' and deskripsi = 'KODE AKUN RETUR'";
 		Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 		if (Koneksi.sqlReader.HasRows)
 		{
@@ -2078,7 +2078,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 	public void cari_barang()
 	{
 		string value = txtnmbarang.Text.Replace(" ", "%");
-		MyProject.Forms.FLISTBARANGJUAL.GridView1.ActiveFilterString = "[NamaBarang] like '%" + value + "%' or [Barcode] like '%" + value + "%' ";
+		MyProject.Forms.FLISTBARANGRETURJUAL.GridView1.ActiveFilterString = "[NamaBarang] like '%" + value + "%' or [Barcode] like '%" + value + "%' ";
 	}
 
 	private void TextBox1_KeyPress(object sender, KeyPressEventArgs e)
@@ -2572,7 +2572,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 
 	private void LookUpEdit1_EditValueChanged(object sender, EventArgs e)
 	{
-		totalfaktur = Conversions.ToDecimal(RuntimeHelpers.GetObjectValue(LookUpEdit1.GetColumnValue("total")).ToString());
+		totalfaktur = PenjualanHelper.Angka(Convert.ToString(LookUpEdit1.GetColumnValue("total")));
 	}
 
 	private void ListView1_SelectedIndexChanged(object sender, EventArgs e)

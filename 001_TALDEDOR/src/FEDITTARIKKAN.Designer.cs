@@ -358,10 +358,10 @@ namespace TALDEDOR
         private System.Windows.Forms.Button Button2;
         private System.Windows.Forms.Button Button1;
         private DevExpress.XtraEditors.LookUpEdit lookupakun;
-        private System.Windows.Forms.TextBox TextBox1;
-        private DevExpress.XtraEditors.LookUpEdit lookupeditanggota;
-        private System.Windows.Forms.DateTimePicker DateTimePicker1;
-        private DevExpress.XtraEditors.TextEdit TextEdit1;
+        internal System.Windows.Forms.TextBox TextBox1;
+        internal DevExpress.XtraEditors.LookUpEdit lookupeditanggota;
+        internal System.Windows.Forms.DateTimePicker DateTimePicker1;
+        internal DevExpress.XtraEditors.TextEdit TextEdit1;
         private System.Windows.Forms.Label Label13;
         private System.Windows.Forms.Label Label12;
         private System.Windows.Forms.Label Label11;
@@ -373,7 +373,7 @@ namespace TALDEDOR
         private System.Windows.Forms.Label Label3;
         private System.Windows.Forms.Label Label2;
         private System.Windows.Forms.Label Label1;
-        private DevExpress.XtraEditors.LookUpEdit lookupeditjenis;
+        internal DevExpress.XtraEditors.LookUpEdit lookupeditjenis;
         private System.Windows.Forms.Label Label10;
         private System.Windows.Forms.Label Label4;
         private System.Windows.Forms.Label Label14;

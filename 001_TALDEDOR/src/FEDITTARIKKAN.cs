@@ -165,6 +165,11 @@ namespace TALDEDOR
         }
         private void Button1_Click(object sender, EventArgs e)
         {
+            if (Conversions.ToDecimal(TextBox1.Text) > Conversions.ToDecimal(lblsaldo.Text))
+            {
+                TextBox1_Leave(sender, e);
+                return;
+            }
             Koneksi.bukaDB();
             Koneksi.sqlCommand = new MySqlCommand("Select * from trtarikkan where kodetarikkan = @kodetarikkan", Koneksi.sqlConnection);
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetarikkan", TextEdit1.Text);

@@ -331,7 +331,7 @@ namespace TALDEDOR
 
 		private void FEXPORTJURNALTB_Load(object sender, EventArgs e)
 		{
-			cbobulan.Text = Conversions.ToString(DateAndTime.Now.ToString("MMM"));
+			cbobulan.Text = Conversions.ToString(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture).ToUpperInvariant());
 			txttahun.Text = Conversions.ToString(DateAndTime.Now.ToString("yyyy"));
 			datarecord();
 			try

@@ -808,17 +808,18 @@ namespace TALDEDOR
 				DataTable dataTable = new DataTable();
 				mySqlDataAdapter.Fill(dataTable);
 				txtbulan.DataSource = dataTable;
-				GridView1.Columns[3].Width = 300;
-				GridView1.Columns[4].DisplayFormat.FormatType = FormatType.Numeric;
-				GridView1.Columns[4].DisplayFormat.FormatString = "N2";
+				GridView1.Columns[4].Width = 300;
 				GridView1.Columns[5].DisplayFormat.FormatType = FormatType.Numeric;
 				GridView1.Columns[5].DisplayFormat.FormatString = "N2";
+				GridView1.Columns[6].DisplayFormat.FormatType = FormatType.Numeric;
+				GridView1.Columns[6].DisplayFormat.FormatString = "N2";
 				GridView1.Columns[0].OptionsColumn.AllowEdit = false;
 				GridView1.Columns[1].OptionsColumn.AllowEdit = false;
 				GridView1.Columns[2].OptionsColumn.AllowEdit = false;
 				GridView1.Columns[3].OptionsColumn.AllowEdit = false;
 				GridView1.Columns[4].OptionsColumn.AllowEdit = false;
 				GridView1.Columns[5].OptionsColumn.AllowEdit = false;
+				GridView1.Columns[6].OptionsColumn.AllowEdit = false;
 			}
 			catch (Exception ex)
 			{
@@ -935,8 +936,8 @@ namespace TALDEDOR
 
 		public void hitung()
 		{
-			txtsimpanan.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns[4].Summary[0].SummaryValue));
-			txtbunga.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns[5].Summary[0].SummaryValue));
+			txtsimpanan.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns[5].Summary[0].SummaryValue));
+			txtbunga.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns[6].Summary[0].SummaryValue));
 		}
 
 		public void isiakunhitungbunga()
@@ -974,15 +975,15 @@ namespace TALDEDOR
 		{
 			kodeotomatis();
 			isiakunhitungbunga();
-			ComboBox1.Text = Strings.Format(DateAndTime.Now, "MMM");
+			ComboBox1.Text = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
 			txttahun.Text = Strings.Format(DateAndTime.Now, "yyyy");
 			datarecord();
 			GridView gridView = GridView1;
 			gridView.OptionsView.ShowFooter = true;
-			gridView.Columns[4].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "saldoratarata", "{0:n2}");
-			gridView.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "saldoratarata", gridView.Columns[4], "{0:n2}");
-			gridView.Columns[5].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "bunga", "{0:n2}");
-			gridView.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "bunga", gridView.Columns[5], "{0:n2}");
+			gridView.Columns[5].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "saldoratarata", "{0:n2}");
+			gridView.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "saldoratarata", gridView.Columns[5], "{0:n2}");
+			gridView.Columns[6].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "bunga", "{0:n2}");
+			gridView.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "bunga", gridView.Columns[6], "{0:n2}");
 		}
 
 		private void ComboBox1_SelectedIndexChanged(object sender, EventArgs e)

@@ -510,7 +510,7 @@ Public Class FHITUNGFISIKEDIT
             Next
 
             If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
-
+            edittrhistori()
         End If
 
         If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()

@@ -217,7 +217,7 @@ Public Class FINPUTHUTANGAWAL
     ''' total.
     ''' </summary>
     Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles LW.DoubleClick
-        kodesi = LW.SelectedItems(0).SubItems(0).Text
+        txtkodepi.Text = LW.SelectedItems(0).SubItems(0).Text
         LookUppelanggan.EditValue = LW.SelectedItems(0).SubItems(2).Text
         TextBox1.Text = CDec(LW.SelectedItems(0).SubItems(3).Text)
         LW.SelectedItems(0).Remove()
@@ -321,6 +321,10 @@ Public Class FINPUTHUTANGAWAL
         If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         ' Refreshes the open purchase list so it shows the rewritten invoices.
         Call AccessControlHelper.RefreshOpenFormDataRecord(GetType(FLISTPEMBELIAN))
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
 

@@ -355,5 +355,9 @@ Public Class FINPUTPIUTANGAWAL
         Call AccessControlHelper.RefreshOpenFormDataRecord(GetType(FLISTPENJUALAN))
         Me.Close()
     End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
 End Class
 End Namespace

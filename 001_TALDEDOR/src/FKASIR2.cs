@@ -2592,6 +2592,7 @@ namespace TALDEDOR
         {
             Load += FKASIR2_Load;
             InitializeComponent();
+            SimpleButton3.Click += SimpleButton3_Click;
         }
 
         public bool data_record(string kodePending)
@@ -2957,7 +2958,7 @@ namespace TALDEDOR
         {
             My.MyProject.Forms.FPENGEMBALIAN.Show();
             My.MyProject.Forms.FPENGEMBALIAN.Focus();
-            My.MyProject.Forms.FPENGEMBALIAN.TXTPERSENBIAYA.Text = Conversions.ToString(0);
+            My.MyProject.Forms.FPENGEMBALIAN.TXTBIAYA.Text = Conversions.ToString(0);
         }
 
         public void isikonsultasi()
@@ -3283,8 +3284,8 @@ namespace TALDEDOR
                 {
                     while (Koneksi.sqlReader.Read())
                     {
-                        Koneksi.kodebarang = Conversions.ToString(Koneksi.sqlReader["kodebarang"]);
                         txtnamabarang.Text = Conversions.ToString(Koneksi.sqlReader["kodebarang"]);
+                        Koneksi.kodebarang = Conversions.ToString(Koneksi.sqlReader["kodebarang"]);
                         lblnamabarang.Text = Conversions.ToString(Koneksi.sqlReader["namabarang"]);
                         cbosatuan.Text = Conversions.ToString(Koneksi.sqlReader["satuan"]);
                         txtharga.Text = Conversions.ToString(Conversions.ToDecimal(Koneksi.sqlReader["HJ"]));

@@ -122,8 +122,9 @@ namespace TALDEDOR
             fe.ComboBoxEdit1.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[3]);
             fe.txtalamat.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[4]);
             fe.txttelp.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[5]);
-            fe.DateTimePicker1.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[6]);
-            fe.DateTimePicker2.Text = GridView1.GetFocusedDataRow()["tma"].ToString();
+            fe.txtnoktp.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[6]);
+            fe.DateTimePicker1.Value = GridView1.GetFocusedDataRow()[7] is DateTime masuk ? masuk : DateAndTime.Now;
+            fe.DateTimePicker2.Value = Information.IsDate(GridView1.GetFocusedDataRow()["tma"]) ? Conversions.ToDate(GridView1.GetFocusedDataRow()["tma"]) : DateAndTime.Now;
             fe.Show();
             fe.Focus();
         }

@@ -117,6 +117,9 @@ namespace TALDEDOR
 
         private void FLISTANGSURAN_Load(object sender, EventArgs e)
         {
+            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
+            data_record();
         }
 
         private void BarButtonItem13_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)

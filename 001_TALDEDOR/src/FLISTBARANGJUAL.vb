@@ -112,31 +112,27 @@ Public Class FLISTBARANGJUAL
             ' columns changes what is read here.
             kodebarang = GridView1.GetFocusedDataRow.Item(0)
             PPN = GridView1.GetFocusedDataRow.Item(11)
-            If (FOrderPenjualanEdit.Visible) Then
-                Dim index As Integer
-                index = FOrderPenjualanEdit.GridView1.FocusedRowHandle
-                ' A negative handle means there is no usable focused row, so a new row is added to
-                ' take the item.
-                If index < 0 Then
-                    FOrderPenjualanEdit.GridView1.AddNewRow()
-                    index = FOrderPenjualanEdit.GridView1.FocusedRowHandle
-                End If
-                FOrderPenjualanEdit.GridView1.SetRowCellValue(index, "KodeBarang", kodebarang)
-                FOrderPenjualanEdit.GridView1.SetRowCellValue(index, FOrderPenjualanEdit.CLNamaBarang, kodebarang)
-
-
-                FOrderPenjualanEdit.GridView1.FocusedRowHandle = index
+            ' The name (set anew) fills the editor's units, price history and accounts (its txtnmbarang_TextChanged).
+            If (My.MyProject.Forms.FEDITORDERPENJUALAN.Visible) Then
+                My.MyProject.Forms.FEDITORDERPENJUALAN.txtnmbarang.Text = ""
+                My.MyProject.Forms.FEDITORDERPENJUALAN.txtnmbarang.Text = GridView1.GetFocusedDataRow.Item(2)
+                My.MyProject.Forms.FEDITORDERPENJUALAN.txtqty.Focus()
             End If
         ElseIf transaksi = "SI" Then
             kodebarang = GridView1.GetFocusedDataRow.Item(0).ToString
             PPN = GridView1.GetFocusedDataRow.Item(11)
+            If (My.MyProject.Forms.FEDITPENJUALAN.Visible) Then
+                My.MyProject.Forms.FEDITPENJUALAN.txtnmbarang.Text = ""
+                My.MyProject.Forms.FEDITPENJUALAN.txtnmbarang.Text = GridView1.GetFocusedDataRow.Item(2)
+                My.MyProject.Forms.FEDITPENJUALAN.txtqty.Focus()
+            End If
         ElseIf transaksi = "KASIR" Then
             kodebarang = GridView1.GetFocusedDataRow.Item(0)
 
-            FKASIR.LBLNAMBARANG.Text = GridView1.GetFocusedDataRow.Item(2)
-            FKASIR.txtnmbarang.Text = GridView1.GetFocusedDataRow.Item(2)
-            FKASIR.cbosatuan.Text = GridView1.GetFocusedDataRow.Item(6)
-            FKASIR.txtharga.Text = GridView1.GetFocusedDataRow.Item(7)
+            My.MyProject.Forms.FKASIR2.lblnamabarang.Text = GridView1.GetFocusedDataRow.Item(2)
+            My.MyProject.Forms.FKASIR2.txtnamabarang.Text = GridView1.GetFocusedDataRow.Item(2)
+            My.MyProject.Forms.FKASIR2.cbosatuan.Text = GridView1.GetFocusedDataRow.Item(6)
+            My.MyProject.Forms.FKASIR2.txtharga.Text = GridView1.GetFocusedDataRow.Item(7)
             PPN = GridView1.GetFocusedDataRow.Item(11)
         End If
 

@@ -149,7 +149,7 @@ namespace TALDEDOR
 			lookUpEdit.Properties.BestFitMode = DevExpress.XtraEditors.Controls.BestFitMode.BestFitResizePopup;
 			lookUpEdit.Properties.BestFit();
 			Koneksi.sqlReader.Close();
-			this.lookupakun.ItemIndex = 0;
+			if (this.lookupakun.ItemIndex < 0) this.lookupakun.ItemIndex = 0;
 		}
 
 		private void FLISTEDITJENISSIMPANAN_Load(object sender, EventArgs e)

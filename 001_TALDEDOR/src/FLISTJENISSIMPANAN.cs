@@ -378,9 +378,13 @@ namespace TALDEDOR
                 {
                     Text = Conversions.ToString(GridView1.GetFocusedDataRow()[3])
                 },
+                CheckBox1 =
+                {
+                    Checked = Conversions.ToString(GridView1.GetFocusedDataRow()[4]) == "1"
+                },
                 lookupakun =
                 {
-                    Text = Conversions.ToString(GridView1.GetFocusedDataRow()[5])
+                    EditValue = Conversions.ToString(GridView1.GetFocusedDataRow()[5])
                 }
             };
 

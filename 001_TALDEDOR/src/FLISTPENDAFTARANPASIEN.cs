@@ -1016,8 +1016,6 @@ namespace TALDEDOR
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.dttanggal.Text = GridView1.GetFocusedDataRow()["tanggal"].ToString();
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.dtjam.Text = GridView1.GetFocusedDataRow()["jam"].ToString();
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.txtketerangan.Text = GridView1.GetFocusedDataRow()["keterangan"].ToString();
-            My.MyProject.Forms.FEDITPENJUALAN.CheckBox1.Checked = false;
-            My.MyProject.Forms.FEDITPENJUALAN.data_record();
         }
 
         void BREXCEL_ItemClick(object sender, ItemClickEventArgs e)

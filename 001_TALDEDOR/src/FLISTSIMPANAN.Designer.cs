@@ -1672,7 +1672,7 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.Show();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.Focus();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.TextEdit1.Text = GridView1.GetFocusedDataRow()["kodesimpanan"].ToString();
-		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.DateTimePicker1.Text = GridView1.GetFocusedDataRow()["tanggal"].ToString();
+		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.DateTimePicker1.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["tanggal"]);
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.lookupeditjenis.Text = GridView1.GetFocusedDataRow()["jenissimpanan"].ToString();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.lookupeditanggota.EditValue = GridView1.GetFocusedDataRow()["kodeanggota"].ToString();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.TextBox1.Text = GridView1.GetFocusedDataRow()["jumlah"].ToString();

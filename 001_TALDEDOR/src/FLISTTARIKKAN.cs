@@ -1014,7 +1014,7 @@ namespace TALDEDOR
             My.MyProject.Forms.FEDITTARIKKAN.Show();
             My.MyProject.Forms.FEDITTARIKKAN.Focus();
             My.MyProject.Forms.FEDITTARIKKAN.TextEdit1.Text = GridView1.GetFocusedDataRow()["kodetarikkan"].ToString();
-            My.MyProject.Forms.FEDITTARIKKAN.DateTimePicker1.Text = GridView1.GetFocusedDataRow()["tanggal"].ToString();
+            My.MyProject.Forms.FEDITTARIKKAN.DateTimePicker1.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["tanggal"]);
             My.MyProject.Forms.FEDITTARIKKAN.lookupeditjenis.Text = GridView1.GetFocusedDataRow()["jenissimpanan"].ToString();
             My.MyProject.Forms.FEDITTARIKKAN.lookupeditanggota.EditValue = GridView1.GetFocusedDataRow()["kodeanggota"].ToString();
             My.MyProject.Forms.FEDITTARIKKAN.TextBox1.Text = GridView1.GetFocusedDataRow()["jumlah"].ToString();

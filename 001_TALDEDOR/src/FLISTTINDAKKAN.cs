@@ -592,8 +592,8 @@ namespace TALDEDOR
             My.MyProject.Forms.FEDITTINDAKKAN.txtbiaya.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[2]);
             My.MyProject.Forms.FEDITTINDAKKAN.txtppn.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[3]);
             My.MyProject.Forms.FEDITTINDAKKAN.txttotal.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[4]);
-            My.MyProject.Forms.FEDITTINDAKKAN.LookUpEdit1.EditValue = RuntimeHelpers.GetObjectValue(NewLateBinding.LateIndexGet(GridView1.GetFocusedRow(), new object[] { 6 }, null));
-            My.MyProject.Forms.FEDITTINDAKKAN.LookUpEdit2.EditValue = RuntimeHelpers.GetObjectValue(NewLateBinding.LateIndexGet(GridView1.GetFocusedRow(), new object[] { 7 }, null));
+            My.MyProject.Forms.FEDITTINDAKKAN.LookUpEdit1.EditValue = RuntimeHelpers.GetObjectValue(NewLateBinding.LateIndexGet(GridView1.GetFocusedRow(), new object[] { "kodeakunpendapatan" }, null));
+            My.MyProject.Forms.FEDITTINDAKKAN.LookUpEdit2.EditValue = RuntimeHelpers.GetObjectValue(NewLateBinding.LateIndexGet(GridView1.GetFocusedRow(), new object[] { "kodeakunppn" }, null));
             My.MyProject.Forms.FEDITTINDAKKAN.Show();
             My.MyProject.Forms.FEDITTINDAKKAN.Focus();
         }

@@ -1551,8 +1551,8 @@ namespace TALDEDOR
         private void BarButtonItem13_ItemClick(object sender, ItemClickEventArgs e)
         {
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.TextBox1.Text = Conversions.ToString(GridView1.GetFocusedDataRow()["kodevoucher"]);
-            TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker1.Text = GridView1.GetFocusedDataRow()["tanggal"].ToString();
-            TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker2.Text = GridView1.GetFocusedDataRow()["exp"].ToString();
+            TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker1.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["tanggal"]);
+            TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker2.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["exp"]);
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.TextBox2.Text = GridView1.GetFocusedDataRow()["nominal"].ToString();
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.TextBox3.Text = GridView1.GetFocusedDataRow()["keterangan"].ToString();
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.ShowDialog();

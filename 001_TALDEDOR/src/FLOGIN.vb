@@ -195,7 +195,7 @@ Public Class FLOGIN
                 ' Simpan metadata organisasi yang aktif
                 kode_divisi = kodeDivisi
                 nama_divisi = namaDivisi
-                Form1.DIVISI.Caption = namaDivisi
+                Form1.DIVISI.Caption = kodeDivisi
 
                 ' Migrasi password lama plaintext ke bcrypt jika perlu
                 If Not IsBcryptHash(storedHash) Then

@@ -86,10 +86,10 @@ Public Class FPENGEMBALIAN
     ''' </summary>
     Private Sub FPENGEMBALIAN_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBox1.SelectedIndex = 0
-        TXTSUBTOTAL.Text = FKASIR.LBLSUBTOTAL.Text
+        TXTSUBTOTAL.Text = My.MyProject.Forms.FKASIR2.TXTNILAITOTAL.Text
         ' TXTBIAYA is set after TXTSUBTOTAL, and its handler recomputes the total and the change
         ' from both values.
-        TXTBIAYA.Text = FKASIR.totalvoucher
+        TXTBIAYA.Text = 0
         kodeotomatis()
     End Sub
 
@@ -417,8 +417,8 @@ Public Class FPENGEMBALIAN
     End Sub
 
     ''' <summary>
-    ''' Only KREDIT loads the receivable accounts. TUNAI, EDC, LAIN LAIN and VOUCHER all load the
-    ''' accounts whose code starts with 11.
+    ''' KREDIT loads the receivable accounts and VOUCHER the voucher accounts. TUNAI, EDC and LAIN
+    ''' LAIN load the accounts whose code starts with 11.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Dim membayar As String
@@ -436,7 +436,7 @@ Public Class FPENGEMBALIAN
             ISIKODEAKUNTUNAI()
         ElseIf ComboBox1.Text = "VOUCHER" Then
             membayar = "KODE AKUN VOUCHER"
-            ISIKODEAKUNTUNAI()
+            ISIKODEAKUNVOUCHER()
         End If
         On Error Resume Next
         If Not sqlReader Is Nothing Then
@@ -540,6 +540,7 @@ Public Class FPENGEMBALIAN
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         TextBox1.Enabled = True
+        bukaDB()
         If Not sqlReader Is Nothing Then
             If Not sqlReader.IsClosed Then
                 sqlReader.Close()
@@ -553,7 +554,7 @@ Public Class FPENGEMBALIAN
         sqlCommand.Parameters.AddWithValue("@kodesi", TextBox1.Text)
         sqlReader = sqlCommand.ExecuteReader
         If sqlReader.HasRows Then
-
+            sqlReader.Close()
             cetak_struk()
             TextBox1.Enabled = False
             kodeotomatis()
@@ -586,7 +587,7 @@ Public Class FPENGEMBALIAN
 
     End Sub
     ''' <summary>
-    ''' Saves the sale shown in FKASIR under the number in TextBox1. The header goes first, then the
+    ''' Saves the sale shown in FKASIR2 under the number in TextBox1. The header goes first, then the
     ''' detail lines, then the sales order is marked FINISH, then the receipt prints and both
     ''' screens are reset. A number already in trsiheader is never written over; the cashier is
     ''' offered a new one instead.
@@ -597,9 +598,9 @@ Public Class FPENGEMBALIAN
         If txtkdpelanggan.Text = "" Then
             lblkodepelanggan.Text = "C001"
         End If
-        ' This runs before the header insert, which reads FKASIR.kodeakunppn and
-        ' FKASIR.kodeakunbiaya.
-        FKASIR.isiakunheader()
+        ' This runs before the header insert, which reads FKASIR2.kodeakunppn and
+        ' FKASIR2.kodeakunbiaya.
+        My.MyProject.Forms.FKASIR2.isiakunheader()
         If Not sqlReader Is Nothing Then
             If Not sqlReader.IsClosed Then
                 sqlReader.Close()
@@ -631,8 +632,8 @@ Public Class FPENGEMBALIAN
                 sqlCommand.Parameters.AddWithValue("@tanggaledit", Format(Now, "yyyy-MM-dd HH:mm:ss"))
                 sqlCommand.Parameters.AddWithValue("@tanggalfaktur", Format(Now, "yyyy-MM-dd HH:mm:ss"))
                 sqlCommand.Parameters.AddWithValue("@tanggaljatuhtempo", Format(Now, "yyyy-MM-dd"))
-                sqlCommand.Parameters.AddWithValue("@kodeakunpajak", FKASIR.kodeakunppn)
-                sqlCommand.Parameters.AddWithValue("@kodeakunbiaya", FKASIR.kodeakunbiaya)
+                sqlCommand.Parameters.AddWithValue("@kodeakunpajak", My.MyProject.Forms.FKASIR2.kodeakunppn)
+                sqlCommand.Parameters.AddWithValue("@kodeakunbiaya", My.MyProject.Forms.FKASIR2.kodeakunbiaya)
                 sqlCommand.Parameters.AddWithValue("@kodeakuntotal", LookUpEdit1.GetColumnValue("kodeakun").ToString)
                 ' Each statement runs through ExecuteReader, and the returned reader must be
                 ' closed before the connection accepts the next command. If a step fails, its
@@ -647,9 +648,18 @@ Public Class FPENGEMBALIAN
                     sqlReader.Close()
                 End If
             End If
+            ' A clinic visit picked in the cashier's Konsultasi lookup is billed by this invoice.
+            If Convert.ToString(My.MyProject.Forms.FKASIR2.lookupkonsultasi.EditValue) <> "" Then
+                Using cmdKunjungan As New MySqlCommand("update trsiheader set idpendaftaran = @idpendaftaran, kodepasien = @kodepasien where kodesi = @kodesi", sqlConnection)
+                    cmdKunjungan.Parameters.AddWithValue("@idpendaftaran", My.MyProject.Forms.FKASIR2.lookupkonsultasi.EditValue)
+                    cmdKunjungan.Parameters.AddWithValue("@kodepasien", My.MyProject.Forms.FKASIR2.lookupkonsultasi.GetColumnValue("kodepasien"))
+                    cmdKunjungan.Parameters.AddWithValue("@kodesi", TextBox1.Text)
+                    cmdKunjungan.ExecuteNonQuery()
+                End Using
+            End If
             Try
                 ' Any detail rows already stored under this number are cleared, so the loop below
-                ' writes the lines from FKASIR exactly once.
+                ' writes the lines from FKASIR2 exactly once.
                 sqlCommand = New MySqlCommand("delete from trsidetail where kodesi = @kodesi", sqlConnection)
                 sqlCommand.Parameters.AddWithValue("@kodesi", TextBox1.Text)
                 sqlReader = sqlCommand.ExecuteReader
@@ -663,10 +673,10 @@ Public Class FPENGEMBALIAN
                 End If
             End If
             Dim hpp, konversi As Decimal
-            For z As Integer = 0 To FKASIR.ListView1.Items.Count - 1
+            For z As Integer = 0 To My.MyProject.Forms.FKASIR2.GridView1.RowCount - 1
                 ' The line id joins the item code, the invoice number, a dash and the row index.
                 ' For example, item A12 on row 2 of invoice K gives A12K-2.
-                id = FKASIR.ListView1.Items.Item(z).SubItems.Item(0).Text & TextBox1.Text & "-" & z
+                id = My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(z)("kodebarang") & TextBox1.Text & "-" & z
 
                 If Not sqlReader Is Nothing Then
                     If Not sqlReader.IsClosed Then
@@ -679,7 +689,7 @@ Public Class FPENGEMBALIAN
                 ' hpp from msbarang is stored as hbkonversi, and konversi is always 1.
                 sqlCommand.CommandText = "select hpp from msbarang where kodebarang = @kodebarang"
                 sqlCommand.Parameters.Clear()
-                sqlCommand.Parameters.AddWithValue("@kodebarang", FKASIR.ListView1.Items.Item(z).SubItems.Item(0).Text)
+                sqlCommand.Parameters.AddWithValue("@kodebarang", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(z)("kodebarang"))
                 sqlReader = sqlCommand.ExecuteReader
                 If sqlReader.HasRows Then
                     While sqlReader.Read
@@ -701,31 +711,30 @@ Public Class FPENGEMBALIAN
                 Try
                     ' Every line is booked to location GDNG03.
                     sqlCommand = New MySqlCommand("insert into trsidetail(kodesi, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, id, ppn) values(@kodesi, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodeakunpotongan, 'GDNG03', @id, @ppn)", sqlConnection)
-                    ' Subitem positions must match the column order of FKASIR.ListView1: 0 item
-                    ' code, 4 quantity, 5 unit, 6 unit price, 7 to 9 the three discounts, 10
-                    ' potongan, 11 line total, 12 ppn, 13 pajakdetail, and 14 to 16 the sales,
-                    ' cost and inventory accounts.
-                    With FKASIR.ListView1.Items.Item(z)
+                    ' Each value comes from the named column of the cashier's cart row (FKASIR2's
+                    ' grid): item code, quantity, unit, unit price, the three discounts, potongan,
+                    ' line total, ppn, pajakdetail, and the sales, cost and inventory accounts.
+                    With My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(z)
                         sqlCommand.Parameters.AddWithValue("@kodesi", TextBox1.Text)
-                        sqlCommand.Parameters.AddWithValue("@kodebarang", .SubItems.Item(0).Text)
-                        sqlCommand.Parameters.AddWithValue("@qty", CDec(.SubItems.Item(4).Text))
-                        sqlCommand.Parameters.AddWithValue("@satuan", .SubItems.Item(5).Text)
-                        sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(.SubItems.Item(6).Text))
-                        sqlCommand.Parameters.AddWithValue("@diskon1", CDec(.SubItems.Item(7).Text))
-                        sqlCommand.Parameters.AddWithValue("@diskon2", CDec(.SubItems.Item(8).Text))
-                        sqlCommand.Parameters.AddWithValue("@diskon3", CDec(.SubItems.Item(9).Text))
-                        sqlCommand.Parameters.AddWithValue("@potongan", CDec(.SubItems.Item(10).Text))
-                        sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(.SubItems.Item(11).Text))
-                        sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(.SubItems.Item(13).Text))
-                        sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", .SubItems.Item(14).Text)
-                        sqlCommand.Parameters.AddWithValue("@kodeakunhpp", .SubItems.Item(15).Text)
-                        sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", .SubItems.Item(16).Text)
+                        sqlCommand.Parameters.AddWithValue("@kodebarang", .Item("kodebarang"))
+                        sqlCommand.Parameters.AddWithValue("@qty", CDec(.Item("qty")))
+                        sqlCommand.Parameters.AddWithValue("@satuan", .Item("satuan"))
+                        sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(.Item("hargasatuan")))
+                        sqlCommand.Parameters.AddWithValue("@diskon1", CDec(.Item("diskon1")))
+                        sqlCommand.Parameters.AddWithValue("@diskon2", CDec(.Item("diskon2")))
+                        sqlCommand.Parameters.AddWithValue("@diskon3", CDec(.Item("diskon3")))
+                        sqlCommand.Parameters.AddWithValue("@potongan", CDec(.Item("potongan")))
+                        sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(.Item("TotalHarga")))
+                        sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(.Item("pajakdetail")))
+                        sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", .Item("kodeakunpenjualan"))
+                        sqlCommand.Parameters.AddWithValue("@kodeakunhpp", .Item("KodeAkunHPP"))
+                        sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", .Item("kodeakunpersediaan"))
                         sqlCommand.Parameters.AddWithValue("@konversi", konversi)
                         sqlCommand.Parameters.AddWithValue("@hbkonversi", hpp)
-                        sqlCommand.Parameters.AddWithValue("@kodeakunpotongan", FKASIR.kodeakunpotongan)
+                        sqlCommand.Parameters.AddWithValue("@kodeakunpotongan", My.MyProject.Forms.FKASIR2.kodeakunpotongan)
                         sqlCommand.Parameters.AddWithValue("@id", id)
                         ' ppn is sent as text, while the other amounts go through CDec.
-                        sqlCommand.Parameters.AddWithValue("@ppn", .SubItems.Item(12).Text)
+                        sqlCommand.Parameters.AddWithValue("@ppn", .Item("ppn"))
                     End With
                     sqlReader = sqlCommand.ExecuteReader
                     sqlReader.Read()
@@ -744,10 +753,10 @@ Public Class FPENGEMBALIAN
                 End If
             End If
             Try
-                ' This closes sales order FKASIR.kodeso and links it to this invoice number.
+                ' This closes sales order FKASIR2.kodeso and links it to this invoice number.
                 sqlCommand = New MySqlCommand("update trsoheader set status = 'FINISH', kodesi = @kodesi where kodeso = @kodeso", sqlConnection)
                 sqlCommand.Parameters.AddWithValue("@kodesi", TextBox1.Text)
-                sqlCommand.Parameters.AddWithValue("@kodeso", FKASIR.kodeso)
+                sqlCommand.Parameters.AddWithValue("@kodeso", My.MyProject.Forms.FKASIR2.kodeso)
                 sqlReader = sqlCommand.ExecuteReader
                 sqlReader.Read()
             Catch ex As Exception
@@ -764,12 +773,11 @@ Public Class FPENGEMBALIAN
             If CheckBox1.Checked = True Then
                 cetak_struk()
             End If
-            ' Closing and then showing the default FKASIR instance gives a fresh cashier screen
-            ' for the next sale.
-            FKASIR.Close()
-            FKASIR.Show()
-            FKASIR.Focus()
+            ' The cashier's cart is emptied for the next sale, and this form closes so the next
+            ' payment loads the new subtotal and number.
+            My.MyProject.Forms.FKASIR2.transaksibaru()
             BERSIH()
+            Me.Close()
 
         Else
             ' The number is already taken. Yes fetches the next free number, but nothing is saved

@@ -81,7 +81,7 @@ namespace TALDEDOR
                 else if (Strings.Len(txtkode.Text) == 5)
                     txtkode.Text = "DD" + tahun + bulan + Strings.Right(TALDEDOR.My.MyProject.Forms.Form1.KODE.Caption, 2) + "0" + txtkode.Text + "";
                 else if (Strings.Len(txtkode.Text) == 6)
-                    txtkode.Text = "D" + tahun + bulan + Strings.Right(TALDEDOR.My.MyProject.Forms.Form1.KODE.Caption, 2) + txtkode.Text + "";
+                    txtkode.Text = "DD" + tahun + bulan + Strings.Right(TALDEDOR.My.MyProject.Forms.Form1.KODE.Caption, 2) + txtkode.Text + "";
             }
             else
             {
@@ -136,6 +136,7 @@ namespace TALDEDOR
             gv.Columns["denda"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "denda", "{0:n2}");
             gv.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "denda", gv.Columns["denda"], "{0:n2}");
             gv = null;
+            hitung();
         }
 
         private void DateTimePicker1_ValueChanged(object sender, EventArgs e)
@@ -168,7 +169,7 @@ namespace TALDEDOR
                     Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trdendaheader(kodedenda, tanggal, totaldenda, kodeakundenda, kodeakunpenghasilan, tanggaledit) values(@kode, @tanggal, @totaldenda, @kodeakundenda, @kodeakunpenghasilan, @tanggaledit)", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kode", txtkode.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@totaldenda", Conversions.ToString(Conversions.ToDecimal(txtdenda.Text)));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@totaldenda", Conversions.ToString(Conversions.ToDecimal(TextBox2.Text)));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakundenda", KODEAKUNDENDA);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakunpenghasilan", KODEAKUNPENGHASILANDENDA);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateTime.Now, "yyyy-MM-dd hh:mm:ss"));
@@ -236,7 +237,7 @@ namespace TALDEDOR
 
         public void hitung()
         {
-            txtdenda.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns["denda"].Summary[0].SummaryValue));
+            TextBox2.Text = Conversions.ToString(Conversions.ToDecimal(GridView1.Columns["denda"].Summary[0].SummaryValue));
         }
     }
 }

@@ -972,6 +972,7 @@ namespace TALDEDOR
 
         public void datarecord()
         {
+            isibiaya();
             try
             {
                 Koneksi.sqlCommand = new MySqlCommand("select tanggalangsuran, format(angsuranpokok,0), format(angsuranbunga,0), format(totalangsuran,0) " + "from trangsuran " + "where kodepinjaman = @kodepinjaman " + "order by tanggalangsuran asc", Koneksi.sqlConnection);
@@ -987,10 +988,13 @@ namespace TALDEDOR
 
 
                 ListView1.Items.Clear();
+                itemcool = new string[5];
                 for (int i = 0, loopTo = Koneksi.ds.Tables[0].Rows.Count - 1; i <= loopTo; i++)
                 {
                     for (int j = 0, loopTo1 = Koneksi.ds.Tables[0].Columns.Count - 1; j <= loopTo1; j++)
                         itemcool[j] = Koneksi.ds.Tables[0].Rows[i][j].ToString();
+                    itemcool[0] = Strings.Format(Koneksi.ds.Tables[0].Rows[i][0], "yyyy-MM-dd");
+                    itemcool[4] = Conversions.ToString(i + 1);
                     var lvi = new ListViewItem(itemcool);
 
                     ListView1.Items.Add(lvi);
@@ -1372,7 +1376,7 @@ namespace TALDEDOR
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepinjaman", TextEdit1.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepeminjam", LookUpEditAnggota.GetColumnValue("kodepeminjam").ToString());
                         Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd"));
-                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalangsuran", Strings.Format(ListView1.Items[i].SubItems[0].Text, "yyyy-MM-dd"));
+                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalangsuran", ListView1.Items[i].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@angsuranpokok", Conversions.ToString(Conversions.ToDecimal(ListView1.Items[i].SubItems[1].Text)));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@angsuranbunga", Conversions.ToString(Conversions.ToDecimal(ListView1.Items[i].SubItems[2].Text)));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@totalangsuran", Conversions.ToString(Conversions.ToDecimal(ListView1.Items[i].SubItems[3].Text)));

@@ -228,6 +228,7 @@ Public Class FSETTINGHARGA
     End Sub
 
     Private Sub brsimpan_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brsimpan.ItemClick
+        Button1_Click(sender, EventArgs.Empty)
     End Sub
 
     Sub endgrouping()

@@ -4,7 +4,7 @@ Namespace TALDEDOR
 Partial Public Class FSETUPAKUNTRANSAKSI
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         ' Clearing every row for this form first makes the following inserts replace the setting
         ' instead of adding duplicates beside the old rows.
         Call ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'RETUR PENJUALAN'")
@@ -24,7 +24,7 @@ Partial Public Class FSETUPAKUNTRANSAKSI
         Me.Close()
     End Sub
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Call ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'PEMBAYARAN HUTANG'")
         Call ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) " +
         "VALUES ('PEMBAYARAN HUTANG', 'KODE AKUN POTONGAN', '" & MySqlHelper.EscapeString(TXTKODEAKUNPOTPELUNASANHUTANG.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
@@ -34,7 +34,7 @@ Partial Public Class FSETUPAKUNTRANSAKSI
         Me.Close()
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         Call ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'PEMBAYARAN PIUTANG'")
         Call ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) " +
         "VALUES ('PEMBAYARAN PIUTANG', 'KODE AKUN POTONGAN', '" & MySqlHelper.EscapeString(TXTKODEAKUNPOTONGANPIUTANG.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
@@ -44,10 +44,10 @@ Partial Public Class FSETUPAKUNTRANSAKSI
         Me.Close()
     End Sub
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs)
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         ' The register setting is stored as two rows, one for 'KODE AKUN TUNAI' and one for 'KODE
-        ' AKUN KREDIT'.
-        Call ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'KASIR'")
+        ' AKUN KREDIT'. The other KASIR rows (EDC, LAIN LAIN, VOUCHER) have no picker here and stay.
+        Call ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'KASIR' and deskripsi in ('KODE AKUN TUNAI', 'KODE AKUN KREDIT')")
         Call ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) " +
         "VALUES ('KASIR', 'KODE AKUN TUNAI', '" & MySqlHelper.EscapeString(LOOKUPAKUNTUNAI.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
 
@@ -64,7 +64,7 @@ Partial Public Class FSETUPAKUNTRANSAKSI
     End Sub
 
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         ' Only the 'NERACA' row is removed here, so any other rows stored under 'LABA RUGI
         ' BERJALAN' are kept, unlike the other handlers that clear the whole form group.
         Call ExecNonQuery("delete FROM  mssetupakun where form = 'LABA RUGI BERJALAN' and deskripsi = 'NERACA'")

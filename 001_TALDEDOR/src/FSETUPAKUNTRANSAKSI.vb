@@ -148,7 +148,7 @@ Partial Public Class FSETUPAKUNTRANSAKSI
             If Not sqlReader.HasRows Then
             Else
                 Do While sqlReader.Read
-                    LookUpEdit1.EditValue = sqlReader("kodeakun")
+                    LookUpEdit3.EditValue = sqlReader("kodeakun")
                 Loop
             End If
             TutupDB()
@@ -213,7 +213,7 @@ Partial Public Class FSETUPAKUNTRANSAKSI
             If Not sqlReader.HasRows Then
             Else
                 Do While sqlReader.Read
-                    LookUpEdit3.EditValue = sqlReader("kodeakun")
+                    LookUpEdit1.EditValue = sqlReader("kodeakun")
                 Loop
             End If
             TutupDB()

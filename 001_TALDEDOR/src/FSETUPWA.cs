@@ -122,8 +122,10 @@ namespace TALDEDOR
                 }
             }
             Koneksi.sqlReader.Close();
+            // Ticking a box runs isinilai, which would overwrite the flags not yet applied.
+            string a = auto, n = nama, al = alamat;
 
-            if (auto == "1")
+            if (a == "1")
             {
                 chauto.Checked = true;
             }
@@ -132,7 +134,7 @@ namespace TALDEDOR
                 chauto.Checked = false;
             }
 
-            if (nama == "1")
+            if (n == "1")
             {
                 chnama.Checked = true;
             }
@@ -141,7 +143,7 @@ namespace TALDEDOR
                 chnama.Checked = false;
             }
 
-            if (alamat == "1")
+            if (al == "1")
             {
                 chalamat.Checked = true;
             }

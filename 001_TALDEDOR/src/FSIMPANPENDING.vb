@@ -28,11 +28,8 @@ Public Class FSIMPANPENDING
         SIMPAN()
         AccessControlHelper.RefreshOpenFormDataRecord(GetType(FLISTPENJUALAN))
         Me.Close()
-        ' Closing the default FKASIR instance and then calling Show on it opens a fresh cashier
-        ' form in place of the parked sale.
-        FKASIR.Close()
-        FKASIR.Show()
-        FKASIR.Focus()
+        ' The cashier's cart is emptied for the next sale in place of the parked one.
+        My.MyProject.Forms.FKASIR2.transaksibaru()
         BERSIH()
     End Sub
 
@@ -52,7 +49,7 @@ Public Class FSIMPANPENDING
 
         ' Runs before the reader is opened, so whatever it reads from the cashier form is ready
         ' before any SQL here.
-        FKASIR.isiakunheader()
+        My.MyProject.Forms.FKASIR2.isiakunheader()
 
         bukaDB()
         sqlCommand = New MySqlCommand("Select * from trsoheader where kodeso = @kodeso", sqlConnection)
@@ -100,29 +97,28 @@ Public Class FSIMPANPENDING
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
 
-            ' One row per cart item. The ListView columns map as 0 code, 2 qty, 3 unit, 4 unit
-            ' price, 5 to 7 discounts, 8 cut, 9 line total, 11 tax, 12 to 14 account codes, 15 and
-            ' 16 conversion. Columns 1 and 10 are not saved.
-            For i As Integer = 0 To FKASIR.ListView1.Items.Count - 1
+            ' One row per cart item, each value from the named column of FKASIR2's cart row. The
+            ' line number, name and ppn are not saved.
+            For i As Integer = 0 To My.MyProject.Forms.FKASIR2.GridView1.RowCount - 1
                 Try
                     sqlCommand = New MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi) " &
                                               "values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi)", sqlConnection)
                     sqlCommand.Parameters.AddWithValue("@kodeso", TextBox1.Text)
-                    sqlCommand.Parameters.AddWithValue("@kodebarang", FKASIR.ListView1.Items(i).SubItems(0).Text)
-                    sqlCommand.Parameters.AddWithValue("@qty", CDec(FKASIR.ListView1.Items(i).SubItems(2).Text))
-                    sqlCommand.Parameters.AddWithValue("@satuan", FKASIR.ListView1.Items(i).SubItems(3).Text)
-                    sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(FKASIR.ListView1.Items(i).SubItems(4).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon1", CDec(FKASIR.ListView1.Items(i).SubItems(5).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon2", CDec(FKASIR.ListView1.Items(i).SubItems(6).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon3", CDec(FKASIR.ListView1.Items(i).SubItems(7).Text))
-                    sqlCommand.Parameters.AddWithValue("@potongan", CDec(FKASIR.ListView1.Items(i).SubItems(8).Text))
-                    sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(FKASIR.ListView1.Items(i).SubItems(9).Text))
-                    sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(FKASIR.ListView1.Items(i).SubItems(11).Text))
-                    sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", FKASIR.ListView1.Items(i).SubItems(12).Text)
-                    sqlCommand.Parameters.AddWithValue("@kodeakunhpp", FKASIR.ListView1.Items(i).SubItems(13).Text)
-                    sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", FKASIR.ListView1.Items(i).SubItems(14).Text)
-                    sqlCommand.Parameters.AddWithValue("@konversi", CDec(FKASIR.ListView1.Items(i).SubItems(15).Text))
-                    sqlCommand.Parameters.AddWithValue("@hbkonversi", CDec(FKASIR.ListView1.Items(i).SubItems(16).Text))
+                    sqlCommand.Parameters.AddWithValue("@kodebarang", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodebarang"))
+                    sqlCommand.Parameters.AddWithValue("@qty", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("qty")))
+                    sqlCommand.Parameters.AddWithValue("@satuan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("satuan"))
+                    sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("hargasatuan")))
+                    sqlCommand.Parameters.AddWithValue("@diskon1", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon1")))
+                    sqlCommand.Parameters.AddWithValue("@diskon2", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon2")))
+                    sqlCommand.Parameters.AddWithValue("@diskon3", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon3")))
+                    sqlCommand.Parameters.AddWithValue("@potongan", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("potongan")))
+                    sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("TotalHarga")))
+                    sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("pajakdetail")))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodeakunpenjualan"))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunhpp", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("KodeAkunHPP"))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodeakunpersediaan"))
+                    sqlCommand.Parameters.AddWithValue("@konversi", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("konversi")))
+                    sqlCommand.Parameters.AddWithValue("@hbkonversi", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("hbkonversi")))
                     sqlReader = sqlCommand.ExecuteReader()
                     sqlReader.Read()
                 Catch ex As Exception
@@ -168,26 +164,26 @@ Public Class FSIMPANPENDING
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
 
-            For i As Integer = 0 To FKASIR.ListView1.Items.Count - 1
+            For i As Integer = 0 To My.MyProject.Forms.FKASIR2.GridView1.RowCount - 1
                 Try
                     sqlCommand = New MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi) " &
                                               "values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi)", sqlConnection)
                     sqlCommand.Parameters.AddWithValue("@kodeso", TextBox1.Text)
-                    sqlCommand.Parameters.AddWithValue("@kodebarang", FKASIR.ListView1.Items(i).SubItems(0).Text)
-                    sqlCommand.Parameters.AddWithValue("@qty", CDec(FKASIR.ListView1.Items(i).SubItems(2).Text))
-                    sqlCommand.Parameters.AddWithValue("@satuan", FKASIR.ListView1.Items(i).SubItems(3).Text)
-                    sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(FKASIR.ListView1.Items(i).SubItems(4).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon1", CDec(FKASIR.ListView1.Items(i).SubItems(5).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon2", CDec(FKASIR.ListView1.Items(i).SubItems(6).Text))
-                    sqlCommand.Parameters.AddWithValue("@diskon3", CDec(FKASIR.ListView1.Items(i).SubItems(7).Text))
-                    sqlCommand.Parameters.AddWithValue("@potongan", CDec(FKASIR.ListView1.Items(i).SubItems(8).Text))
-                    sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(FKASIR.ListView1.Items(i).SubItems(9).Text))
-                    sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(FKASIR.ListView1.Items(i).SubItems(11).Text))
-                    sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", FKASIR.ListView1.Items(i).SubItems(12).Text)
-                    sqlCommand.Parameters.AddWithValue("@kodeakunhpp", FKASIR.ListView1.Items(i).SubItems(13).Text)
-                    sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", FKASIR.ListView1.Items(i).SubItems(14).Text)
-                    sqlCommand.Parameters.AddWithValue("@konversi", CDec(FKASIR.ListView1.Items(i).SubItems(15).Text))
-                    sqlCommand.Parameters.AddWithValue("@hbkonversi", CDec(FKASIR.ListView1.Items(i).SubItems(16).Text))
+                    sqlCommand.Parameters.AddWithValue("@kodebarang", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodebarang"))
+                    sqlCommand.Parameters.AddWithValue("@qty", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("qty")))
+                    sqlCommand.Parameters.AddWithValue("@satuan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("satuan"))
+                    sqlCommand.Parameters.AddWithValue("@hargasatuan", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("hargasatuan")))
+                    sqlCommand.Parameters.AddWithValue("@diskon1", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon1")))
+                    sqlCommand.Parameters.AddWithValue("@diskon2", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon2")))
+                    sqlCommand.Parameters.AddWithValue("@diskon3", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("diskon3")))
+                    sqlCommand.Parameters.AddWithValue("@potongan", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("potongan")))
+                    sqlCommand.Parameters.AddWithValue("@hargatotal", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("TotalHarga")))
+                    sqlCommand.Parameters.AddWithValue("@pajakdetail", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("pajakdetail")))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunpenjualan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodeakunpenjualan"))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunhpp", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("KodeAkunHPP"))
+                    sqlCommand.Parameters.AddWithValue("@kodeakunpersediaan", My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("kodeakunpersediaan"))
+                    sqlCommand.Parameters.AddWithValue("@konversi", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("konversi")))
+                    sqlCommand.Parameters.AddWithValue("@hbkonversi", CDec(My.MyProject.Forms.FKASIR2.GridView1.GetDataRow(i)("hbkonversi")))
                     sqlReader = sqlCommand.ExecuteReader()
                     sqlReader.Read()
                 Catch ex As Exception
@@ -258,7 +254,7 @@ Public Class FSIMPANPENDING
         kodeotomatis()
         ' The subtotal is copied once when the form loads. Cart changes made after that are not
         ' picked up.
-        TXTSUBTOTAL.Text = FKASIR.LBLSUBTOTAL.Text
+        TXTSUBTOTAL.Text = My.MyProject.Forms.FKASIR2.TXTNILAITOTAL.Text
     End Sub
 
     Private Sub txtkdpelanggan_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtkdpelanggan.KeyPress

@@ -34,7 +34,7 @@ Partial Public Class Form1
             Return DirectCast(existing, T)
         End If
 
-        Dim w As New T()
+        Dim w As T = DefaultInstance(Of T)()
         ' The form is cached before it is shown, so a second call during Show returns this
         ' instance rather than building another.
         _mdiCache(typename) = w
@@ -138,10 +138,22 @@ Partial Public Class Form1
     Public Function ShowDlg(Of T As {Form, New})(Optional initAction As Action(Of T) = Nothing) As DialogResult
         ' Using disposes the dialog after it closes, because ShowDialog does not dispose it.
         ' initAction runs before the dialog is shown.
-        Using w As New T()
+        Using w As T = DefaultInstance(Of T)()
             If initAction IsNot Nothing Then initAction(w)
             Return w.ShowDialog(Me)
         End Using
+    End Function
+
+    ''' <summary>
+    ''' The form's default instance (VB's My.Forms, or the C# library's), so the screen shown is the very one its
+    ''' editors refresh and its dialogs read; a new one for a form that has none.
+    ''' </summary>
+    Private Function DefaultInstance(Of T As {Form, New})() As T
+        Dim p = GetType(Global.My.MyProject.MyForms).GetProperty(GetType(T).Name)
+        If p IsNot Nothing AndAlso p.PropertyType Is GetType(T) Then Return DirectCast(p.GetValue(My.Forms), T)
+        p = Type.GetType("TALDEDOR.My.MyProject+Forms, TALDEDOR.Forms", True).GetProperty(GetType(T).Name)
+        If p IsNot Nothing AndAlso p.PropertyType Is GetType(T) Then Return DirectCast(p.GetValue(Nothing), T)
+        Return New T()
     End Function
 
     ' =========================

@@ -302,6 +302,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TANGGAL.Caption = Format(DateAndTime.Now, "dd-MMM-yyyy")
+        bacaskin()
         ' The ribbon stays disabled at startup so nothing can be used before the login form, and
         ' schema migrations run before it opens.
         Me.ribbonControl.Enabled = False

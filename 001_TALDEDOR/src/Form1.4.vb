@@ -298,7 +298,7 @@ Partial Public Class Form1
 
     Private Sub BRKASIR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKASIR.ItemClick
         ' Opened through ShowDlg with no right name passed, unlike the OpenIfAllowed screens.
-        ShowDlg(Of FKASIR)(Nothing)
+        ShowDlg(Of FKASIR2)(Nothing)
     End Sub
 
     Private Sub BRKONSINYASI_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRKONSINYASI.ItemClick
@@ -482,7 +482,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BRRTP_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRRTP.ItemClick
-        OpenIfAllowed(Of FLISTRTP)("RTP", True, Nothing)
+        OpenIfAllowed(Of LISTRTP)("RTP", True, Nothing)
     End Sub
     Private Sub BarButtonItem53_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem53.ItemClick
         ' The Using block disposes the color wheel dialog after its modal session ends.
@@ -559,6 +559,66 @@ Partial Public Class Form1
         Else
             MsgBox("Akses ke 'JURNAL TRANSAKSI' tidak diizinkan.", MsgBoxStyle.Exclamation)
         End If
+    End Sub
+
+    Private Sub BRANGGOTA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRANGGOTA.ItemClick
+        OpenIfAllowed(Of FLISTANGGOTA)("ANGGOTA", True, Nothing)
+    End Sub
+
+    Private Sub BRVOUCHER_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRVOUCHER.ItemClick
+        OpenIfAllowed(Of FLISTVOUCHER)("VOUCHER", True, Nothing)
+    End Sub
+
+    Private Sub BRSIMPANAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSIMPANAN.ItemClick
+        OpenIfAllowed(Of FLISTSIMPANAN)("LIST SIMPANAN", True, Nothing)
+    End Sub
+
+    Private Sub BRSIMPANANANGGOTA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRSIMPANANANGGOTA.ItemClick
+        OpenIfAllowed(Of FLISTSIMPANANANGGOTA)("SIMPANAN ANGGOTA", True, Nothing)
+    End Sub
+
+    Private Sub BRTARIKKAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRTARIKKAN.ItemClick
+        OpenIfAllowed(Of FLISTTARIKKAN)("LIST TARIKAN", True, Nothing)
+    End Sub
+
+    Private Sub BRJENISSIMPANAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRJENISSIMPANAN.ItemClick
+        OpenIfAllowed(Of FLISTJENISSIMPANAN)("JENIS SIMPANAN", True, Nothing)
+    End Sub
+
+    Private Sub BRHITUNGBUNGA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRHITUNGBUNGA.ItemClick
+        OpenIfAllowed(Of FLISTHITUNGBUNGA)("HITUNG BUNGA", True, Nothing)
+    End Sub
+
+    Private Sub BRPINJAMAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPINJAMAN.ItemClick
+        OpenIfAllowed(Of FLISTIPUTPINJAMAN)("LIST PINJAMAN", True, Nothing)
+    End Sub
+
+    Private Sub BRANGSURANJATUHTEMPO_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRANGSURANJATUHTEMPO.ItemClick
+        OpenIfAllowed(Of FLISTPIUTANGPINJAMAN)("ANGSURAN JATUH TEMPO", True, Nothing)
+    End Sub
+
+    Private Sub BRHITUNGDENDA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRHITUNGDENDA.ItemClick
+        OpenIfAllowed(Of FLISTPERHITUNGANDENDA)("HITUNG DENDA", True, Nothing)
+    End Sub
+
+    Private Sub BRPEMBAYARANANGSURAN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBAYARANANGSURAN.ItemClick
+        OpenIfAllowed(Of FLISTPEMBAYARANANGSURAN)("PEMBAYARAN ANGSURAN", True, Nothing)
+    End Sub
+
+    Private Sub BRPEMBAYARANDENDA_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPEMBAYARANDENDA.ItemClick
+        OpenIfAllowed(Of FLISTPEMBAYARANDENDA)("PEMBAYARAN DENDA", True, Nothing)
+    End Sub
+
+    Private Sub BRLPRSIMPANPINJAM_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRLPRSIMPANPINJAM.ItemClick
+        OpenIfAllowed(Of FFILTERLAPORANSIMPANPINJAM)("LAPORAN SIMPAN PINJAM", True, Nothing)
+    End Sub
+
+    Private Sub BRHUTANGAWAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRHUTANGAWAL.ItemClick
+        OpenIfAllowed(Of FINPUTHUTANGAWAL)("HUTANG AWAL", True, Nothing)
+    End Sub
+
+    Private Sub BRPIUTANGAWAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPIUTANGAWAL.ItemClick
+        OpenIfAllowed(Of FINPUTPIUTANGAWAL)("PIUTANG AWAL", True, Nothing)
     End Sub
 
 End Class

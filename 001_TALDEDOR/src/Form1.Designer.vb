@@ -827,6 +827,8 @@ Partial Class Form1
         ' 
         ' Form1
         ' 
+        ClientSize = New System.Drawing.Size(1280, 800)
+        WindowState = FormWindowState.Maximized
         Controls.Add(ribbonStatusBar)
         Controls.Add(ribbonControl)
         IsMdiContainer = True

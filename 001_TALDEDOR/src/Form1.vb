@@ -13,8 +13,9 @@ Partial Public Class Form1
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' Every control below is declared Friend WithEvents, so other code in this assembly can reach
-    ''' it. A method with a Handles clause on one of these fields keeps working when the field is
+    ''' Every control below is declared Friend WithEvents (the session captions NAMA, HAKAKSES, KODE
+    ''' and divisi, which the C# library reads late-bound, Public), so other code can reach it. A
+    ''' method with a Handles clause on one of these fields keeps working when the field is
     ''' given a new object, because the WithEvents setter unhooks the old instance and hooks the new
     ''' one. Setting the field to Nothing silently detaches those handlers.
     ''' </summary>
@@ -107,11 +108,11 @@ Partial Public Class Form1
     Friend WithEvents TANGGAL As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents WAKTU As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents NAMA As DevExpress.XtraBars.BarStaticItem
+    Public WithEvents NAMA As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents HAKAKSES As DevExpress.XtraBars.BarStaticItem
+    Public WithEvents HAKAKSES As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents Timer1 As Timer
-    Friend WithEvents KODE As DevExpress.XtraBars.BarStaticItem
+    Public WithEvents KODE As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents BRORDERPEMBELIAN As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BRPEMBELIAN As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BRRETURPEMBELIAN As DevExpress.XtraBars.BarButtonItem
@@ -181,7 +182,7 @@ Partial Public Class Form1
     Friend WithEvents BarEditItem1 As BarEditItem
     Friend WithEvents RepositoryItemHyperLinkEdit1 As Repository.RepositoryItemHyperLinkEdit
     Friend WithEvents RepositoryItemHypertextLabel1 As Repository.RepositoryItemHypertextLabel
-    Friend WithEvents divisi As BarButtonItem
+    Public WithEvents divisi As BarButtonItem
     ''' <summary>
     ''' DocumentManager hosts child windows as documents, and the TabbedView presents those
     ''' documents as tabs. Removing either one changes how every child window opens in this form.

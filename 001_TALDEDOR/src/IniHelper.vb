@@ -21,6 +21,14 @@ Module IniHelper
         End Try
     End Function
 
+    ''' <summary>Applies the skin saved in Skin.ini (by saveskin) at start; none saved keeps the default.</summary>
+    Public Sub bacaskin()
+        If IO.File.Exists(myPath & "Skin.ini") Then
+            Dim nama As String = IO.File.ReadAllText(myPath & "Skin.ini").Trim()
+            If nama <> "" Then DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = nama
+        End If
+    End Sub
+
     ''' <summary>Reads Perusahaan.ini as the C# print code does: name, address, phone, e-mail.</summary>
     Public Sub LoadPerusahaanDataForReport(ByRef nama As String, ByRef alamat As String, ByRef telp As String, ByRef email As String)
         sr = IO.File.OpenText(myPath & "Perusahaan.ini")

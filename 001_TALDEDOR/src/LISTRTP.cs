@@ -208,8 +208,8 @@ namespace TALDEDOR
 
         private void ContextMenuStrip1_Click(object sender, EventArgs e)
         {
-            My.MyProject.Forms.FCETAKRTP.Show();
-            My.MyProject.Forms.FCETAKRTP.Focus();
+            // A click on the menu is a click on its CETAK RTP item, which prints the focused RTP; showing the
+            // print form here as well made the item's ShowDialog fail on the already visible form.
         }
 
         private void CETAKULANGSALESINVOICESToolStripMenuItem_Click(object sender, EventArgs e)

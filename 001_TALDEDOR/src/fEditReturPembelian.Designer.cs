@@ -993,7 +993,7 @@ namespace TALDEDOR
 		public void cari_barang()
 		{
 			string filter = txtnmbarang.Text.Replace(" ", "%");
-			TALDEDOR.My.MyProject.Forms.FLISTBARANGBELI.GridView1.ActiveFilterString = "[NamaBarang] like '%" + filter + "%' or [Barcode] like '%" + filter + "%' ";
+			TALDEDOR.My.MyProject.Forms.FLISTBARANGRETURBELI.GridView1.ActiveFilterString = "[NamaBarang] like '%" + filter + "%' or [Barcode] like '%" + filter + "%' ";
 		}
 
 		private void TextBox1_KeyPress(object sender, KeyPressEventArgs e)

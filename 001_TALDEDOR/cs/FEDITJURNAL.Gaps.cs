@@ -1,0 +1,153 @@
+using System;
+using System.Data;
+using System.Globalization;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using MySql.Data.MySqlClient;
+
+namespace TALDEDOR
+{
+    // The helpers and designer-wired handlers FEDITJURNAL.cs calls but does not define.
+    public partial class FEDITJURNAL
+    {
+        /// <summary>Total of the debit lines (ListView1, column 2) into txtjumlahdebet.</summary>
+        public void HITUNGTOTALD()
+        {
+            this.txtjumlahdebet.Text = Strings.FormatNumber(Total(this.ListView1), 0);
+        }
+
+        /// <summary>Total of the credit lines (ListView2, column 2) into txtjumlahkredit.</summary>
+        public void HITUNGTOTALK()
+        {
+            this.txtjumlahkredit.Text = Strings.FormatNumber(Total(this.ListView2), 0);
+        }
+
+        private static decimal Total(ListView lines)
+        {
+            decimal total = 0m;
+            foreach (ListViewItem line in lines.Items)
+            {
+                total += Conversions.ToDecimal(line.SubItems[2].Text);
+            }
+            return total;
+        }
+
+        /// <summary>The types (ComboBox3) vwakunjurnal offers for the journal in ComboBox2; choosing one loads the accounts.</summary>
+        public void isitipejurnal()
+        {
+            this.ComboBox3.Items.Clear();
+            this.ComboBox3.Items.AddRange(Daftar("select distinct tipe from vwakunjurnal where jurnal = @jurnal order by tipe", this.ComboBox2.Text));
+            if (this.ComboBox3.Items.Count > 0)
+            {
+                this.ComboBox3.SelectedIndex = 0;
+            }
+        }
+
+        /// <summary>The subjects offered in ComboBox1: those used before, the suppliers and the customers.</summary>
+        public void isisubjek()
+        {
+            this.ComboBox1.Items.Clear();
+            this.ComboBox1.Items.AddRange(Daftar("select subjek from trjurnalheader where subjek <> '' union select namasupplier from mssupplier where dlt = '0' union select namapelanggan from mspelanggan where dlt = '0' order by 1", null));
+        }
+
+        private static object[] Daftar(string sql, string jurnal)
+        {
+            DataTable dataTable = new DataTable();
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                using (MySqlDataAdapter mySqlDataAdapter = new MySqlDataAdapter(sql, Koneksi.sqlConnection))
+                {
+                    mySqlDataAdapter.SelectCommand.Parameters.AddWithValue("@jurnal", jurnal ?? "");
+                    mySqlDataAdapter.Fill(dataTable);
+                }
+            }
+            catch (Exception ex)
+            {
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+            }
+            object[] items = new object[dataTable.Rows.Count];
+            for (int i = 0; i < items.Length; i++)
+            {
+                items[i] = Conversions.ToString(dataTable.Rows[i][0]);
+            }
+            return items;
+        }
+
+        /// <summary>False, after telling the user, when the month of DateTimePicker1 is closed in mstutupbuku.</summary>
+        private bool PeriodeTerbuka()
+        {
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                using (MySqlCommand cmd = new MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", Koneksi.sqlConnection))
+                {
+                    cmd.Parameters.AddWithValue("@bulan", Strings.Format(this.DateTimePicker1.Value, "MM"));
+                    cmd.Parameters.AddWithValue("@tahun", Strings.Format(this.DateTimePicker1.Value, "yyyy"));
+                    if (Convert.ToInt32(cmd.ExecuteScalar()) == 0)
+                    {
+                        return true;
+                    }
+                }
+                Interaction.MsgBox("Sudah Terdapat Tutup Buku", MsgBoxStyle.Information, "Perhatian");
+            }
+            catch (Exception ex)
+            {
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+            }
+            return false;
+        }
+
+        private void DateTimePicker1_Leave(object sender, EventArgs e)
+        {
+            if (!this.PeriodeTerbuka())
+            {
+                this.DateTimePicker1.Value = DateAndTime.Now;
+            }
+        }
+
+        /// <summary>Shows an amount with thousands separators as it is typed, as the VB screens do.</summary>
+        private static void FormatAngka(TextBox box)
+        {
+            if (box.Text == "")
+            {
+                box.Text = "0";
+                return;
+            }
+            double value;
+            if (!double.TryParse(box.Text, NumberStyles.Number, CultureInfo.CurrentCulture, out value))
+            {
+                return;
+            }
+            string text = Strings.FormatNumber(value, 0);
+            if (text != box.Text)
+            {
+                box.Text = text;
+                box.SelectionStart = box.Text.Length;
+            }
+        }
+
+        private void txtdebet_TextChanged(object sender, EventArgs e)
+        {
+            FormatAngka(this.txtdebet);
+        }
+
+        private void txtkredit_TextChanged(object sender, EventArgs e)
+        {
+            FormatAngka(this.txtkredit);
+        }
+
+        private void txtjumlahdebet_TextChanged(object sender, EventArgs e)
+        {
+            FormatAngka(this.txtjumlahdebet);
+        }
+
+        private void txtjumlahkredit_TextChanged(object sender, EventArgs e)
+        {
+            FormatAngka(this.txtjumlahkredit);
+        }
+    }
+}

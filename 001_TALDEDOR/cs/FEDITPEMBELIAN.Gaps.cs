@@ -1,0 +1,141 @@
+using System;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using MySql.Data.MySqlClient;
+
+namespace TALDEDOR
+{
+    // The helpers and designer-wired handlers FEDITPEMBELIAN calls but does not hold.
+    public partial class FEDITPEMBELIAN
+    {
+        // The order this invoice is made from (set by the order list before data_record_po); SIMPAN links it.
+        internal string kodepo = "";
+
+        private static decimal angka(string teks)
+        {
+            return Information.IsNumeric(teks) ? Conversions.ToDecimal(teks) : 0m;
+        }
+
+        // Sub total = the lines, PPN = their tax (editable); see hitungbayar for the total.
+        public void hitungsub()
+        {
+            decimal jumlah = 0m, pajak = 0m;
+            foreach (ListViewItem item in ListView1.Items)
+            {
+                jumlah += angka(item.SubItems[9].Text);
+                pajak += angka(item.SubItems[11].Text);
+            }
+            lblsubtotal.Text = Strings.Format(jumlah, "#,##0.##");
+            lblpajak.Text = Strings.Format(pajak, "#,##0.##");
+            hitungbayar();
+        }
+
+        // The tax adds to the total only when prices exclude it; the charge always does.
+        private void hitungbayar()
+        {
+            totalbayar = angka(lblsubtotal.Text) + (Operators.CompareString(Strings.UCase(Koneksi.metodeppn), "INCLUSIVE", false) == 0 ? 0m : angka(lblpajak.Text));
+            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+        }
+
+        // Line total: qty x price less the three discounts in turn, less the cut.
+        public void hitungtotal()
+        {
+            decimal harga = angka(txtqty.Text) * angka(txtharga.Text);
+            decimal d1 = harga * angka(txtdiskon1.Text) / 100m;
+            decimal d2 = (harga - d1) * angka(txtdiskon2.Text) / 100m;
+            decimal d3 = (harga - d1 - d2) * angka(txtdiskon3.Text) / 100m;
+            txttotal.Text = Strings.Format(Math.Round(harga - d1 - d2 - d3 - angka(txtpotongan.Text), 2), "#,##0.##");
+        }
+
+        // Moving average cost of the line being entered (base units): sisastock = stock now,
+        // hbsebelum = the item's cost now, hppbaru = the cost after this purchase (written by updatehpp).
+        public void hitung_hpp()
+        {
+            hitung_hpp(Koneksi.kodebarang, angka(txtqty.Text) * (konversi == 0m ? 1m : konversi), angka(txttotal.Text));
+        }
+
+        // The same for a line loaded from an order (columns as isitabel writes them).
+        private void hitung_hpp(ListViewItem item)
+        {
+            decimal konv = angka(item.SubItems[15].Text);
+            hitung_hpp(item.SubItems[0].Text, angka(item.SubItems[2].Text) * (konv == 0m ? 1m : konv), angka(item.SubItems[9].Text));
+            item.SubItems[18].Text = Conversions.ToString(sisastock);
+            item.SubItems[19].Text = Conversions.ToString(hbsebelum);
+            item.SubItems[20].Text = Conversions.ToString(hppbaru);
+        }
+
+        private void hitung_hpp(string kode, decimal qty, decimal total)
+        {
+            sisastock = 0m;
+            hbsebelum = 0m;
+            try
+            {
+                Koneksi.bukaDB();
+                using (var cmd = new MySqlCommand("select hpp, coalesce((select sum(Qtyk) from vwpersediaanbaranghargajual where kodebarang = @kodebarang), 0) as sisa from msbarang where kodebarang = @kodebarang", Koneksi.sqlConnection))
+                {
+                    cmd.Parameters.AddWithValue("@kodebarang", kode);
+                    using (var rd = cmd.ExecuteReader())
+                    {
+                        if (rd.Read())
+                        {
+                            hbsebelum = Conversions.ToDecimal(rd["hpp"]);
+                            sisastock = Conversions.ToDecimal(rd["sisa"]);
+                        }
+                    }
+                }
+                Koneksi.TutupDB();
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Koneksi.TutupDB();
+                Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
+                ProjectData.ClearProjectError();
+            }
+            decimal stoklama = sisastock > 0m ? sisastock : 0m;
+            hppbaru = stoklama + qty > 0m ? Math.Round((stoklama * hbsebelum + total) / (stoklama + qty), 2) : hbsebelum;
+        }
+
+        private void txtqty_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txtharga_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txtdiskon1_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txtpotongan_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txttotal_TextChanged(object sender, EventArgs e)
+        {
+            if (Information.IsNumeric(txttotal.Text))
+                hitungpajakdetail();
+        }
+
+        private void txtbiaya_TextChanged(object sender, EventArgs e)
+        {
+            hitungbayar();
+        }
+
+        private void lblpajak_TextChanged(object sender, EventArgs e)
+        {
+            hitungbayar();
+        }
+
+        private void ListView1_SelectedIndexChanged(object sender, EventArgs e)
+        {
+            lblitem.Text = Conversions.ToString(ListView1.Items.Count);
+        }
+    }
+}

@@ -1,0 +1,178 @@
+using System;
+using System.Data;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using MySql.Data.MySqlClient;
+
+namespace TALDEDOR
+{
+    // The helpers and designer-wired handlers FEDITRETURPEMBELIAN (fEditReturPembelian.Designer.cs) calls but does not hold.
+    public partial class FEDITRETURPEMBELIAN
+    {
+        private static decimal angka(string teks)
+        {
+            return Information.IsNumeric(teks) ? Conversions.ToDecimal(teks) : 0m;
+        }
+
+        // Sub total = the lines, PPN = their tax; the tax adds to the total only when prices exclude it.
+        public void hitungsub()
+        {
+            decimal jumlah = 0m, pajak = 0m;
+            foreach (ListViewItem item in listview1.Items)
+            {
+                jumlah += angka(item.SubItems[9].Text);
+                pajak += angka(item.SubItems[11].Text);
+            }
+            totalbayar = jumlah + (Operators.CompareString(Strings.UCase(Koneksi.metodeppn), "INCLUSIVE", false) == 0 ? 0m : pajak);
+            lblsubtotal.Text = Strings.Format(jumlah, "#,##0.##");
+            lblpajak.Text = Strings.Format(pajak, "#,##0.##");
+            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+        }
+
+        // Line total: qty x price less the three discounts in turn, less the cut.
+        public void hitungtotal()
+        {
+            decimal harga = angka(txtqty.Text) * angka(txtharga.Text);
+            decimal d1 = harga * angka(txtdiskon1.Text) / 100m;
+            decimal d2 = (harga - d1) * angka(txtdiskon2.Text) / 100m;
+            decimal d3 = (harga - d1 - d2) * angka(txtdiskon3.Text) / 100m;
+            txttotal.Text = Strings.Format(Math.Round(harga - d1 - d2 - d3 - angka(txtpotongan.Text), 2), "#,##0.##");
+        }
+
+        public void isisatuan()
+        {
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
+                Koneksi.sqlCommand.CommandType = CommandType.Text;
+                Koneksi.sqlCommand.CommandText = "select satuan from msbarangkonversi where kodebarang = @kodebarang and dlt = '0'";
+                Koneksi.sqlCommand.Parameters.Clear();
+                Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", Koneksi.kodebarang);
+                Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
+                cbosatuan.Properties.Items.Clear();
+                while (Koneksi.sqlReader.Read())
+                    cbosatuan.Properties.Items.Add(Koneksi.sqlReader["satuan"]);
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                ProjectData.ClearProjectError();
+            }
+            Koneksi.sqlReader.Close();
+        }
+
+        public void isiakun()
+        {
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
+                Koneksi.sqlCommand.CommandType = CommandType.Text;
+                Koneksi.sqlCommand.CommandText = "select * from msbarang where kodebarang = @kodebarang and dlt = '0'";
+                Koneksi.sqlCommand.Parameters.Clear();
+                Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", Koneksi.kodebarang);
+                Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
+                while (Koneksi.sqlReader.Read())
+                {
+                    kodeakunpenjualan = Conversions.ToString(Koneksi.sqlReader["kodeakunpenjualan"]);
+                    kodeakunhpp = Conversions.ToString(Koneksi.sqlReader["kodeakunhpp"]);
+                    kodeakunpersediaan = Conversions.ToString(Koneksi.sqlReader["kodeakunpersediaan"]);
+                }
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                ProjectData.ClearProjectError();
+            }
+            Koneksi.sqlReader.Close();
+        }
+
+        // A closed period (mstutupbuku) refuses the date.
+        private void dttanggal_Leave(object sender, EventArgs e)
+        {
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                using (var cmd = new MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", Koneksi.sqlConnection))
+                {
+                    cmd.Parameters.AddWithValue("@bulan", Strings.Format(dttanggal.Value, "MM"));
+                    cmd.Parameters.AddWithValue("@tahun", Strings.Format(dttanggal.Value, "yyyy"));
+                    if (Convert.ToInt32(cmd.ExecuteScalar()) > 0)
+                    {
+                        Interaction.MsgBox("Sudah Terdapat Tutup Buku", MsgBoxStyle.Information, "Perhatian");
+                        dttanggal.Value = DateAndTime.Now;
+                    }
+                }
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                ProjectData.ClearProjectError();
+            }
+        }
+
+        // The chosen unit brings its conversion and its last buying price.
+        private void cbosatuan_SelectedIndexChanged_1(object sender, EventArgs e)
+        {
+            try
+            {
+                Koneksi.sqlReader.Close();
+                Koneksi.bukaDB();
+                Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
+                Koneksi.sqlCommand.CommandType = CommandType.Text;
+                Koneksi.sqlCommand.CommandText = "select konversi, hbkonversi from msbarangkonversi where kodebarang = @kodebarang and satuan = @satuan and dlt = '0'";
+                Koneksi.sqlCommand.Parameters.Clear();
+                Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", Koneksi.kodebarang);
+                Koneksi.sqlCommand.Parameters.AddWithValue("@satuan", cbosatuan.Text);
+                Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
+                while (Koneksi.sqlReader.Read())
+                {
+                    txtharga.Text = Conversions.ToString(Koneksi.sqlReader["hbkonversi"]);
+                    hbkonversi = Conversions.ToDecimal(Koneksi.sqlReader["hbkonversi"]);
+                    konversi = Conversions.ToDecimal(Koneksi.sqlReader["konversi"]);
+                }
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                ProjectData.ClearProjectError();
+            }
+            Koneksi.sqlReader.Close();
+        }
+
+        private void txtqty_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txtharga_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txtpotongan_TextChanged(object sender, EventArgs e)
+        {
+            hitungtotal();
+        }
+
+        private void txttotal_TextChanged(object sender, EventArgs e)
+        {
+            if (Information.IsNumeric(txttotal.Text))
+                hitungpajakdetail();
+        }
+
+        private void txtbiaya_TextChanged(object sender, EventArgs e)
+        {
+            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+        }
+    }
+}

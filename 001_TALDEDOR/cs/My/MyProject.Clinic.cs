@@ -1,0 +1,22 @@
+// Default instances of the clinic forms (the shim's clinic part: new forms and the existing C# clinic forms).
+namespace TALDEDOR.My
+{
+    internal static partial class MyProject
+    {
+        internal static partial class Forms
+        {
+            private static FLISTPASIEN m_FLISTPASIEN; public static FLISTPASIEN FLISTPASIEN => Get(ref m_FLISTPASIEN);
+            private static FEDITPASIEN m_FEDITPASIEN; public static FEDITPASIEN FEDITPASIEN => Get(ref m_FEDITPASIEN);
+            private static FRIWAYATREKAMMEDIS m_FRIWAYATREKAMMEDIS; public static FRIWAYATREKAMMEDIS FRIWAYATREKAMMEDIS => Get(ref m_FRIWAYATREKAMMEDIS);
+            private static FLISTDOKTER m_FLISTDOKTER; public static FLISTDOKTER FLISTDOKTER => Get(ref m_FLISTDOKTER);
+            private static FEDITDOKTER m_FEDITDOKTER; public static FEDITDOKTER FEDITDOKTER => Get(ref m_FEDITDOKTER);
+            private static FLISTTINDAKKAN m_FLISTTINDAKKAN; public static FLISTTINDAKKAN FLISTTINDAKKAN => Get(ref m_FLISTTINDAKKAN);
+            private static FEDITTINDAKKAN m_FEDITTINDAKKAN; public static FEDITTINDAKKAN FEDITTINDAKKAN => Get(ref m_FEDITTINDAKKAN);
+            private static FLISTPENDAFTARANPASIEN m_FLISTPENDAFTARANPASIEN; public static FLISTPENDAFTARANPASIEN FLISTPENDAFTARANPASIEN => Get(ref m_FLISTPENDAFTARANPASIEN);
+            private static FPENDAFTARANPASIENEDIT m_FPENDAFTARANPASIENEDIT; public static FPENDAFTARANPASIENEDIT FPENDAFTARANPASIENEDIT => Get(ref m_FPENDAFTARANPASIENEDIT);
+            private static FLISTBIAYAKONSUL m_FLISTBIAYAKONSUL; public static FLISTBIAYAKONSUL FLISTBIAYAKONSUL => Get(ref m_FLISTBIAYAKONSUL);
+            private static FEDITBIAYAKONSULTASIDOKTER m_FEDITBIAYAKONSULTASIDOKTER; public static FEDITBIAYAKONSULTASIDOKTER FEDITBIAYAKONSULTASIDOKTER => Get(ref m_FEDITBIAYAKONSULTASIDOKTER);
+            private static FLISTHARGATINDAKKAN m_FLISTHARGATINDAKKAN; public static FLISTHARGATINDAKKAN FLISTHARGATINDAKKAN => Get(ref m_FLISTHARGATINDAKKAN);
+        }
+    }
+}

@@ -1,0 +1,12 @@
+// Default instances of the purchasing screens for the C# code (see MyProject.cs).
+namespace TALDEDOR.My { internal static partial class MyProject { internal static partial class Forms {
+    private static FEDITORDERPEMBELIAN m_FEDITORDERPEMBELIAN; public static FEDITORDERPEMBELIAN FEDITORDERPEMBELIAN => Get(ref m_FEDITORDERPEMBELIAN);
+    private static FEDITPEMBELIAN m_FEDITPEMBELIAN; public static FEDITPEMBELIAN FEDITPEMBELIAN => Get(ref m_FEDITPEMBELIAN);
+    private static FEDITRETURPEMBELIAN m_FEDITRETURPEMBELIAN; public static FEDITRETURPEMBELIAN FEDITRETURPEMBELIAN => Get(ref m_FEDITRETURPEMBELIAN);
+    private static FLISTBARANGBELI m_FLISTBARANGBELI; public static FLISTBARANGBELI FLISTBARANGBELI => Get(ref m_FLISTBARANGBELI);
+    private static FLISTBARANGRETURBELI m_FLISTBARANGRETURBELI; public static FLISTBARANGRETURBELI FLISTBARANGRETURBELI => Get(ref m_FLISTBARANGRETURBELI);
+    public static dynamic FLISTORDERPEMBELIAN => Vb("FLISTORDERPEMBELIAN");
+    public static dynamic FLISTPEMBELIAN => Vb("FLISTPEMBELIAN");
+    public static dynamic FLISTRETURPEMBELIAN => Vb("FLISTRETURPEMBELIAN");
+    public static dynamic FEDITBATCHNUMBERBELI => Vb("FEDITBATCHNUMBERBELI");
+} } }

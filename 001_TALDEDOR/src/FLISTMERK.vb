@@ -1,0 +1,20 @@
+Namespace TALDEDOR
+Public Class FLISTMERK
+
+    Sub data_record()
+        IsiGrid(GridControl1, GridView1, "select merk, count(*) as jumlahbarang from msbarang where dlt = '0' group by merk order by merk")
+    End Sub
+
+    Private Sub FLISTMERK_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        data_record()
+    End Sub
+
+    Private Sub brexport_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brexport.ItemClick
+        GridControl1.ShowRibbonPrintPreview()
+    End Sub
+
+    Private Sub brkeluar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brkeluar.ItemClick
+        Me.Close()
+    End Sub
+End Class
+End Namespace

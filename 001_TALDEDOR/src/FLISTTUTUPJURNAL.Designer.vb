@@ -1,0 +1,188 @@
+Namespace TALDEDOR
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FLISTTUTUPJURNAL
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.Bar3 = New DevExpress.XtraBars.Bar()
+        Me.BarStaticItem1 = New DevExpress.XtraBars.BarStaticItem()
+        Me.CBOBULAN = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        Me.BarStaticItem2 = New DevExpress.XtraBars.BarStaticItem()
+        Me.TXTTAHUN = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.brtambah = New DevExpress.XtraBars.BarButtonItem()
+        Me.brhapus = New DevExpress.XtraBars.BarButtonItem()
+        Me.brexport = New DevExpress.XtraBars.BarButtonItem()
+        Me.brkeluar = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.MenuManager = Me.BarManager1
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
+        '
+        'GridView1
+        '
+        Me.GridView1.GridControl = Me.GridControl1
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsView.ShowAutoFilterRow = True
+        Me.GridView1.OptionsView.ShowGroupPanel = False
+        '
+        'BarManager1
+        '
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1, Me.Bar3})
+        Me.BarManager1.DockControls.Add(Me.barDockControlTop)
+        Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.brtambah, Me.brhapus, Me.brexport, Me.brkeluar, Me.BarStaticItem1, Me.CBOBULAN, Me.BarStaticItem2, Me.TXTTAHUN})
+        Me.BarManager1.MaxItemId = 8
+        Me.BarManager1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemComboBox1, Me.RepositoryItemTextEdit1})
+        Me.BarManager1.StatusBar = Me.Bar3
+        '
+        'Bar1
+        '
+        Me.Bar1.BarName = "Periode"
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.CBOBULAN), New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.TXTTAHUN)})
+        Me.Bar1.Text = "Periode"
+        '
+        'Bar3
+        '
+        Me.Bar3.BarName = "Status bar"
+        Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.brtambah), New DevExpress.XtraBars.LinkPersistInfo(Me.brhapus), New DevExpress.XtraBars.LinkPersistInfo(Me.brexport), New DevExpress.XtraBars.LinkPersistInfo(Me.brkeluar)})
+        Me.Bar3.OptionsBar.UseWholeRow = True
+        Me.Bar3.Text = "Status bar"
+        '
+        'brtambah
+        '
+        Me.brtambah.Caption = "TUTUP JURNAL"
+        Me.brtambah.Id = 0
+        Me.brtambah.Name = "brtambah"
+        '
+        'brhapus
+        '
+        Me.brhapus.Caption = "HAPUS"
+        Me.brhapus.Id = 1
+        Me.brhapus.Name = "brhapus"
+        '
+        'brexport
+        '
+        Me.brexport.Caption = "EXPORT"
+        Me.brexport.Id = 2
+        Me.brexport.Name = "brexport"
+        '
+        'brkeluar
+        '
+        Me.brkeluar.Caption = "KELUAR"
+        Me.brkeluar.Id = 3
+        Me.brkeluar.Name = "brkeluar"
+        '
+        'BarStaticItem1
+        '
+        Me.BarStaticItem1.Caption = "BULAN:"
+        Me.BarStaticItem1.Id = 4
+        Me.BarStaticItem1.Name = "BarStaticItem1"
+        '
+        'CBOBULAN
+        '
+        Me.CBOBULAN.Edit = Me.RepositoryItemComboBox1
+        Me.CBOBULAN.Id = 5
+        Me.CBOBULAN.Name = "CBOBULAN"
+        '
+        'RepositoryItemComboBox1
+        '
+        Me.RepositoryItemComboBox1.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
+        Me.RepositoryItemComboBox1.Name = "RepositoryItemComboBox1"
+        '
+        'BarStaticItem2
+        '
+        Me.BarStaticItem2.Caption = "TAHUN:"
+        Me.BarStaticItem2.Id = 6
+        Me.BarStaticItem2.Name = "BarStaticItem2"
+        '
+        'TXTTAHUN
+        '
+        Me.TXTTAHUN.Edit = Me.RepositoryItemTextEdit1
+        Me.TXTTAHUN.Id = 7
+        Me.TXTTAHUN.Name = "TXTTAHUN"
+        '
+        'RepositoryItemTextEdit1
+        '
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Manager = Me.BarManager1
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Manager = Me.BarManager1
+        '
+        'FLISTTUTUPJURNAL
+        '
+        Me.ClientSize = New System.Drawing.Size(900, 520)
+        Me.Controls.Add(Me.GridControl1)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.Name = "FLISTTUTUPJURNAL"
+        Me.Text = "TUTUP JURNAL"
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents brtambah As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents brhapus As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents brexport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents brkeluar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents CBOBULAN As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents TXTTAHUN As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+End Class
+End Namespace

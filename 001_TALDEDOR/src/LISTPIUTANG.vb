@@ -1,0 +1,20 @@
+Namespace TALDEDOR
+Public Class LISTPIUTANG
+
+    Sub data_record()
+        IsiGrid(GridControl1, GridView1, "select kodepiutang, tanggal, nama, keterangan, jumlah from trpiutanginternal where dlt = '0' order by tanggal desc, kodepiutang desc")
+    End Sub
+
+    Private Sub LISTPIUTANG_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        data_record()
+    End Sub
+
+    Private Sub brexport_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brexport.ItemClick
+        GridControl1.ShowRibbonPrintPreview()
+    End Sub
+
+    Private Sub brkeluar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brkeluar.ItemClick
+        Me.Close()
+    End Sub
+End Class
+End Namespace

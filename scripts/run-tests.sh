@@ -13,7 +13,7 @@ for dll in tests/CsTests/bin/Debug/net48/CsTests.dll tests/VbTests/bin/Debug/net
   [ -f "$dll" ] || continue
   out="$(dirname "$dll")/TestResult.xml"
   rm -f "$out"
-  timeout 1800 mono "$runner" "$dll" --noheader --result="$out" --workers=1
+  timeout 1800 mono "$runner" "$dll" --noheader --result="$out" --inprocess --workers=1
   if [ -f "$out" ]; then
     read -r p f < <(python3 -c 'import sys, xml.etree.ElementTree as E; r = E.parse(sys.argv[1]).getroot(); print(r.get("passed", 0), r.get("failed", 0))' "$out")
   else

@@ -16,7 +16,7 @@ namespace TALDEDOR
     /// </summary>
     internal static class KoperasiHelper
     {
-        /// <summary>True when the month of the date has been closed (a row in mstutupbuku).</summary>
+        /// <summary>True when the month has been closed (an active row in mstutupbuku).</summary>
         public static bool Tertutup(int bulan, int tahun)
         {
             Koneksi.sqlReader.Close();

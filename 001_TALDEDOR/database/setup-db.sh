@@ -2,11 +2,11 @@
 # Sets up the local MariaDB for TALDEDOR (run as root on Debian with mariadb-server installed).
 #   setup-db.sh          server settings, start, user; creates and loads the database if missing
 #   setup-db.sh --reset  the same, but drops and recreates the database
-# Database taldedor, user taldedor / password taldedor, on 127.0.0.1:3306.
+# Database taldedor (or $TALDEDOR_DB), user taldedor / password taldedor, on 127.0.0.1:3306.
 set -euo pipefail
 
 DIR="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
-DB=taldedor
+DB="${TALDEDOR_DB:-taldedor}"
 CNF=/etc/mysql/mariadb.conf.d/99-taldedor.cnf
 RESET=0
 case "${1:-}" in

@@ -143,8 +143,9 @@ Public Class FEDITBATCHNUMBERJUAL
                 sqlCommand.Parameters.AddWithValue("@kodetransaksi", kodetransaksi())
                 sqlCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
                 sqlCommand.Parameters.AddWithValue("@batchnumber", GridView1.GetRowCellValue(b, "BatchNumber"))
-                sqlCommand.Parameters.AddWithValue("@tanggalproduksi", Convert.ToDateTime(GridView1.GetRowCellValue(b, "TanggalProduksi")))
-                sqlCommand.Parameters.AddWithValue("@tanggalexpired", Convert.ToDateTime(GridView1.GetRowCellValue(b, "TanggalExpired")))
+                ' The dates are read back in the dd-MM-yyyy they were written in, whatever the culture.
+                sqlCommand.Parameters.AddWithValue("@tanggalproduksi", Date.ParseExact(GridView1.GetRowCellValue(b, "TanggalProduksi"), "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture))
+                sqlCommand.Parameters.AddWithValue("@tanggalexpired", Date.ParseExact(GridView1.GetRowCellValue(b, "TanggalExpired"), "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture))
                 ' Quantities are saved negated because these lines record outgoing stock for the
                 ' sale; a grid quantity of 5 is stored as -5.
                 sqlCommand.Parameters.AddWithValue("@qty", -CDbl(GridView1.GetRowCellValue(b, "Qty")))
@@ -186,7 +187,7 @@ Public Class FEDITBATCHNUMBERJUAL
         isilpbarang()
         LPBATCHNUMBER.Focus()
         ' Columns added by name only hold strings, so dates and quantity are kept as text. Saving
-        ' converts them back with the current culture.
+        ' reads the dates back as dd-MM-yyyy.
         dt = New DataTable
         dt.Columns.Add("BatchNumber")
         dt.Columns.Add("TanggalProduksi")

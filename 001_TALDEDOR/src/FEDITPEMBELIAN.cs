@@ -3327,6 +3327,7 @@ namespace TALDEDOR
                 }
                 updatehpp();
                 My.MyProject.Forms.FLISTPEMBELIAN.data_record();
+                if (kodepo != "") My.MyProject.Forms.FLISTORDERPEMBELIAN.data_record();
                 Close();
             }
         }

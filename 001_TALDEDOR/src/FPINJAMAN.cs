@@ -993,7 +993,7 @@ namespace TALDEDOR
                 {
                     for (int j = 0, loopTo1 = Koneksi.ds.Tables[0].Columns.Count - 1; j <= loopTo1; j++)
                         itemcool[j] = Koneksi.ds.Tables[0].Rows[i][j].ToString();
-                    itemcool[0] = Strings.Format(Koneksi.ds.Tables[0].Rows[i][0], "yyyy-MM-dd");
+                    itemcool[0] = Strings.Format(Conversions.ToDate(Koneksi.ds.Tables[0].Rows[i][0]), "yyyy-MM-dd");
                     itemcool[4] = Conversions.ToString(i + 1);
                     var lvi = new ListViewItem(itemcool);
 

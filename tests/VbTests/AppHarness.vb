@@ -15,10 +15,14 @@ Public Module AppHarness
     Public ReadOnly Answers As New Queue(Of DialogResult)
     Private ReadOnly onDialog As New Dictionary(Of Type, Action(Of Form))
     Private WithEvents watcher As Timer
+    Private ReadOnly uiErrors As New List(Of Exception)
 
     ''' <summary>The main window, shown once for the whole run.</summary>
     Public Function MainForm() As Form1
-        If watcher Is Nothing Then watcher = New Timer With {.Interval = 50, .Enabled = True}
+        If watcher Is Nothing Then
+            watcher = New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler Application.ThreadException, Sub(s, e) uiErrors.Add(e.Exception)
+        End If
         Dim f = Global.My.MyProject.Forms.Form1
         If Not f.Visible Then f.Show()
         Pump()
@@ -52,13 +56,18 @@ Public Module AppHarness
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
     End Function
 
-    ''' <summary>Lets the program handle its pending events for a while.</summary>
+    ''' <summary>Lets the program handle its pending events for a while; an exception it left unhandled fails the test.</summary>
     Public Sub Pump(Optional ms As Integer = 200)
         Dim until = Date.Now.AddMilliseconds(ms)
         Do
             Application.DoEvents()
             Threading.Thread.Sleep(5)
         Loop While Date.Now < until
+        If uiErrors.Count > 0 Then
+            Dim ex = uiErrors(0)
+            uiErrors.Clear()
+            Throw New Exception("unhandled in the program: " & ex.Message, ex)
+        End If
     End Sub
 
     ''' <summary>Runs the action on the next form of type T the program shows modally (ShowDialog).</summary>
@@ -72,7 +81,9 @@ Public Module AppHarness
             Dim act As Action(Of Form) = Nothing
             If onDialog.TryGetValue(f.GetType(), act) Then
                 onDialog.Remove(f.GetType())
-                act(f)
+                ' Posted, so this tick ends first: a message box the action raises is then answered by the next tick.
+                Dim dlg = f
+                f.BeginInvoke(Sub() act(dlg))
             ElseIf f.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm" Then
                 Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
                 Messages.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))

@@ -49,6 +49,46 @@ Public Class StartTests
         Assert.That(Opened(Of FLISTSUPPLIER)(), [Is].Not.Null)
     End Sub
 
+    <Test, Order(3)>
+    Public Sub DashboardShowsTodaysSalesAndKeepsItsAutoRefresh()
+        Query("insert into trsiheader (kodesi, tanggalfaktur) values ('SI-DASH-T', now())")
+        Query("insert into trsidetail (kodesi, kodebarang, qty, hargatotal) values ('SI-DASH-T', 'BRG0000001', 1, 123456)")
+        Try
+            Login("ADMIN", "admin")
+            Dim d = Opened(Of FDASHBOARD)()
+            Dim hariIni = CDec(Scalar("select sum(total) from vwsiheader where tanggalfaktur = curdate()"))
+            Assert.That(hariIni, [Is].GreaterThanOrEqualTo(123456D))
+            Assert.That(d.lblpinjaman.Text, [Is].EqualTo("Rp " & hariIni.ToString("N0", New Globalization.CultureInfo("id-ID")) & ",-"))
+            Dim chart = d.Panel2.Controls.OfType(Of System.Windows.Forms.DataVisualization.Charting.Chart)().Single()
+            Dim jual = chart.Series("Penjualan").Points
+            Assert.That(jual.Count, [Is].EqualTo(7))
+            Assert.That(jual(6).YValue, [Is].EqualTo(CDbl(hariIni)))
+            d.CheckBox1.Checked = True
+            Pump()
+            Assert.That(Messages.Last(), Does.Contain("Auto Refresh telah disimpan"))
+            d.Close()
+            Login("ADMIN", "admin")
+            Assert.That(Opened(Of FDASHBOARD)().CheckBox1.Checked, [Is].True)
+        Finally
+            Query("delete from trsidetail where kodesi='SI-DASH-T'")
+            Query("delete from trsiheader where kodesi='SI-DASH-T'")
+            IO.File.Delete(myPath & "Dashboard.ini")
+        End Try
+    End Sub
+
+    <Test, Order(3)>
+    Public Sub AnUnbalancedJournalIsReportedAtLogin()
+        Query("insert into trjurnalheader (kodejurnal, tanggal, keterangan) values ('JU-TB-T', now(), 'tidak balance')")
+        Query("insert into trjurnaldetail (kodejurnal, kodeakun, D, K) values ('JU-TB-T', '1101', 500, 0)")
+        Try
+            Login("ADMIN", "admin")
+            Assert.That(Messages, Has.Some.Contain("tidak balance").And.Contain("JU-TB-T"))
+        Finally
+            Query("delete from trjurnaldetail where kodejurnal='JU-TB-T'")
+            Query("delete from trjurnalheader where kodejurnal='JU-TB-T'")
+        End Try
+    End Sub
+
     <Test, Order(4)>
     Public Sub CloseIsBlockedByAFifoFindingThenOffersTheUpdate()
         Login("ADMIN", "admin")

@@ -9,34 +9,25 @@ namespace TALDEDOR
     // The helpers and designer-wired handlers FEDITORDERPEMBELIAN calls but does not hold.
     public partial class FEDITORDERPEMBELIAN
     {
-        private static decimal angka(string teks)
-        {
-            return Information.IsNumeric(teks) ? Conversions.ToDecimal(teks) : 0m;
-        }
-
         // Sub total = the lines, PPN = their tax; the tax adds to the total only when prices exclude it.
         public void hitungsub()
         {
             decimal jumlah = 0m, pajak = 0m;
             foreach (ListViewItem item in ListView1.Items)
             {
-                jumlah += angka(item.SubItems[9].Text);
-                pajak += angka(item.SubItems[11].Text);
+                jumlah += PenjualanHelper.Angka(item.SubItems[9].Text);
+                pajak += PenjualanHelper.Angka(item.SubItems[11].Text);
             }
             totalbayar = jumlah + (Operators.CompareString(Strings.UCase(Koneksi.metodeppn), "INCLUSIVE", false) == 0 ? 0m : pajak);
             lblsubtotal.Text = Strings.Format(jumlah, "#,##0.##");
             lblpajak.Text = Strings.Format(pajak, "#,##0.##");
-            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+            lbltotal.Text = Strings.Format(totalbayar + PenjualanHelper.Angka(txtbiaya.Text), "#,##0.##");
         }
 
         // Line total: qty x price less the three discounts in turn, less the cut.
         public void hitungtotal()
         {
-            decimal harga = angka(txtqty.Text) * angka(txtharga.Text);
-            decimal d1 = harga * angka(txtdiskon1.Text) / 100m;
-            decimal d2 = (harga - d1) * angka(txtdiskon2.Text) / 100m;
-            decimal d3 = (harga - d1 - d2) * angka(txtdiskon3.Text) / 100m;
-            txttotal.Text = Strings.Format(Math.Round(harga - d1 - d2 - d3 - angka(txtpotongan.Text), 2), "#,##0.##");
+            txttotal.Text = PenjualanHelper.TotalBaris(txtqty, txtharga, txtdiskon1, txtdiskon2, txtdiskon3, txtpotongan);
         }
 
         public void isisatuan()
@@ -145,7 +136,7 @@ namespace TALDEDOR
 
         private void txtbiaya_TextChanged(object sender, EventArgs e)
         {
-            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+            lbltotal.Text = Strings.Format(totalbayar + PenjualanHelper.Angka(txtbiaya.Text), "#,##0.##");
         }
     }
 }

@@ -26,7 +26,7 @@ namespace TALDEDOR
 
         private void DateTimePicker1_Leave(object sender, EventArgs e)
         {
-            KoperasiHelper.CekTanggal(DateTimePicker1);
+            TransaksiHelper.CekTanggal(DateTimePicker1);
         }
     }
 }

@@ -62,7 +62,7 @@ namespace TALDEDOR
 
         private void dttanggal_Leave(object sender, EventArgs e)
         {
-            PenjualanHelper.CekTanggal(dttanggal);
+            TransaksiHelper.CekTanggal(dttanggal);
         }
     }
 }

@@ -12,19 +12,14 @@ namespace TALDEDOR
         // The order this invoice is made from (set by the order list before data_record_po); SIMPAN links it.
         internal string kodepo = "";
 
-        private static decimal angka(string teks)
-        {
-            return Information.IsNumeric(teks) ? Conversions.ToDecimal(teks) : 0m;
-        }
-
         // Sub total = the lines, PPN = their tax (editable); see hitungbayar for the total.
         public void hitungsub()
         {
             decimal jumlah = 0m, pajak = 0m;
             foreach (ListViewItem item in ListView1.Items)
             {
-                jumlah += angka(item.SubItems[9].Text);
-                pajak += angka(item.SubItems[11].Text);
+                jumlah += PenjualanHelper.Angka(item.SubItems[9].Text);
+                pajak += PenjualanHelper.Angka(item.SubItems[11].Text);
             }
             lblsubtotal.Text = Strings.Format(jumlah, "#,##0.##");
             lblpajak.Text = Strings.Format(pajak, "#,##0.##");
@@ -34,32 +29,28 @@ namespace TALDEDOR
         // The tax adds to the total only when prices exclude it; the charge always does.
         private void hitungbayar()
         {
-            totalbayar = angka(lblsubtotal.Text) + (Operators.CompareString(Strings.UCase(Koneksi.metodeppn), "INCLUSIVE", false) == 0 ? 0m : angka(lblpajak.Text));
-            lbltotal.Text = Strings.Format(totalbayar + angka(txtbiaya.Text), "#,##0.##");
+            totalbayar = PenjualanHelper.Angka(lblsubtotal.Text) + (Operators.CompareString(Strings.UCase(Koneksi.metodeppn), "INCLUSIVE", false) == 0 ? 0m : PenjualanHelper.Angka(lblpajak.Text));
+            lbltotal.Text = Strings.Format(totalbayar + PenjualanHelper.Angka(txtbiaya.Text), "#,##0.##");
         }
 
         // Line total: qty x price less the three discounts in turn, less the cut.
         public void hitungtotal()
         {
-            decimal harga = angka(txtqty.Text) * angka(txtharga.Text);
-            decimal d1 = harga * angka(txtdiskon1.Text) / 100m;
-            decimal d2 = (harga - d1) * angka(txtdiskon2.Text) / 100m;
-            decimal d3 = (harga - d1 - d2) * angka(txtdiskon3.Text) / 100m;
-            txttotal.Text = Strings.Format(Math.Round(harga - d1 - d2 - d3 - angka(txtpotongan.Text), 2), "#,##0.##");
+            txttotal.Text = PenjualanHelper.TotalBaris(txtqty, txtharga, txtdiskon1, txtdiskon2, txtdiskon3, txtpotongan);
         }
 
         // Moving average cost of the line being entered (base units): sisastock = stock now,
         // hbsebelum = the item's cost now, hppbaru = the cost after this purchase (written by updatehpp).
         public void hitung_hpp()
         {
-            hitung_hpp(Koneksi.kodebarang, angka(txtqty.Text) * (konversi == 0m ? 1m : konversi), angka(txttotal.Text));
+            hitung_hpp(Koneksi.kodebarang, PenjualanHelper.Angka(txtqty.Text) * (konversi == 0m ? 1m : konversi), PenjualanHelper.Angka(txttotal.Text));
         }
 
         // The same for a line loaded from an order (columns as isitabel writes them).
         private void hitung_hpp(ListViewItem item)
         {
-            decimal konv = angka(item.SubItems[15].Text);
-            hitung_hpp(item.SubItems[0].Text, angka(item.SubItems[2].Text) * (konv == 0m ? 1m : konv), angka(item.SubItems[9].Text));
+            decimal konv = PenjualanHelper.Angka(item.SubItems[15].Text);
+            hitung_hpp(item.SubItems[0].Text, PenjualanHelper.Angka(item.SubItems[2].Text) * (konv == 0m ? 1m : konv), PenjualanHelper.Angka(item.SubItems[9].Text));
             item.SubItems[18].Text = Conversions.ToString(sisastock);
             item.SubItems[19].Text = Conversions.ToString(hbsebelum);
             item.SubItems[20].Text = Conversions.ToString(hppbaru);

@@ -102,7 +102,7 @@ namespace TALDEDOR
 
         private void dttanggal_Leave(object sender, EventArgs e)
         {
-            PenjualanHelper.CekTanggal(dttanggal);
+            TransaksiHelper.CekTanggal(dttanggal);
         }
 
         private void txtqty_TextChanged(object sender, EventArgs e)

@@ -2,10 +2,10 @@ namespace TALDEDOR
 {
     public partial class FLISTPENDAFTARANPASIEN
     {
-        /// <summary>Reads the user's rights on this list (KlinikHelper.Hak), then applies them with the month's state.</summary>
+        /// <summary>Reads the user's rights on this list (TransaksiHelper.Hak), then applies them with the month's state.</summary>
         public void button()
         {
-            HAKTAMBAH = HAKEDIT = HAKHAPUS = KlinikHelper.Hak(Text);
+            HAKTAMBAH = HAKEDIT = HAKHAPUS = (TransaksiHelper.Hak(Text) ? 1 : 0);
             CEKTUTUPBUKU();
         }
 
@@ -13,7 +13,7 @@ namespace TALDEDOR
         public void CEKTUTUPBUKU()
         {
             bulan();
-            bool buka = !KlinikHelper.TutupBuku(int_bulan, TXTTAHUN.EditValue);
+            bool buka = !TransaksiHelper.Tertutup(int_bulan, Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(TXTTAHUN.EditValue));
             BRTAMBAH.Enabled = buka && HAKTAMBAH == 1;
             bredit.Enabled = buka && HAKEDIT == 1;
             brhapus.Enabled = buka && HAKHAPUS == 1;

@@ -12,7 +12,7 @@ namespace TALDEDOR
         /// <summary>A date in a closed month is refused; the total of the arrears up to the date goes into Total Denda.</summary>
         private void DateTimePicker1_Leave(object sender, EventArgs e)
         {
-            KoperasiHelper.CekTanggal(DateTimePicker1);
+            TransaksiHelper.CekTanggal(DateTimePicker1);
             hitung();
         }
     }

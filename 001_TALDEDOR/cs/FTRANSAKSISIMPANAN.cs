@@ -56,7 +56,7 @@ namespace TALDEDOR
 
         private void DateTimePicker1_Leave(object sender, EventArgs e)
         {
-            KoperasiHelper.CekTanggal(DateTimePicker1);
+            TransaksiHelper.CekTanggal(DateTimePicker1);
         }
 
         private void Button1_Click(object sender, EventArgs e)

@@ -7,7 +7,7 @@ using TALDEDOR.My;
 
 namespace TALDEDOR
 {
-    /// <summary>What the clinic screens share: the next code, lookups, the edit history (xyz), the user's rights and closed months.</summary>
+    /// <summary>What the clinic screens share: the next code, lookups, the edit history (xyz).</summary>
     internal static class KlinikHelper
     {
         /// <summary>A command on the shared connection; parameters come in name, value pairs.</summary>
@@ -56,25 +56,6 @@ namespace TALDEDOR
             Jalankan("insert xyz (kodepengguna, namapengguna, kodetransaksi, status, jumlahedit, tanggal) values(@kodepengguna, @namapengguna, @kodetransaksi, @status, 0, @tanggal)",
                 "@kodepengguna", (string)MyProject.Forms.Form1.KODE.Caption, "@namapengguna", (string)MyProject.Forms.Form1.NAMA.Caption,
                 "@kodetransaksi", kodetransaksi, "@status", status, "@tanggal", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
-        }
-
-        /// <summary>1 when the logged-in user may add, edit and delete on the list named form: an OWNER always, another user
-        /// when tr_form_akses gives LIHAT = 1 for that name (read as Form1.MUNCULTOMBOL reads it), else 0.</summary>
-        internal static int Hak(string form)
-        {
-            string peran = MyProject.Forms.Form1.HAKAKSES.Caption ?? "";
-            if (string.Equals(peran.Trim(), "OWNER", StringComparison.OrdinalIgnoreCase)) return 1;
-            var dt = Tabel("select min(ifnull(LIHAT,0)) from tr_form_akses where kodepengguna = @u and trim(FORM) = @form",
-                "@u", (string)MyProject.Forms.Form1.KODE.Caption, "@form", form);
-            return Convert.ToString(dt.Rows[0][0]) == "1" ? 1 : 0;
-        }
-
-        /// <summary>True when the month is closed (an active mstutupbuku row).</summary>
-        internal static bool TutupBuku(int bulan, object tahun)
-        {
-            var dt = Tabel("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'",
-                "@bulan", Strings.Format(bulan, "00"), "@tahun", Convert.ToString(tahun));
-            return Convert.ToInt32(dt.Rows[0][0]) > 0;
         }
     }
 }

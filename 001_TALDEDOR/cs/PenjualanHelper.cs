@@ -102,16 +102,6 @@ namespace TALDEDOR
             persediaan = Conversions.ToString(dt.Rows[0]["kodeakunpersediaan"]);
         }
 
-        /// <summary>A document date's Leave: a date in a closed month (mstutupbuku) is refused and set back to today.</summary>
-        internal static void CekTanggal(DateTimePicker tanggal)
-        {
-            DataTable dt = Baca("select bulan from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'",
-                "@bulan", Strings.Format(tanggal.Value, "MM"), "@tahun", Strings.Format(tanggal.Value, "yyyy"));
-            if (dt.Rows.Count == 0) return;
-            Interaction.MsgBox("Sudah Terdapat Tutup Buku", MsgBoxStyle.Information, "Perhatian");
-            tanggal.Value = DateAndTime.Now;
-        }
-
         /// <summary>
         /// The credit invoices still open: total, what returns took off (returan), what payments paid (bayar), the rest
         /// (sisa) and the receivable account.

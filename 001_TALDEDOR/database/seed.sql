@@ -23,7 +23,8 @@ INSERT INTO mssettingstock (id, status) VALUES (1, '0'), (2, '0'), (3, '0');
 -- VAT 10 % (the rate the editors compute with), prices include it.
 INSERT INTO msppn (id, ppn, metodeppn) VALUES (1, 10.00, 'INCLUSIVE');
 
-INSERT INTO mspasskey (passkey) VALUES ('');
+-- The passkey that deletions ask for (README).
+INSERT INTO mspasskey (passkey) VALUES ('hapus123');
 INSERT INTO msautowa (ID, auto, nama, alamat, header, footer) VALUES (1, '0', '0', '0', '', '');
 
 -- Chart of accounts: the accounts the posting setup below and the lookups need (cash/bank 11...,

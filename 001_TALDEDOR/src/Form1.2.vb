@@ -267,6 +267,7 @@ Partial Public Class Form1
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
+        DevExpress.XtraBars.Helpers.SkinHelper.InitSkinGallery(rgbiSkins)
 
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick

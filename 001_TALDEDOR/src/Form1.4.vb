@@ -614,11 +614,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BRHUTANGAWAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRHUTANGAWAL.ItemClick
-        OpenIfAllowed(Of FINPUTHUTANGAWAL)("HUTANG AWAL", True, Nothing)
+        ShowDlg(Of FINPUTHUTANGAWAL)(Nothing)
     End Sub
 
     Private Sub BRPIUTANGAWAL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BRPIUTANGAWAL.ItemClick
-        OpenIfAllowed(Of FINPUTPIUTANGAWAL)("PIUTANG AWAL", True, Nothing)
+        ShowDlg(Of FINPUTPIUTANGAWAL)(Nothing)
     End Sub
 
 End Class

@@ -782,7 +782,6 @@ Partial Class Form1
         RibbonPageGroup15.ItemLinks.Add(BarButtonItem44)
         RibbonPageGroup15.ItemLinks.Add(BarButtonItem53)
         RibbonPageGroup15.Text = "TEMA"
-        rgbiSkins.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
         BarButtonItem44.Caption = "SIMPAN TEMA"
         BarButtonItem53.Caption = "WARNA TEMA"
         ' 

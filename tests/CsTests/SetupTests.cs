@@ -12,6 +12,7 @@ namespace TALDEDOR.Tests
         public void ThePasskeyIsStoredAndShownAgain()
         {
             Login("ADMIN", "admin");
+            object kunci = Scalar("select passkey from mspasskey");
             var f = new FPasskey();
             f.Show();
             Pump();
@@ -30,7 +31,7 @@ namespace TALDEDOR.Tests
             }
             finally
             {
-                Query("update mspasskey set passkey = ''");
+                Query("update mspasskey set passkey = @p0", kunci);
             }
         }
 

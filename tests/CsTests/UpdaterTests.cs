@@ -40,6 +40,9 @@ namespace TALDEDOR.Tests
             File.WriteAllText(Path.Combine(app, "TALDEDOR.exe.config"), "old");
             File.WriteAllText(Path.Combine(pkg, "data.txt"), "2");
             File.WriteAllText(Path.Combine(pkg, "TALDEDOR.exe.config"), "new");
+            // A site's settings: the package built from a folder that holds them must not bring them back.
+            File.WriteAllText(Path.Combine(app, "Koneksi.ini"), "site");
+            File.WriteAllText(Path.Combine(pkg, "Koneksi.ini"), "package");
             Assert.IsTrue(Start("bash", Q(Stub + "/make-package.sh") + " " + Q(pkg) + " 2.0.0.0 " + Q(www)).WaitForExit(30000));
 
             TcpListener free = new TcpListener(IPAddress.Loopback, 0);
@@ -68,6 +71,7 @@ namespace TALDEDOR.Tests
             Assert.AreEqual(0, RunUpdater());
             Assert.AreEqual("2", File.ReadAllText(Path.Combine(app, "data.txt")));
             Assert.AreEqual("old", File.ReadAllText(Path.Combine(app, "TALDEDOR.exe.config")));
+            Assert.AreEqual("site", File.ReadAllText(Path.Combine(app, "Koneksi.ini")));
             Assert.That(() => File.Exists(Path.Combine(app, "relaunched.txt")), Is.True.After(10000, 100));
         }
 

@@ -170,24 +170,31 @@ Public Class PurchasingTests
 
     <Test>
     Public Sub OpeningDebtIsSavedAndCanBeCorrectedBeforeSaving()
-        Login("ADMIN", "admin")
-        Click(MainForm().BRHUTANGAWAL)
-        Dim f = Opened(Of FINPUTHUTANGAWAL)()
-        f.LookUppelanggan.EditValue = "SUPPLIER UMUM"
-        f.LookUpAkunPiutang.EditValue = "Hutang Dagang"
-        f.txtkodepi.Text = "HABL-0001"
-        f.TextBox1.Text = "250000"
-        Enter(f.TextBox1)
-        ' A double-click takes the row back into the boxes; Enter puts it back with the new amount.
-        Dim row = f.LW.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "HABL-0001")
-        row.Selected = True
-        Raise(f.LW, "OnDoubleClick", EventArgs.Empty)
-        Assert.That(f.txtkodepi.Text, [Is].EqualTo("HABL-0001"))
-        Assert.That(f.LW.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = "HABL-0001"), [Is].False)
-        f.TextBox1.Text = "300000"
-        Enter(f.TextBox1)
-        f.Button1.PerformClick()
-        Pump()
+        ' An accounting user: the item has no rights key, so the AKUNTANSI page is all it takes.
+        Query("delete from mspengguna where kodepengguna = 'AKUN1'; delete from modul_akses where kodepengguna = 'AKUN1'")
+        Query("insert into mspengguna (kodepengguna, namapengguna, password, hakakses, kodedivisi) values ('AKUN1', 'AKUN1', 'rahasia', 'AKUNTANSI', 'PUSAT'); " &
+              "insert into modul_akses (kodepengguna, MODUL, LIHAT) values ('AKUN1', 'AKUNTANSI', 1)")
+        Login("AKUN1", "rahasia")
+        Dim f As FINPUTHUTANGAWAL = Nothing
+        SettingsTests.InDialog(Of FINPUTHUTANGAWAL)(MainForm().BRHUTANGAWAL,
+            Sub(dlg)
+                f = dlg
+                f.LookUppelanggan.EditValue = "SUPPLIER UMUM"
+                f.LookUpAkunPiutang.EditValue = "Hutang Dagang"
+                f.txtkodepi.Text = "HABL-0001"
+                f.TextBox1.Text = "250000"
+                Enter(f.TextBox1)
+                ' A double-click takes the row back into the boxes; Enter puts it back with the new amount.
+                Dim row = f.LW.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "HABL-0001")
+                row.Selected = True
+                Raise(f.LW, "OnDoubleClick", EventArgs.Empty)
+                Assert.That(f.txtkodepi.Text, [Is].EqualTo("HABL-0001"))
+                Assert.That(f.LW.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = "HABL-0001"), [Is].False)
+                f.TextBox1.Text = "300000"
+                Enter(f.TextBox1)
+                f.Button1.PerformClick()
+                Pump()
+            End Sub)
 
         Assert.That(Query("select kodesupplier, status, kodeakuntotal, kodeasli from trpiheader where kodepi = 'HABL-0001'").Rows(0).ItemArray,
                     [Is].EqualTo(New Object() {"SUP001", "KREDIT", "2101", DBNull.Value}), String.Join(" | ", Messages))

@@ -158,16 +158,37 @@ Public Class SalesTests
     Public Sub OpeningReceivableIsSavedAsACreditInvoice()
         Query("delete from trsidetail where kodesi = 'SI0000SLS01'; delete from trsiheader where kodesi = 'SI0000SLS01'")
         Login("ADMIN", "admin")
-        Click(MainForm().BRPIUTANGAWAL)
-        Dim f = Opened(Of FINPUTPIUTANGAWAL)()
-        f.txtkodesi.Text = "SI0000SLS01"
-        f.LookUppelanggan.Text = "PELANGGAN UJI JUAL"
-        f.TextBox1.Text = "1500000"
-        Enter(f.TextBox1)
-        f.Button1.PerformClick()
-        Pump()
+        SettingsTests.InDialog(Of FINPUTPIUTANGAWAL)(MainForm().BRPIUTANGAWAL,
+            Sub(f)
+                f.txtkodesi.Text = "SI0000SLS01"
+                f.LookUppelanggan.Text = "PELANGGAN UJI JUAL"
+                f.TextBox1.Text = "1500000"
+                Enter(f.TextBox1)
+                f.Button1.PerformClick()
+                Pump()
+            End Sub)
         Dim h = Query("select kodepelanggan, status, kodeakuntotal, total from vwsiheader where kodesi = 'SI0000SLS01'").Rows(0)
         Assert.That({h(0), h(1), h(2), CDec(h(3))}, [Is].EqualTo({Pelanggan, "KREDIT", "1201", 1500000D}))
+    End Sub
+
+    <Test>
+    Public Sub ASaleIsDeletedWithThePasskeyAndNotWithAWrongOne()
+        Faktur("SISLS-T09", 1)
+        Login("ADMIN", "admin")
+        Click(MainForm().BRPENJUALAN)
+        Dim list = Opened(Of FLISTPENJUALAN)()
+        For Each kunci In {"salah", "hapus123"}
+            list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesi", "SISLS-T09")
+            WhenDialog(Of Form)(Sub(f)
+                                    f.Controls.OfType(Of TextBox)().First().Text = kunci
+                                    f.DialogResult = DialogResult.OK
+                                End Sub)
+            Click(list.brhapus)
+            Assert.That(CStr(Scalar("select DLT from trsiheader where kodesi = 'SISLS-T09'")), [Is].EqualTo(If(kunci = "salah", "0", "1")))
+        Next
+        Assert.That(Messages.Skip(pesan).Count(Function(m) m.Contains("Passkey salah!")), [Is].EqualTo(1))
+        Assert.That(Baris(list.GridControl1, "kodesi", "SISLS-T09"), [Is].EqualTo(-1))
+        pesan = Messages.Count
     End Sub
 
     <Test>

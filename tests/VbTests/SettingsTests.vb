@@ -8,7 +8,7 @@ Namespace TALDEDOR
 Public Class SettingsTests
 
     ''' <summary>Clicks a ribbon item that shows T with ShowDialog and works it there; a failure inside is thrown here.</summary>
-    Private Shared Sub InDialog(Of T As Form)(item As DevExpress.XtraBars.BarItem, work As Action(Of T))
+    Friend Shared Sub InDialog(Of T As Form)(item As DevExpress.XtraBars.BarItem, work As Action(Of T))
         Dim failure As ExceptionDispatchInfo = Nothing
         ' The work runs after the watcher's tick, so the message boxes it raises are answered too.
         WhenDialog(Of T)(Sub(f) f.BeginInvoke(New Action(Sub()
@@ -49,6 +49,30 @@ Public Class SettingsTests
         Finally
             File.WriteAllText(ini, before)
             If footBefore Is Nothing Then File.Delete(foot) Else File.WriteAllText(foot, footBefore)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub AChosenSkinIsSavedAndAppliedAtTheNextStart()
+        Login("ADMIN", "admin")
+        Dim f = MainForm()
+        Dim skin = DevExpress.LookAndFeel.UserLookAndFeel.Default
+        f.ribbonControl.SelectedPage = f.helpRibbonPage
+        Dim galeri = f.ribbonControl.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownButton)()).
+            Single(Function(b) DirectCast(b.Tag, DevExpress.XtraBars.BarItemLink).Item Is f.rgbiSkins)
+        Assert.That(galeri.Available, [Is].True)
+        Try
+            galeri.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "The Bezier").PerformClick()
+            Click(f.BarButtonItem44)
+            Assert.That(Messages.Last(), Does.Contain("Thema telah disimpan!"))
+            Assert.That(File.ReadAllText(myPath & "Skin.ini").Trim(), [Is].EqualTo("The Bezier"))
+            ' The next start reads it back.
+            skin.SkinName = "Basic"
+            bacaskin()
+            Assert.That(skin.SkinName, [Is].EqualTo("The Bezier"))
+        Finally
+            File.Delete(myPath & "Skin.ini")
+            skin.SkinName = "Office 2019 Colorful"
         End Try
     End Sub
 

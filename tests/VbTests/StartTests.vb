@@ -104,7 +104,7 @@ Public Class StartTests
 
         Dim www = Path.Combine(Path.GetTempPath(), "taldedor-update-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(www)
-        File.WriteAllText(Path.Combine(www, "version.txt"), "99.0.0" & vbLf)
+        File.WriteAllText(Path.Combine(www, "version.txt"), "0.9.10" & vbLf)
         Dim serve = Path.GetFullPath(Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../stubs/update-server/serve.sh"))
         Dim server = Process.Start(New ProcessStartInfo("bash", """" & serve & """ 8766 """ & www & """") With {.UseShellExecute = False})
         ' The updater sits beside the running program, as it is installed.
@@ -112,6 +112,14 @@ Public Class StartTests
         File.Copy(Path.Combine(TestContext.CurrentContext.TestDirectory, "TALDEDORUpdater.exe"), beside, True)
         Try
             Threading.Thread.Sleep(1500)
+            ' The program's own version is a plain number (what Application.ProductVersion gives it), so versions compare
+            ' as numbers: an older one served offers nothing, a newer one is offered.
+            Dim versi = GetType(Form1).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyInformationalVersionAttribute), False).Cast(Of Reflection.AssemblyInformationalVersionAttribute)().Single().InformationalVersion
+            Assert.That(Version.TryParse(versi, Nothing), [Is].True, versi)
+            Dim sebelum = Messages.Count
+            SalesTests.Raise(f, "FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+            Assert.That(Messages.Skip(sebelum), [Is].Empty)
+            File.WriteAllText(Path.Combine(www, "version.txt"), "99.0.0" & vbLf)
             f.Close()
             Pump(1000)
             Assert.That(Messages, Has.Some.Contain("Update tersedia.").And.Contain("99.0.0"))

@@ -39,8 +39,8 @@ namespace TALDEDOR
             txttotal.Text = PenjualanHelper.TotalBaris(txtqty, txtharga, txtdiskon1, txtdiskon2, txtdiskon3, txtpotongan);
         }
 
-        // Moving average cost of the line being entered (base units): sisastock = stock now,
-        // hbsebelum = the item's cost now, hppbaru = the cost after this purchase (written by updatehpp).
+        // Moving average cost of the line being entered (base units): sisastock = stock now, hbsebelum = the item's cost
+        // now, both without this invoice's own saved lines (an edit), hppbaru = the cost after this purchase (written by updatehpp).
         public void hitung_hpp()
         {
             hitung_hpp(Koneksi.kodebarang, PenjualanHelper.Angka(txtqty.Text) * (konversi == 0m ? 1m : konversi), PenjualanHelper.Angka(txttotal.Text));
@@ -63,15 +63,20 @@ namespace TALDEDOR
             try
             {
                 Koneksi.bukaDB();
-                using (var cmd = new MySqlCommand("select hpp, coalesce((select sum(Qtyk) from vwpersediaanbaranghargajual where kodebarang = @kodebarang), 0) as sisa from msbarang where kodebarang = @kodebarang", Koneksi.sqlConnection))
+                using (var cmd = new MySqlCommand("select hpp, coalesce((select sum(Qtyk) from vwpersediaanbaranghargajual where kodebarang = @kodebarang), 0) as sisa, " +
+                    "coalesce((select sum(qty * coalesce(nullif(konversi, 0), 1)) from trpidetail where kodepi = @kodepi and kodebarang = @kodebarang and dlt = '0'), 0) as qtylama, " +
+                    "coalesce((select sum(hargatotal) from trpidetail where kodepi = @kodepi and kodebarang = @kodebarang and dlt = '0'), 0) as totallama from msbarang where kodebarang = @kodebarang", Koneksi.sqlConnection))
                 {
                     cmd.Parameters.AddWithValue("@kodebarang", kode);
+                    cmd.Parameters.AddWithValue("@kodepi", txtkodepo.Text);
                     using (var rd = cmd.ExecuteReader())
                     {
                         if (rd.Read())
                         {
+                            decimal sisa = Conversions.ToDecimal(rd["sisa"]);
+                            sisastock = sisa - Conversions.ToDecimal(rd["qtylama"]);
                             hbsebelum = Conversions.ToDecimal(rd["hpp"]);
-                            sisastock = Conversions.ToDecimal(rd["sisa"]);
+                            if (sisastock > 0m && sisastock != sisa) hbsebelum = (sisa * hbsebelum - Conversions.ToDecimal(rd["totallama"])) / sisastock;
                         }
                     }
                 }

@@ -72,12 +72,14 @@ namespace TALDEDOR
             return dt;
         }
 
-        /// <summary>The units of Koneksi.kodebarang, smallest first; the first one is chosen.</summary>
+        /// <summary>The units of Koneksi.kodebarang, smallest first; the first one is chosen (the box emptied first, so a
+        /// unit named as the last item's still raises the change that looks its price up).</summary>
         internal static void IsiSatuan(ComboBoxEdit satuan)
         {
             DataTable dt = Baca("select satuan from msbarangkonversi where kodebarang = @kodebarang and dlt = '0' group by satuan order by min(konversi)",
                 "@kodebarang", Koneksi.kodebarang);
             satuan.Properties.Items.Clear();
+            satuan.Text = "";
             foreach (DataRow row in dt.Rows) satuan.Properties.Items.Add(row["satuan"]);
             if (dt.Rows.Count > 0) satuan.Text = Conversions.ToString(dt.Rows[0]["satuan"]);
         }

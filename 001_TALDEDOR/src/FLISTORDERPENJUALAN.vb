@@ -57,7 +57,15 @@ Public Class FLISTORDERPENJUALAN
     Private Sub brpenjualan_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles brpenjualan.ItemClick
         Dim row As DataRow = GridView1.GetFocusedDataRow()
         If row Is Nothing Then Exit Sub
-        If row("status").ToString() <> "ORDER" Then
+        ' The status as it is now: the row was loaded before the order may have been invoiced.
+        Dim status As String
+        sqlReader.Close()
+        bukaDB()
+        Using cmd As New MySqlCommand("select status from trsoheader where kodeso = @kodeso", sqlConnection)
+            cmd.Parameters.AddWithValue("@kodeso", row("kodeso").ToString())
+            status = Convert.ToString(cmd.ExecuteScalar())
+        End Using
+        If status <> "ORDER" Then
             MsgBox("Order " & row("kodeso").ToString() & " sudah diproses.", MsgBoxStyle.Information)
             Exit Sub
         End If

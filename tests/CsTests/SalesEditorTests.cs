@@ -38,6 +38,11 @@ namespace TALDEDOR.Tests
             PilihBarang<FLISTBARANGJUAL>(si.txtnmbarang, "KodeBarang");
             si.txtqty.Text = "1";
             Enter(si.txtpotongan);
+            // A second item whose unit is named as the first's (PCS) takes its own price and cost.
+            si.txtnmbarang.Text = "UJI KEDUA";
+            PilihBarang<FLISTBARANGJUAL>(si.txtnmbarang, "KodeBarang", Barang2);
+            si.txtqty.Text = "1";
+            Enter(si.txtpotongan);
             string kodesi = si.txtkodepo.Text;
             object kunci = Scalar("select passkey from mspasskey");
             Query("update mspasskey set passkey = 'KUNCI-UJI'");
@@ -53,6 +58,8 @@ namespace TALDEDOR.Tests
                 si.Button1.PerformClick();
                 Pump();
                 Assert.That(Scalar("select kodepelanggan from trsiheader where kodesi = @p0", kodesi), Is.EqualTo("CSLS02"));
+                Assert.That(Query("select hargasatuan, hbkonversi from trsidetail where kodesi = @p0 order by kodebarang", kodesi).Rows.Cast<System.Data.DataRow>().Select(r => r.ItemArray),
+                            Is.EqualTo(new[] { new object[] { 12000m, 10000m }, new object[] { 5000m, 4000m } }));
             }
             finally
             {

@@ -61,7 +61,7 @@ Public Class PurchasingTests
         Assert.That(Codes(list.GridView1, "kodepo"), Has.Member(kodepo))
     End Sub
 
-    ''' <summary>10 PCS in stock at 5000; the order's 2 BOX (20 PCS) for 86400 make the average (50000 + 86400) / 30.</summary>
+    ''' <summary>10 PCS in stock at 5000; the order's 2 BOX (20 PCS) for 86400 make the average (50000 + 86400) / 30, and an edit of the invoice its own.</summary>
     <Test>
     Public Sub OrderBecomesAnInvoiceWithStockFifoAndHpp()
         Query("insert into trpiheader (kodepi, kodeasli, tanggalcreated, tanggalfaktur, kodesupplier, status, netto, kodedivisi) values ('PIBL-AWAL','F-AWAL',now() - interval 1 day,now() - interval 1 day,'SUP001','KREDIT',50000,'PUSAT')")
@@ -99,6 +99,21 @@ Public Class PurchasingTests
         Click(list.brpembelian)
         Assert.That(Messages.Last(), Does.Contain("sudah menjadi pembelian " & kodepi))
         Assert.That(Opened(Of FEDITPEMBELIAN)(), [Is].Null)
+
+        ' Edited to 50000 a BOX (90000 the line): the average starts again from the 10 PCS at 5000, (50000 + 90000) / 30.
+        Click(MainForm().BRPEMBELIAN)
+        Dim pil = Opened(Of FLISTPEMBELIAN)()
+        Focus(pil.GridView1, "kodepi", kodepi)
+        Click(pil.bredit)
+        pi = Opened(Of FEDITPEMBELIAN)()
+        pi.ListView1.Items(0).Selected = True
+        Raise(pi.ListView1, "OnDoubleClick", EventArgs.Empty)
+        pi.txtharga.Text = "50000"
+        Enter(pi.txtpotongan)
+        pi.Button1.PerformClick()
+        Pump()
+        Assert.That(Query("select hargatotal, sisastock from trpidetail where kodepi = @p0", kodepi).Rows(0).ItemArray, [Is].EqualTo(New Object() {90000D, 10D}))
+        Assert.That(Scalar("select hpp from msbarang where kodebarang = 'PBL0000002'"), [Is].EqualTo(4666.67D))
     End Sub
 
     <Test>

@@ -6,7 +6,7 @@ Namespace TALDEDOR
 ''' <summary>Sales (issue 15): orders, invoices, returns, customer payments, opening receivables, RTP and the lists.</summary>
 <TestFixture>
 Public Class SalesTests
-    Friend Const Pelanggan = "CSLS01", Barang = "BRGSLS0001"
+    Friend Const Pelanggan = "CSLS01", Barang = "BRGSLS0001", Barang2 = "BRGSLS0002"
     Private pesan As Integer
 
     <OneTimeSetUp>
@@ -38,15 +38,20 @@ Public Class SalesTests
         Assert.That(so.cbosatuan.Text & " " & so.txtharga.Text, [Is].EqualTo("PCS 12000"))
         so.txtqty.Text = "3"
         Enter(so.txtpotongan)
+        ' A second item whose unit is named as the first's takes its own price and cost.
+        so.txtnmbarang.Text = "UJI KEDUA"
+        PilihBarang(Of FLISTBARANGJUAL)(so.txtnmbarang, "KodeBarang", Barang2)
+        Assert.That(so.cbosatuan.Text & " " & so.txtharga.Text, [Is].EqualTo("PCS 5000"))
+        so.txtqty.Text = "1"
+        Enter(so.txtpotongan)
         Dim kodeso = so.txtkodepo.Text
         so.Button1.PerformClick()
         Pump()
         Dim h = Query("select kodepelanggan, status, total from trsoheader where kodeso = @p0", kodeso).Rows(0)
-        Assert.That({h("kodepelanggan"), h("status"), CDec(h("total"))}, [Is].EqualTo({Pelanggan, "ORDER", 36000D}))
-        Dim d = Query("select kodebarang, qty, hargasatuan, hargatotal, kodelokasi from trsodetail where kodeso = @p0", kodeso)
-        Assert.That(d.Rows.Count, [Is].EqualTo(1))
-        Assert.That({d.Rows(0)(0), CDec(d.Rows(0)(1)), CDec(d.Rows(0)(2)), CDec(d.Rows(0)(3)), d.Rows(0)(4)},
-                    [Is].EqualTo({Barang, 3D, 12000D, 36000D, "GDNG03"}))
+        Assert.That({h("kodepelanggan"), h("status"), CDec(h("total"))}, [Is].EqualTo({Pelanggan, "ORDER", 41000D}))
+        Dim d = Query("select kodebarang, qty, hargasatuan, hargatotal, hbkonversi, kodelokasi from trsodetail where kodeso = @p0 order by kodebarang", kodeso)
+        Assert.That(d.Rows.Cast(Of DataRow)().Select(Function(r) {r(0), CDec(r(1)), CDec(r(2)), CDec(r(3)), CDec(r(4)), r(5)}),
+                    [Is].EqualTo({New Object() {Barang, 3D, 12000D, 36000D, 10000D, "GDNG03"}, New Object() {Barang2, 1D, 5000D, 5000D, 4000D, "GDNG03"}}))
         Assert.That(Baris(list.GridControl1, "kodeso", kodeso), [Is].GreaterThanOrEqualTo(0))
     End Sub
 
@@ -73,6 +78,11 @@ Public Class SalesTests
         Dim d = Query("select kodebarang, qty, hargatotal, kodelokasi, hbkonversi from trsidetail where kodesi = @p0", kodesi).Rows(0)
         Assert.That({d(0), CDec(d(1)), CDec(d(2)), d(3), CDec(d(4))}, [Is].EqualTo({Barang, 2D, 24000D, "GDNG03", 10000D}))
         Assert.That(Query("select status, kodesi from trsoheader where kodeso = 'SOSLS-T02'").Rows(0).ItemArray, [Is].EqualTo({"FINISH", kodesi}))
+        ' The list still shows the row as loaded; BUAT PENJUALAN reads the order's status now and opens no second invoice.
+        Click(list.brpenjualan)
+        Assert.That(Messages.Last(), Does.Contain("sudah diproses"))
+        pesan = Messages.Count
+        Assert.That(Opened(Of FEDITPENJUALAN)(), [Is].Null)
         Assert.That(Cetakan("INVOICE"), Does.Contain(kodesi).And.Contain("PELANGGAN UJI JUAL"))
     End Sub
 
@@ -224,16 +234,18 @@ Public Class SalesTests
 
     ' ---- the data the sales tests share, and what a user does (SalesEditorTests uses them too) ----
 
-    ''' <summary>The test customers (CSLS02 is the one the credit check stops) and the test item.</summary>
+    ''' <summary>The test customers (CSLS02 is the one the credit check stops) and the test items (both sold by the PCS).</summary>
     Friend Shared Sub Siapkan()
         MainForm()
         Query("delete from mspelanggan where kodepelanggan in ('CSLS01','CSLS02')")
         Query("insert into mspelanggan (kodepelanggan, namapelanggan, alamat, jalursales, kodetingkat, limithari) values " &
               "('CSLS01','PELANGGAN UJI JUAL','JL. UJI 1','J001','T00001',30), ('CSLS02','PELANGGAN MENUNGGAK','','J001','T00001',30)")
-        Query("delete from msbarang where kodebarang = @p0; delete from msbarangkonversi where kodebarang = @p0", Barang)
+        Query("delete from msbarang where kodebarang in (@p0, @p1); delete from msbarangkonversi where kodebarang in (@p0, @p1)", Barang, Barang2)
         Query("insert into msbarang (kodebarang, namabarang, satuan, satuandefault, hj, hpp, ppn, aktif, jenis, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan) " &
-              "values (@p0, 'BARANG UJI JUAL', 'PCS', 'PCS', 12000, 10000, 'N', 'AKTIF', 'BARANG', '4101', '5101', '1301'); " &
-              "insert into msbarangkonversi (kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat, ID) values (@p0, 'PCS', 1, 10000, 12000, 'T00001', @p0)", Barang)
+              "values (@p0, 'BARANG UJI JUAL', 'PCS', 'PCS', 12000, 10000, 'N', 'AKTIF', 'BARANG', '4101', '5101', '1301'), " &
+              "(@p1, 'BARANG UJI KEDUA', 'PCS', 'PCS', 5000, 4000, 'N', 'AKTIF', 'BARANG', '4101', '5101', '1301'); " &
+              "insert into msbarangkonversi (kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat, ID) values (@p0, 'PCS', 1, 10000, 12000, 'T00001', @p0), " &
+              "(@p1, 'PCS', 1, 4000, 5000, 'T00001', @p1)", Barang, Barang2)
     End Sub
 
     ''' <summary>A credit invoice of the test customer: qty of the item at 12,000.</summary>

@@ -1104,9 +1104,11 @@ LEFT JOIN (SELECT kodepi, SUM(hargatotal) AS jumlah FROM trpidetail WHERE DLT = 
        ON t.kodepi = h.kodepi
 WHERE h.DLT = '0';
 
+-- Open debt per unpaid invoice: its total less the purchase returns that cut it (Potong Faktur).
 CREATE VIEW vwhutangdasar2 AS
 SELECT v.kodepi, COALESCE(v.tanggalmasuk, v.tanggalfaktur) AS tanggalmasuk, v.kodesupplier,
-       v.total AS netto, v.namasupplier, COALESCE(s.alamat,'') AS alamat
+       v.total - COALESCE((SELECT SUM(r.total) FROM trprheader r WHERE r.kodepi = v.kodepi),0) AS netto,
+       v.namasupplier, COALESCE(s.alamat,'') AS alamat
 FROM vwpiheader v
 LEFT JOIN mssupplier s ON s.kodesupplier = v.kodesupplier
 WHERE COALESCE(UPPER(v.status),'KREDIT') <> 'LUNAS';

@@ -1,9 +1,11 @@
--- TALDEDOR stock: the FIFO posting of the sales lines, the document lists of the stock ribbon, and
--- the opening stock the stock and cashier jobs need. Loaded after schema.sql and seed.sql.
+-- TALDEDOR stock: the FIFO posting of the sales and return lines, the FIFO repair procedures, the
+-- document lists of the stock ribbon, and the opening stock the stock and cashier jobs need. Loaded
+-- after schema.sql and seed.sql.
 
 -- ---------------------------------------------------------------------------------------------
--- FIFO ledger of the sales lines (the cashier's and FEDITPENJUALAN's trsidetail; purchase lines open
--- their layers by purchasing.sql's triggers, the physical count posts itself in FHITUNGFISIKEDIT).
+-- FIFO ledger of the sales lines (the cashier's and FEDITPENJUALAN's trsidetail) and of the return lines
+-- (trprdetail as RETUR_BELI, trsrdetail as RETUR_JUAL; purchase lines open their layers by purchasing.sql's
+-- triggers, the physical count posts itself in FHITUNGFISIKEDIT).
 -- sp_fifo_posting posts one line in base units (qty x konversi), dated by its document: stock out
 -- takes the oldest open layers of the item and location (trfifo_consumption), stock in (a negative
 -- sale, a return at the till) opens a layer (trfifo_layer); both leave a row in the stock ledger
@@ -74,6 +76,86 @@ CREATE TRIGGER trsidetail_fifo_ai AFTER INSERT ON trsidetail FOR EACH ROW
 
 CREATE TRIGGER trsidetail_fifo_ad AFTER DELETE ON trsidetail FOR EACH ROW
   CALL sp_fifo_batal('PENJUALAN', OLD.kodesi, OLD.ID)$$
+
+-- A purchase return takes its base units out at the line's own cost; a sales return brings them back in at
+-- the item's HPP (as vw_hitung_hpp values it). The return editors rewrite their lines on every save.
+CREATE TRIGGER trprdetail_fifo_ai AFTER INSERT ON trprdetail FOR EACH ROW
+  CALL sp_fifo_posting('RETUR_BELI', NEW.kodepr, NEW.ID, NEW.kodebarang, COALESCE(NEW.kodelokasi,''),
+    COALESCE((SELECT tanggalfaktur FROM trprheader WHERE kodepr = NEW.kodepr), NOW()),
+    -(NEW.qty * COALESCE(NULLIF(NEW.konversi,0),1)),
+    COALESCE(NEW.hargatotal / NULLIF(NEW.qty * COALESCE(NULLIF(NEW.konversi,0),1),0),0))$$
+
+CREATE TRIGGER trprdetail_fifo_ad AFTER DELETE ON trprdetail FOR EACH ROW
+  CALL sp_fifo_batal('RETUR_BELI', OLD.kodepr, OLD.ID)$$
+
+CREATE TRIGGER trsrdetail_fifo_ai AFTER INSERT ON trsrdetail FOR EACH ROW
+  CALL sp_fifo_posting('RETUR_JUAL', NEW.kodesr, NEW.id, NEW.kodebarang, COALESCE(NEW.kodelokasi,''),
+    COALESCE((SELECT tanggalfaktur FROM trsrheader WHERE kodesr = NEW.kodesr), NOW()),
+    NEW.qty * COALESCE(NULLIF(NEW.konversi,0),1),
+    COALESCE((SELECT hpp FROM msbarang WHERE kodebarang = NEW.kodebarang),0))$$
+
+CREATE TRIGGER trsrdetail_fifo_ad AFTER DELETE ON trsrdetail FOR EACH ROW
+  CALL sp_fifo_batal('RETUR_JUAL', OLD.kodesr, OLD.id)$$
+
+-- REPAIR HPP FIFO of FSTOCKGUDANG, after purchase invoices were edited. Both take an invoice and an item
+-- ('' = all), the smallest difference worth mending, the user, and switches; each returns the rows it finds.
+-- ringan (p_terapkan: write, p_movement: the purchase movement's value too): a purchase layer takes the unit
+-- cost of its invoice line as the purchase trigger computes it; a layer whose line an edit replaced (kept
+-- because it was consumed) takes the line of the same invoice, item and location.
+CREATE PROCEDURE sp_fifo_autofix_hpp_pembelian_ringan(p_kodepi VARCHAR(30), p_kodebarang VARCHAR(30),
+    p_toleransi DECIMAL(18,4), p_user VARCHAR(30), p_terapkan INT, p_movement INT)
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS tmp_autofix_layer;
+  CREATE TEMPORARY TABLE tmp_autofix_layer AS
+  SELECT x.* FROM (
+    SELECT l.layer_id, l.source_no, l.source_detail_id, l.kodebarang, l.kodelokasi, l.hpp_unit AS hpp_lama,
+           (SELECT CASE WHEN d.hargatotal > 0 THEN d.hargatotal / (d.qty * COALESCE(NULLIF(d.konversi,0),1))
+                        ELSE d.hargasatuan / COALESCE(NULLIF(d.konversi,0),1) END
+            FROM trpidetail d
+            WHERE d.kodepi = l.source_no AND d.DLT = '0' AND d.qty > 0
+              AND (CAST(d.ID AS CHAR) = l.source_detail_id OR (d.kodebarang = l.kodebarang AND d.kodelokasi = l.kodelokasi))
+            ORDER BY CAST(d.ID AS CHAR) = l.source_detail_id DESC LIMIT 1) AS hpp_baru
+    FROM trfifo_layer l
+    WHERE l.source_type = 'PEMBELIAN' AND (p_kodepi = '' OR l.source_no = p_kodepi)
+      AND (p_kodebarang = '' OR l.kodebarang = p_kodebarang)) x
+  WHERE ABS(x.hpp_baru - x.hpp_lama) > p_toleransi;
+  SELECT * FROM tmp_autofix_layer;
+  IF p_terapkan = 1 THEN
+    UPDATE trfifo_layer l JOIN tmp_autofix_layer t ON t.layer_id = l.layer_id
+    SET l.hpp_unit = t.hpp_baru, l.updated_at = NOW(), l.updated_by = p_user;
+    IF p_movement = 1 THEN
+      UPDATE trstock_movement m JOIN tmp_autofix_layer t
+        ON m.transaksi_type = 'PEMBELIAN' AND m.transaksi_no = t.source_no AND m.ref_detail_id = t.source_detail_id
+      SET m.nilai_in = ROUND(m.qty_in * t.hpp_baru, 2);
+    END IF;
+  END IF;
+END$$
+
+-- lanjutan (p_terapkan: write, p_consumption: the consumptions, p_movement: the out movements): what took from
+-- a purchase layer is valued again at the layer's unit cost; each out movement moves by its consumptions' change.
+CREATE PROCEDURE sp_fifo_autofix_hpp_pembelian_lanjutan(p_kodepi VARCHAR(30), p_kodebarang VARCHAR(30),
+    p_toleransi DECIMAL(18,4), p_user VARCHAR(30), p_terapkan INT, p_consumption INT, p_movement INT)
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS tmp_autofix_consumption;
+  CREATE TEMPORARY TABLE tmp_autofix_consumption AS
+  SELECT c.consumption_id, c.out_type, c.out_no, c.out_detail_id, c.qty_pakai, c.hpp_unit AS hpp_lama,
+         l.hpp_unit AS hpp_baru, ROUND(c.qty_pakai * l.hpp_unit, 2) - c.nilai_hpp AS selisih
+  FROM trfifo_consumption c JOIN trfifo_layer l ON l.layer_id = c.layer_id
+  WHERE l.source_type = 'PEMBELIAN' AND (p_kodepi = '' OR l.source_no = p_kodepi)
+    AND (p_kodebarang = '' OR l.kodebarang = p_kodebarang) AND ABS(l.hpp_unit - c.hpp_unit) > p_toleransi;
+  SELECT * FROM tmp_autofix_consumption;
+  IF p_terapkan = 1 AND p_movement = 1 THEN
+    UPDATE trstock_movement m
+    JOIN (SELECT out_type, out_no, out_detail_id, SUM(selisih) AS selisih FROM tmp_autofix_consumption
+          GROUP BY out_type, out_no, out_detail_id) t
+      ON m.transaksi_type = t.out_type AND m.transaksi_no = t.out_no AND m.ref_detail_id = t.out_detail_id
+    SET m.nilai_out = m.nilai_out + t.selisih;
+  END IF;
+  IF p_terapkan = 1 AND p_consumption = 1 THEN
+    UPDATE trfifo_consumption c JOIN tmp_autofix_consumption t ON t.consumption_id = c.consumption_id
+    SET c.hpp_unit = t.hpp_baru, c.nilai_hpp = ROUND(c.qty_pakai * t.hpp_baru, 2);
+  END IF;
+END$$
 
 DELIMITER ;
 

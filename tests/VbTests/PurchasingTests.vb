@@ -112,6 +112,8 @@ Public Class PurchasingTests
         Dim pr = Opened(Of FEDITRETURPEMBELIAN)()
         Dim kodepr = pr.txtkodepo.Text
         pr.lookupsupplier.EditValue = "SUP001"
+        pr.CheckBox1.Checked = True
+        pr.LookUpEdit1.EditValue = "PIBL-RET"
         pr.txtnmbarang.Text = "uji tiga"
         Enter(pr.txtnmbarang)
         DoubleClickRow(Opened(Of FLISTBARANGRETURBELI)().GridView1, "KodePI", "PIBL-RET")
@@ -125,6 +127,9 @@ Public Class PurchasingTests
         Assert.That(Query("select kodebarang, qty, satuan, hargasatuan, hargatotal, konversi, kodelokasi from trprdetail where kodepr = @p0", kodepr).Rows(0).ItemArray,
                     [Is].EqualTo(New Object() {"PBL0000003", 2D, "PCS", 5000D, 10000D, 1D, "GDNG03"}))
         Assert.That(Scalar("select sum(Qtyk) from vwpersediaanbaranghargajual where kodebarang = 'PBL0000003'"), [Is].EqualTo(3D))
+        ' The stock screen's FIFO layers agree with the stock card, and the cut invoice owes the rest.
+        Assert.That(Scalar("select sum(qty_sisa) from trfifo_layer where kodebarang = 'PBL0000003'"), [Is].EqualTo(3D))
+        Assert.That(Scalar("select netto from vwhutangdasar2 where kodepi = 'PIBL-RET'"), [Is].EqualTo(15000D))
         Assert.That(Codes(list.GridView1, "kodepr"), Has.Member(kodepr))
     End Sub
 

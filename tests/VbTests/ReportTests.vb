@@ -103,7 +103,8 @@ Public Class ReportTests
         f.SAMPAITANGGAL.Value = Sampai
         Dim teks = Dicetak("LAPORANHUTANGPERIODE", Sub() f.Button3.PerformClick())
         Assert.That(teks, Does.Contain("RPTPI1").And.Contain("RPTPA1").And.Not.Contain("RPTPI0").And.Not.Contain("RPTPI2").And.Not.Contain("RPTPI3"))
-        Assert.That(teks, Does.Match("TOTAL +1,300\s"))
+        ' RPTPI1's 1,000 less the return RPTPR1 that cuts it, and the opening 300.
+        Assert.That(teks, Does.Match("TOTAL +1,200\s"))
         f.Button2.PerformClick()
     End Sub
 

@@ -127,6 +127,9 @@ Public Class SalesTests
         Assert.That({h(0), h(1), CDec(h(2)), h(3), h(4)}, [Is].EqualTo({Pelanggan, "SISLS-T04", 24000D, "4103", "SLS001"}))
         Dim d = Query("select kodebarang, qty, hargasatuan, kodelokasi from trsrdetail where kodesr = @p0", kodesr).Rows(0)
         Assert.That({d(0), CDec(d(1)), CDec(d(2)), d(3)}, [Is].EqualTo({Barang, 2D, 12000D, "GDNG03"}))
+        ' Back into the stock screen's FIFO at the item's HPP.
+        Assert.That(Query("select source_type, kodelokasi, qty_sisa, hpp_unit from trfifo_layer where source_no = @p0", kodesr).Rows(0).ItemArray,
+                    [Is].EqualTo(New Object() {"RETUR_JUAL", "GDNG03", 2D, 10000D}))
         Assert.That(Cetakan("CETAKRETURPENJUALAN"), Does.Contain(kodesr).And.Contain("SISLS-T04"))
     End Sub
 

@@ -138,6 +138,27 @@ Public Class StockTests
         End Try
     End Sub
 
+    ''' <summary>10 bought at 12,000, 3 of them sold, then the invoice edited to 12,500 as FEDITPEMBELIAN saves it
+    ''' (its lines rewritten; the consumed layer stays): the repair prices the layers and the sale at 12,500.</summary>
+    <Test>
+    Public Sub RepairHppFifoFollowsAnEditedInvoice()
+        Query("insert into msbarang (kodebarang, namabarang, satuan, hpp, aktif, jenis) values ('STKFIFO01', 'BARANG UJI FIFO', 'PCS', 12000, 'AKTIF', 'BARANG')")
+        Query("insert into trpiheader (kodepi, tanggalfaktur, kodesupplier, status, netto) values ('PISTK-EDIT', now() - interval 1 day, 'SUP001', 'KREDIT', 120000)")
+        Query("insert into trpidetail (kodepi, kodebarang, qty, satuan, hargasatuan, hargatotal, konversi, kodelokasi) values ('PISTK-EDIT', 'STKFIFO01', 10, 'PCS', 12000, 120000, 1, 'GDNG03')")
+        Query("insert into trsiheader (kodesi, tanggalfaktur, status) values ('SISTK-EDIT', now(), 'TUNAI')")
+        Query("insert into trsidetail (kodesi, kodebarang, qty, satuan, hargasatuan, hargatotal, konversi, hbkonversi, kodelokasi) values ('SISTK-EDIT', 'STKFIFO01', 3, 'PCS', 15000, 45000, 1, 12000, 'GDNG03')")
+        Query("delete from trpidetail where kodepi = 'PISTK-EDIT'")
+        Query("insert into trpidetail (kodepi, kodebarang, qty, satuan, hargasatuan, hargatotal, konversi, kodelokasi) values ('PISTK-EDIT', 'STKFIFO01', 10, 'PCS', 12500, 125000, 1, 'GDNG03')")
+        Dim s = StockGudang("STKFIFO01")
+        s.REPAIRHPPFIFOToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.That(String.Join(" | ", Messages), Does.Contain("Repair HPP FIFO selesai"))
+        Assert.That(Query("select distinct hpp_unit from trfifo_layer where source_no = 'PISTK-EDIT'").Rows.Cast(Of DataRow)().Select(Function(r) r(0)), [Is].EqualTo({12500D}))
+        Assert.That(Query("select c.hpp_unit, c.nilai_hpp, m.nilai_out from trfifo_consumption c join trstock_movement m on m.transaksi_no = c.out_no where c.out_no = 'SISTK-EDIT'").Rows(0).ItemArray,
+                    [Is].EqualTo(New Object() {12500D, 37500D, 37500D}))
+        Assert.That(Scalar("select hpp from msbarang where kodebarang = 'STKFIFO01'"), [Is].EqualTo(12500D))
+    End Sub
+
     <Test>
     Public Sub EachStockListShowsItsRows()
         Query("insert ignore into tropnameheader (kodeopname, tanggal, kodelokasi, keterangan) values ('OP-STOK-T', now(), 'GDNG03', 'TES')")

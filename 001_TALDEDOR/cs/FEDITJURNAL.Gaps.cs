@@ -115,6 +115,7 @@ namespace TALDEDOR
             if (box.Text == "")
             {
                 box.Text = "0";
+                box.SelectionStart = box.Text.Length;
                 return;
             }
             double value;

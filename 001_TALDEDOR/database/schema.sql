@@ -1384,17 +1384,17 @@ FROM (
   FROM trhitungfisikdetail d JOIN trhitungfisikheader h ON h.kodehf = d.kodehf WHERE d.dlt = '0'
   -- doctor consultation: D cash, K income and VAT per line
   UNION ALL
-  SELECT 'KONSULTASI', h.kodekonsultasi, h.tanggal, ps.namapasien, d.kodeakunpendapatan, -d.biaya
+  SELECT 'KONSULTASI', h.kodekonsultasi, h.tanggal, ps.namapasien, d.kodeakunpendapatan, -d.qty * d.biaya
   FROM trkonsultasidetail d JOIN trkonsultasiheader h ON h.kodekonsultasi = d.kodekonsultasi
   LEFT JOIN mspasien ps ON ps.kodepasien = h.kodepasien
   UNION ALL
-  SELECT 'KONSULTASI', h.kodekonsultasi, h.tanggal, ps.namapasien, d.kodeakunppn, -d.ppn
+  SELECT 'KONSULTASI', h.kodekonsultasi, h.tanggal, ps.namapasien, d.kodeakunppn, -d.qty * d.ppn
   FROM trkonsultasidetail d JOIN trkonsultasiheader h ON h.kodekonsultasi = d.kodekonsultasi
   LEFT JOIN mspasien ps ON ps.kodepasien = h.kodepasien
   UNION ALL
   SELECT 'KONSULTASI', h.kodekonsultasi, h.tanggal, ps.namapasien, h.kodeakunkas, t.jumlah
   FROM trkonsultasiheader h LEFT JOIN mspasien ps ON ps.kodepasien = h.kodepasien
-  JOIN (SELECT kodekonsultasi, SUM(COALESCE(biaya,0) + COALESCE(ppn,0)) AS jumlah FROM trkonsultasidetail
+  JOIN (SELECT kodekonsultasi, SUM(qty * (COALESCE(biaya,0) + COALESCE(ppn,0))) AS jumlah FROM trkonsultasidetail
         GROUP BY kodekonsultasi) t ON t.kodekonsultasi = h.kodekonsultasi
   -- savings deposit and withdrawal
   UNION ALL
@@ -1602,12 +1602,14 @@ SELECT h.kodekonsultasi, h.tanggal, h.kodedokter, COALESCE(d.namadokter,'') AS n
 FROM trkonsultasiheader h
 LEFT JOIN msdokter d ON d.kodedokter = h.kodedokter
 LEFT JOIN mspasien p ON p.kodepasien = h.kodepasien
-LEFT JOIN (SELECT kodekonsultasi, SUM(biaya) AS biaya, SUM(ppn) AS ppn, SUM(total) AS total
+LEFT JOIN (SELECT kodekonsultasi, SUM(qty * biaya) AS biaya, SUM(qty * ppn) AS ppn, SUM(total) AS total
            FROM trkonsultasidetail GROUP BY kodekonsultasi) t ON t.kodekonsultasi = h.kodekonsultasi;
 
+-- The receipt: each line's qty x biaya, and in total the consultation's total (its footer).
 CREATE VIEW vwbuktikonsultasi AS
 SELECT h.kodedokter, COALESCE(dk.namadokter,'') AS namadokter, h.kodepasien,
-       COALESCE(p.namapasien,'') AS namapasien, h.kodekonsultasi, d.tindakkan, d.biaya, d.ppn, d.total,
+       COALESCE(p.namapasien,'') AS namapasien, h.kodekonsultasi, d.tindakkan, d.biaya, d.ppn,
+       (SELECT SUM(x.total) FROM trkonsultasidetail x WHERE x.kodekonsultasi = h.kodekonsultasi) AS total,
        h.keterangan, d.kodetindakkan, d.kodeakunpendapatan, d.kodeakunppn, d.qty, h.tanggal
 FROM trkonsultasiheader h
 JOIN trkonsultasidetail d ON d.kodekonsultasi = h.kodekonsultasi

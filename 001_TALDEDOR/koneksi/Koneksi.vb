@@ -63,8 +63,9 @@ Public Module Koneksi
         settingTerbaca = True
     End Sub
 
-    ''' <summary>Opens whatever connection sqlConnection holds now (print code replaces it); does nothing when it is open.</summary>
+    ''' <summary>Closes a reader left open and opens whatever connection sqlConnection holds now (print code replaces it); does nothing more when it is open.</summary>
     Public Sub bukaDB()
+        If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         If Not settingTerbaca Then bacakoneksi()
         If sqlConnection.State = ConnectionState.Broken Then sqlConnection.Close()
         If sqlConnection.State = ConnectionState.Closed Then sqlConnection.Open()

@@ -155,23 +155,31 @@ namespace TALDEDOR.Tests
             string kode = ed.txtkodekonsultasi.Text;
             ed.LPDOKTER.EditValue = "CLD01";
             ed.LPPASIEN.EditValue = "CLP01";
-            ed.txtnmbarang.Text = "SUNTIK VITAMIN";
-            Key(ed.txtnmbarang, '\r');
-            var pick = Default<FLISTHARGATINDAKKAN>();
-            Pick(pick.GridView1, "kodetindakkan", "CLT01");
-            Key(pick.GridControl1, '\r');
-            ed.txtqty.Text = "2";
-            Key(ed.txtppn, '\r');
-            Assert.That(ed.lbltotal.Text, Is.EqualTo("110,000"));
+            // Two lines: 1 and 2 of the treatment (50,000 + 5,000 tax each), 55,000 + 110,000.
+            foreach (string qty in new[] { "1", "2" })
+            {
+                ed.txtnmbarang.Text = "SUNTIK VITAMIN";
+                Key(ed.txtnmbarang, '\r');
+                var pick = Default<FLISTHARGATINDAKKAN>();
+                Pick(pick.GridView1, "kodetindakkan", "CLT01");
+                Key(pick.GridControl1, '\r');
+                ed.txtqty.Text = qty;
+                Key(ed.txtppn, '\r');
+            }
+            Assert.That(ed.lbltotal.Text, Is.EqualTo("165,000"));
             string print = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "print");
             var before = Directory.Exists(print) ? Directory.GetFiles(print) : new string[0];
             ed.Button1.PerformClick();
             Pump();
-            Assert.That(Scalar("select concat(kodepasien, kodedokter, total) from vwkonsultasiheader where kodekonsultasi = @p0", kode), Is.EqualTo("CLP01CLD01110000.00"));
-            Assert.That(Scalar("select concat(kodetindakkan, ' ', qty, ' ', kodeakunpendapatan) from trkonsultasidetail where kodekonsultasi = @p0", kode), Is.EqualTo("CLT01 2.0000 4205"));
+            Assert.That(Scalar("select concat(kodepasien, kodedokter) from vwkonsultasiheader where kodekonsultasi = @p0", kode), Is.EqualTo("CLP01CLD01"));
+            Assert.That(Scalar("select group_concat(concat(kodetindakkan, ' ', qty, ' ', kodeakunpendapatan)) from trkonsultasidetail where kodekonsultasi = @p0", kode), Is.EqualTo("CLT01 1.0000 4205,CLT01 2.0000 4205"));
             var receipt = Directory.GetFiles(print, "BUKTI_KONSULTASI_DOKTER_*").Except(before).Select(File.ReadAllText);
-            Assert.That(receipt.Single(), Does.Contain(kode).And.Contain("CL SUNTIK VITAMIN").And.Contain("110,000"));
+            Assert.That(receipt.Single(), Does.Contain(kode).And.Contain("CL SUNTIK VITAMIN").And.Contain("165,000"));
+            // The list's figures and the postings (Kas debited) come to the screen's total.
             Pick(list.GridView1, "kodekonsultasi", kode);
+            var row = list.GridView1.GetFocusedDataRow();
+            Assert.That(new[] { row["biaya"], row["ppn"], row["total"] }.Select(Convert.ToDecimal), Is.EqualTo(new[] { 150000m, 15000m, 165000m }));
+            Assert.That(Scalar("select concat(sum(SALDOD), ' ', sum(SALDOK), ' ', sum(if(kodeakun = '1101', SALDOD, 0))) from vwakunjurnalbfexport where kodeph = @p0", kode), Is.EqualTo("165000.00 165000.00 165000.00"));
         }
 
         [Test]

@@ -237,6 +237,26 @@ namespace TALDEDOR.Tests
             Pick(list.GridView1, "kodebunga", kode);
             string cetak = Printed<FCETAKPENDAPATANBUNGA>(() => list.CETAKPERHITUNGANBUNGAToolStripMenuItem.PerformClick());
             Assert.That(cetak, Does.Contain("INDAH BERBUNGA").And.Contain("3,100.00"));
+
+            // The same month again is refused; a new computation still works after it.
+            list.brtambah.PerformClick();
+            Pump();
+            ed = Opened<FHITUNGBUNGASIMPANANSUKARELA>();
+            ed.ComboBox1.Text = "JAN";
+            ed.txttahun.Text = tahun.ToString();
+            Messages.Clear();
+            ed.Button1.PerformClick();
+            Pump();
+            Assert.That(Messages, Has.Some.Contains("Data tidak bisa diedit"));
+            list.brtambah.PerformClick();
+            Pump();
+            ed = Opened<FHITUNGBUNGASIMPANANSUKARELA>();
+            string kode2 = ed.txtkode.Text;
+            ed.ComboBox1.Text = "FEB";
+            ed.txttahun.Text = tahun.ToString();
+            ed.Button1.PerformClick();
+            Pump();
+            Assert.That(Row("select bulan, tahun from trbungaheader where kodebunga = @p0", kode2), Is.EqualTo("FEB;" + tahun));
         }
 
         [Test]
@@ -405,10 +425,13 @@ namespace TALDEDOR.Tests
             ed.LookUpEdit1.EditValue = "KOPE01";
             Pump();
             Assert.That(decimal.Parse(ed.txttotaldenda.Text), Is.EqualTo(15000m));
+            // The second instalment's penalty is left out (double-clicked off the list): it stays open.
+            ed.ListView1.Items.Cast<ListViewItem>().Single(i => i.SubItems[1].Text == "2").Selected = true;
+            typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(ed.ListView1, new object[] { EventArgs.Empty });
             ed.Button1.PerformClick();
             Pump();
-            Assert.That(Row("select kodepeminjam, total from trpembayarandenda where kodepembayarandenda = @p0", kode), Is.EqualTo("KOPE01;15000.00"));
-            Assert.That(Row("select group_concat(status) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("LUNAS,LUNAS"));
+            Assert.That(Row("select kodepeminjam, total from trpembayarandenda where kodepembayarandenda = @p0", kode), Is.EqualTo("KOPE01;10000.00"));
+            Assert.That(Row("select group_concat(status order by angsuranke) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("LUNAS,KREDIT"));
 
             Pick(list.GridView1, "kodepembayarandenda", kode);
             string bukti = Printed<FCETAKPEMBAYARANDENDA>(() => list.CETAKPEMBAYARANDENDAToolStripMenuItem.PerformClick());
@@ -419,7 +442,7 @@ namespace TALDEDOR.Tests
             list.brhapus.PerformClick();
             Pump();
             Assert.That(Scalar("select count(*) from trpembayarandenda where kodepembayarandenda = @p0", kode), Is.EqualTo(0));
-            Assert.That(Row("select group_concat(status) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("KREDIT,KREDIT"));
+            Assert.That(Row("select group_concat(status order by angsuranke) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("KREDIT,KREDIT"));
         }
 
         [Test]

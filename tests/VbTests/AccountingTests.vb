@@ -17,6 +17,16 @@ Public Class AccountingTests
         Pump(50)
     End Sub
 
+    ''' <summary>Clears the amount box with BackSpace, types the amount at the caret and adds the line (Enter).</summary>
+    Private Shared Sub TypeAmount(box As TextBox, amount As String)
+        box.SelectAll()
+        box.SelectedText = ""
+        For Each c In amount
+            box.SelectedText = c
+        Next
+        Enter(box)
+    End Sub
+
     ''' <summary>A new entry from the list's bar item, with one debit and one credit line (accounts by name).</summary>
     Private Shared Function NewEntry(item As DevExpress.XtraBars.BarItem, debit As String, d As String, credit As String, k As String) As FEDITJURNAL
         Click(item)
@@ -24,11 +34,9 @@ Public Class AccountingTests
         e.ComboBox1.Text = "SUBJEK UJI"
         e.txtketerangan.Text = "uji akuntansi"
         e.LookUpEdit1.EditValue = debit
-        e.txtdebet.Text = d
-        Enter(e.txtdebet)
+        TypeAmount(e.txtdebet, d)
         e.LookUpEdit2.EditValue = credit
-        e.txtkredit.Text = k
-        Enter(e.txtkredit)
+        TypeAmount(e.txtkredit, k)
         Return e
     End Function
 
@@ -75,12 +83,18 @@ Public Class AccountingTests
     <Test>
     Public Sub AGeneralJournalEntryIsSavedWithItsLines()
         Dim list = JournalList()
-        Dim kode = Save(NewEntry(list.brtambah, "Biaya Angkut", "150000", "Bank", "150000"))
+        ' Two debit and two credit lines, each amount typed after clearing its box: stored as typed.
+        Dim e = NewEntry(list.brtambah, "Biaya Angkut", "150000", "Bank", "150000")
+        e.LookUpEdit1.EditValue = "Kas"
+        TypeAmount(e.txtdebet, "1500000")
+        e.LookUpEdit2.EditValue = "Pendapatan Lain-lain"
+        TypeAmount(e.txtkredit, "1500000")
+        Dim kode = Save(e)
         Assert.That(kode, Does.StartWith("JU" & Format(Now, "yyMM")))
         Assert.That(Scalar("select concat(jurnal, ' ', tipe, ' ', D, ' ', K, ' ', subjek, ' ', kodepengguna) from trjurnalheader where kodejurnal = @p0", kode),
-                    [Is].EqualTo("JURNAL UMUM UMUM 150000.00 150000.00 SUBJEK UJI ADMIN"))
+                    [Is].EqualTo("JURNAL UMUM UMUM 1650000.00 1650000.00 SUBJEK UJI ADMIN"))
         Assert.That(Query("select concat(kodeakun, ':', D, ':', K) from trjurnaldetail where kodejurnal = @p0 order by ID", kode).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()),
-                    [Is].EqualTo({"6101:150000.00:0.00", "1102:0.00:150000.00"}))
+                    [Is].EqualTo({"6101:150000.00:0.00", "1101:1500000.00:0.00", "1102:0.00:150000.00", "4201:0.00:1500000.00"}))
         Assert.That(list.GridView1.RowCount, [Is].EqualTo(CInt(Scalar("select count(*) from trjurnalheader"))))
         Assert.That(Opened(Of FEDITJURNAL)(), [Is].Null)
     End Sub

@@ -59,7 +59,6 @@ Public Class FLISTORDERPENJUALAN
         If row Is Nothing Then Exit Sub
         ' The status as it is now: the row was loaded before the order may have been invoiced.
         Dim status As String
-        sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("select status from trsoheader where kodeso = @kodeso", sqlConnection)
             cmd.Parameters.AddWithValue("@kodeso", row("kodeso").ToString())

@@ -39,7 +39,6 @@ namespace TALDEDOR
             DataTable dataTable = new DataTable();
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (MySqlDataAdapter mySqlDataAdapter = new MySqlDataAdapter("select kodeakun, namaakun, D, K from vwdetailjurnal where kodejurnal = @kodejurnal order by K, ID", Koneksi.sqlConnection))
                 {

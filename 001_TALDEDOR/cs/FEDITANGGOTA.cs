@@ -37,7 +37,6 @@ namespace TALDEDOR
             }
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new MySqlCommand(
                     "insert into msanggota(KodeAnggota, info, NamaAnggota, UnitKerja, Alamat, Telp, NomorKtp, tanggalmasuk, status, tma) " +

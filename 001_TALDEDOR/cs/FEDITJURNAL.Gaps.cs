@@ -56,7 +56,6 @@ namespace TALDEDOR
             DataTable dataTable = new DataTable();
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (MySqlDataAdapter mySqlDataAdapter = new MySqlDataAdapter(sql, Koneksi.sqlConnection))
                 {
@@ -81,7 +80,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (MySqlCommand cmd = new MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", Koneksi.sqlConnection))
                 {

@@ -34,7 +34,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;
@@ -59,7 +58,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;
@@ -88,7 +86,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;

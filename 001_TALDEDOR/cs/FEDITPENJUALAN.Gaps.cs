@@ -48,7 +48,6 @@ namespace TALDEDOR
         public void cekbatchnumber()
         {
             if (cekbatch || Koneksi.kodebarang == "" || txtnmbarang.Text == "") return;
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             using (var cmd = new MySqlCommand("select batchnumber from msbarang where kodebarang = @kodebarang", Koneksi.sqlConnection))
             {
@@ -73,7 +72,6 @@ namespace TALDEDOR
         private void tutupSO()
         {
             if (kodeso == "") return;
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             using (var cmd = new MySqlCommand("update trsoheader set status = 'FINISH', kodesi = @kodesi where kodeso = @kodeso", Koneksi.sqlConnection))
             {

@@ -35,7 +35,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;
@@ -60,7 +59,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;
@@ -89,7 +87,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (var cmd = new MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", Koneksi.sqlConnection))
                 {
@@ -115,7 +112,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;

@@ -25,7 +25,6 @@ namespace TALDEDOR
         public void kodeotomatis()
         {
             string awalan = "VC" + Strings.Format(DateAndTime.Now, "yy") + Strings.Format(DateAndTime.Now, "MM") + Strings.Right(Conversions.ToString(TALDEDOR.My.MyProject.Forms.Form1.KODE.Caption), 2);
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             using (var cmd = new MySqlCommand("select max(right(kodevoucher, 6)) from msvoucher where left(kodevoucher, 8) = @awalan", Koneksi.sqlConnection))
             {
@@ -47,7 +46,6 @@ namespace TALDEDOR
             }
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 string sql = "insert into msvoucher (kodevoucher, tanggal, exp, nominal, keterangan, status, dlt) values (@kodevoucher, @tanggal, @exp, @nominal, @keterangan, 'Y', '0')";
                 using (var cek = new MySqlCommand("select count(*) from msvoucher where kodevoucher = @kodevoucher", Koneksi.sqlConnection))

@@ -16,7 +16,6 @@ namespace TALDEDOR
                 hak = 1;
             else
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (var cmd = new MySqlCommand("select MIN(IFNULL(LIHAT,0)) from tr_form_akses where kodepengguna = @u and TRIM(FORM) = 'VOUCHER'", Koneksi.sqlConnection))
                 {

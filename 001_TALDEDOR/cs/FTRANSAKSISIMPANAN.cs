@@ -63,7 +63,6 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new MySqlCommand(
                     "insert into trsimpanan(kodesimpanan, tanggal, kodejenissimpanan, kodeanggota, jumlah, kodeakunsimpanan, kodeakunbayar, tanggaledit) " +

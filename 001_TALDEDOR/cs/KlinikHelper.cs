@@ -13,7 +13,6 @@ namespace TALDEDOR
         /// <summary>A command on the shared connection; parameters come in name, value pairs.</summary>
         static MySqlCommand Perintah(string sql, object[] nilai)
         {
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             var cmd = new MySqlCommand(sql, Koneksi.sqlConnection);
             for (int i = 0; i + 1 < nilai.Length; i += 2) cmd.Parameters.AddWithValue((string)nilai[i], nilai[i + 1]);

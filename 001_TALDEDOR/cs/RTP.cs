@@ -25,7 +25,6 @@ namespace TALDEDOR
         public void kodeotomatis()
         {
             string awalan = "RT" + Strings.Format(DateAndTime.Now, "yy") + Strings.Format(DateAndTime.Now, "MM") + Strings.Right(Convert.ToString(My.MyProject.Forms.Form1.divisi.Caption), 2);
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             using (var cmd = new MySqlCommand("select max(right(kodertp, 6)) from trrtpheader where left(kodertp, 8) = @awalan", Koneksi.sqlConnection))
             {
@@ -78,7 +77,6 @@ namespace TALDEDOR
             }
             try
             {
-                Koneksi.sqlReader.Close();
                 Koneksi.bukaDB();
                 using (var cmd = new MySqlCommand("insert into trrtpheader(kodertp, tanggal, tanggalcreated, tanggaledit, total, status) values(@kodertp, @tanggal, now(), now(), @total, '0')", Koneksi.sqlConnection))
                 {

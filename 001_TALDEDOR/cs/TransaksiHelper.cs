@@ -15,7 +15,6 @@ namespace TALDEDOR
         /// <summary>True when the month has been closed (an active row in mstutupbuku).</summary>
         public static bool Tertutup(int bulan, int tahun)
         {
-            Koneksi.sqlReader.Close();
             Koneksi.bukaDB();
             using (var cmd = new MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", Koneksi.sqlConnection))
             {

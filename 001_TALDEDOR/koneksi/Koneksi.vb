@@ -85,7 +85,6 @@ Public Module Koneksi
         Dim isian As String = InputBox("Masukkan Passkey", "Passkey")
         If isian = "" Then Exit Sub
 
-        If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("select passkey from mspasskey", sqlConnection)
             bisahapus = (isian = Convert.ToString(cmd.ExecuteScalar()))

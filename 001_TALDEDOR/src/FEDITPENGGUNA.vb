@@ -59,7 +59,6 @@ Public Class FEDITPENGGUNA
         End If
 
         Try
-            If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using cek As New MySqlCommand("select count(*) from mspengguna where kodepengguna <> @lama and (kodepengguna = @kode or (upper(namapengguna) = @nama and dlt = '0'))", sqlConnection)
                 cek.Parameters.AddWithValue("@lama", kodeEdit)

@@ -61,7 +61,6 @@ Public Class FHAKAKSES
         dt.Columns.Add(kolom, GetType(String))
         dt.Columns.Add("LIHAT", GetType(Integer))
         Dim ada As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
-        If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("select TRIM(" & kolom & ") as nama, MIN(IFNULL(LIHAT,0)) as LIHAT from " & tabel & " where kodepengguna = @u group by TRIM(" & kolom & ")", sqlConnection)
             cmd.Parameters.AddWithValue("@u", kode)
@@ -93,7 +92,6 @@ Public Class FHAKAKSES
         Dim kode As String = Convert.ToString(lookuppengguna.EditValue)
         If kode = "" Then Exit Sub
         Try
-            If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using tr As MySqlTransaction = sqlConnection.BeginTransaction()
                 simpanhak(tr, "tr_form_akses", "FORM", DirectCast(GridControl1.DataSource, DataTable), kode)

@@ -39,7 +39,6 @@ Public Class FLISTJURNAL
         If Not IsDBNull(row("tanggal")) Then fe.DateTimePicker1.Value = CDate(row("tanggal"))
         fe.ComboBox1.Text = row("subjek").ToString()
         fe.txtketerangan.Text = row("keterangan").ToString()
-        If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         bukaDB()
         fe.DATARECORDD()
         fe.DATARECORDK()

@@ -36,7 +36,6 @@ Public Class FLISTORDERPEMBELIAN
         If row Is Nothing Then Exit Sub
         If MsgBox("Hapus order pembelian " & row("kodepo").ToString & "?", MsgBoxStyle.YesNo, "Hapus") <> MsgBoxResult.Yes Then Exit Sub
         Try
-            If Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand("update trpoheader set dlt = '1' where kodepo = @kodepo", sqlConnection)
                 cmd.Parameters.AddWithValue("@kodepo", row("kodepo").ToString)

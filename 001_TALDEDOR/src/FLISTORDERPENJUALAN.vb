@@ -45,7 +45,6 @@ Public Class FLISTORDERPENJUALAN
             Exit Sub
         End If
         If MsgBox("Apakah order " & row("kodeso").ToString() & " akan dihapus?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("update trsoheader set dlt = '1' where kodeso = @kodeso", sqlConnection)
             cmd.Parameters.AddWithValue("@kodeso", row("kodeso").ToString())

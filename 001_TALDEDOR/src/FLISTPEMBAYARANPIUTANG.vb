@@ -43,7 +43,6 @@ Public Class FLISTPEMBAYARANPIUTANG
         Dim row As DataRow = GridView1.GetFocusedDataRow()
         If row Is Nothing Then Exit Sub
         If MsgBox("Apakah pembayaran " & row("kodesh").ToString() & " akan dihapus?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("update trsiheader set status = 'KREDIT' where kodesi in (select kodesi from trshdetail where kodesh = @kodesh); " &
                                       "delete from trshdetail where kodesh = @kodesh; delete from trshheader where kodesh = @kodesh; " &

@@ -48,7 +48,6 @@ Public Class FLISTPEMBELIAN
         If row Is Nothing Then Exit Sub
         If MsgBox("Hapus pembelian " & row("kodepi").ToString & "?", MsgBoxStyle.YesNo, "Hapus") <> MsgBoxResult.Yes Then Exit Sub
         Try
-            If Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             For Each sql As String In {"delete from trpidetail where kodepi = @kodepi", "delete from trpiheader where kodepi = @kodepi"}
                 Using cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, sqlConnection)

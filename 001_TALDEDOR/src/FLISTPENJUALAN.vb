@@ -45,7 +45,6 @@ Public Class FLISTPENJUALAN
         If MsgBox("Apakah penjualan " & row("kodesi").ToString() & " akan dihapus?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         ambilpasswordEdit()
         If Not bisahapus Then Exit Sub
-        sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("update trsiheader set DLT = '1' where kodesi = @kodesi; update trsidetail set DLT = '1' where kodesi = @kodesi", sqlConnection)
             cmd.Parameters.AddWithValue("@kodesi", row("kodesi").ToString())

@@ -49,7 +49,6 @@ Public Class FLISTRETURPEMBELIAN
         If row Is Nothing Then Exit Sub
         If MsgBox("Hapus retur pembelian " & row("kodepr").ToString & "?", MsgBoxStyle.YesNo, "Hapus") <> MsgBoxResult.Yes Then Exit Sub
         Try
-            If Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             For Each sql As String In {"delete from trprdetail where kodepr = @kodepr", "delete from trprheader where kodepr = @kodepr"}
                 Using cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, sqlConnection)

@@ -43,7 +43,6 @@ Public Class FLISTRETURPENJUALAN
         Dim row As DataRow = GridView1.GetFocusedDataRow()
         If row Is Nothing Then Exit Sub
         If MsgBox("Apakah retur " & row("kodesr").ToString() & " akan dihapus?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        sqlReader.Close()
         bukaDB()
         Using cmd As New MySqlCommand("update trsrheader set dlt = '1' where kodesr = @kodesr", sqlConnection)
             cmd.Parameters.AddWithValue("@kodesr", row("kodesr").ToString())

@@ -13,7 +13,6 @@ Public Class FSETTINGSTOCK
 
     Private Sub FSETTINGSTOCK_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using cmd As New MySqlCommand("select id, status from mssettingstock where id in (1,2,3)", sqlConnection)
                 Using rd = cmd.ExecuteReader()
@@ -32,7 +31,6 @@ Public Class FSETTINGSTOCK
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim status() As String = Kotak().Select(Function(c) If(c.Checked, "1", "0")).ToArray()
         Try
-            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             For i As Integer = 0 To 2
                 Using cmd As New MySqlCommand("insert into mssettingstock (id, status) values (@id, @status) on duplicate key update status = @status", sqlConnection)

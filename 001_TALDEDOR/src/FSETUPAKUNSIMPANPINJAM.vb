@@ -11,7 +11,6 @@ Public Class FSETUPAKUNSIMPANPINJAM
     Private Sub FSETUPAKUNSIMPANPINJAM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim akun As New DataTable, setup As New DataTable
         Try
-            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using da As New MySqlDataAdapter("select kodeakun, namaakun from msakun where dlt = '0' and right(kodeakun,2) <> '  ' order by kodeakun", sqlConnection)
                 da.Fill(akun)
@@ -47,7 +46,6 @@ Public Class FSETUPAKUNSIMPANPINJAM
         End If
         Dim namaForm As String = CStr(pilihan(0).Tag).Split("|"c)(0)
         Try
-            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using cmd As New MySqlCommand("delete from mssetupakun where form = @form", sqlConnection)
                 cmd.Parameters.AddWithValue("@form", namaForm)

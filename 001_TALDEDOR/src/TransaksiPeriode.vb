@@ -6,7 +6,6 @@ Module TransaksiPeriode
     ''' </summary>
     Public Function EnsureTransaksiPeriodeTerbuka(tanggal As Date, namaTransaksi As String) As Boolean
         Try
-            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             bukaDB()
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand("select count(*) from mstutupbuku where bulan = @bulan and tahun = @tahun and dlt = '0'", sqlConnection)
                 cmd.Parameters.AddWithValue("@bulan", Format(tanggal, "MM"))

@@ -118,15 +118,5 @@ namespace TALDEDOR.Tests
             Assert.That(Query("select kodesh, nominal, tanggaljatuhtempo, status from trbgmasuk where kodebg = 'BGSLS-T08'").Rows[0].ItemArray,
                         Is.EqualTo(new object[] { kodesh, 24000m, DateTime.Today.AddDays(7), "KREDIT" }));
         }
-
-        // Answers the next passkey prompt (Koneksi.ambilpasswordEdit's InputBox) with the text.
-        private static void Passkey(string teks)
-        {
-            WhenDialog<Form>(f =>
-            {
-                f.Controls.OfType<TextBox>().First().Text = teks;
-                f.DialogResult = DialogResult.OK;
-            });
-        }
     }
 }

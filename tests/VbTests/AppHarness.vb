@@ -75,6 +75,14 @@ Public Module AppHarness
         onDialog(GetType(T)) = Sub(f) action(DirectCast(f, T))
     End Sub
 
+    ''' <summary>Answers the next passkey prompt (Koneksi.ambilpasswordEdit's InputBox) with the text.</summary>
+    Public Sub Passkey(teks As String)
+        WhenDialog(Of Form)(Sub(f)
+                                f.Controls.OfType(Of TextBox)().First().Text = teks
+                                f.DialogResult = DialogResult.OK
+                            End Sub)
+    End Sub
+
     Private Sub watcher_Tick(sender As Object, e As EventArgs) Handles watcher.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse Not f.Modal Then Continue For

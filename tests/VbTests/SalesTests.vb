@@ -192,10 +192,7 @@ Public Class SalesTests
         Dim list = Opened(Of FLISTPENJUALAN)()
         For Each kunci In {"salah", "hapus123"}
             list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesi", "SISLS-T09")
-            WhenDialog(Of Form)(Sub(f)
-                                    f.Controls.OfType(Of TextBox)().First().Text = kunci
-                                    f.DialogResult = DialogResult.OK
-                                End Sub)
+            Passkey(kunci)
             Click(list.brhapus)
             Assert.That(CStr(Scalar("select DLT from trsiheader where kodesi = 'SISLS-T09'")), [Is].EqualTo(If(kunci = "salah", "0", "1")))
         Next

@@ -7,7 +7,8 @@ namespace TALDEDOR
 {
     public partial class FEDITBIAYAKONSULTASIDOKTER
     {
-        /// <summary>The footer: Sub Total = sum of qty x biaya, PPN = sum of qty x ppn, Total = both plus the Biaya box.</summary>
+        /// <summary>The footer: Sub Total = sum of qty x biaya, PPN = sum of qty x ppn, Total = both, as the save
+        /// stores the lines (no fee of the footer's Biaya box is saved, so it adds nothing).</summary>
         public void hitungsub()
         {
             decimal subtotal = 0, pajak = 0;
@@ -17,7 +18,7 @@ namespace TALDEDOR
                 subtotal += qty * angka(item.SubItems[3].Text);
                 pajak += qty * angka(item.SubItems[4].Text);
             }
-            totalbayar = subtotal + pajak + angka(txtbiaya.Text);
+            totalbayar = subtotal + pajak;
             lblsubtotal.Text = Strings.Format(subtotal, "#,##0.##");
             lblpajak.Text = Strings.Format(pajak, "#,##0.##");
             lbltotal.Text = Strings.Format(totalbayar, "#,##0.##");
@@ -37,7 +38,10 @@ namespace TALDEDOR
 
         private void txtppn_TextChanged(object sender, EventArgs e) => hitungtotal();
 
-        private void txtbiaya_TextChanged(object sender, EventArgs e) => hitungsub();
+        // The save stores no fee of the Biaya box, so the footer's Total does not follow it.
+        private void txtbiaya_TextChanged(object sender, EventArgs e)
+        {
+        }
 
         // txttotal is computed (hitungtotal); nothing follows from its change.
         private void txttotal_TextChanged(object sender, EventArgs e)

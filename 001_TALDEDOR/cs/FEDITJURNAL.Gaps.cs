@@ -107,25 +107,32 @@ namespace TALDEDOR
             }
         }
 
-        /// <summary>Shows an amount with thousands separators as it is typed, as the VB screens do.</summary>
+        /// <summary>Shows an amount with thousands separators as it is typed, as the VB screens do: a caret left at 0
+        /// (where assigning Text puts it, as bersihdetail1/2 do after a line is added) goes to the end.</summary>
         private static void FormatAngka(TextBox box)
         {
             if (box.Text == "")
             {
                 box.Text = "0";
-                box.SelectionStart = box.Text.Length;
-                return;
             }
             double value;
-            if (!double.TryParse(box.Text, NumberStyles.Number, CultureInfo.CurrentCulture, out value))
+            if (double.TryParse(box.Text, NumberStyles.Number, CultureInfo.CurrentCulture, out value) && Strings.FormatNumber(value, 0) != box.Text)
             {
-                return;
+                box.Text = Strings.FormatNumber(value, 0);
             }
-            string text = Strings.FormatNumber(value, 0);
-            if (text != box.Text)
+            if (box.SelectionStart == 0)
             {
-                box.Text = text;
                 box.SelectionStart = box.Text.Length;
+            }
+        }
+
+        /// <summary>A click on the very right edge of the last digit leaves Mono's caret one past the text, where
+        /// BackSpace throws; the amount boxes' key handlers put it back at the end first.</summary>
+        private static void CaretDalamTeks(TextBox box)
+        {
+            if (box.SelectionStart > box.TextLength)
+            {
+                box.SelectionStart = box.TextLength;
             }
         }
 

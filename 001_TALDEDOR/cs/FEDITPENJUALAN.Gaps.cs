@@ -68,7 +68,8 @@ namespace TALDEDOR
             }
         }
 
-        // The order the invoice came from is finished and linked to it, as the cashier closes a parked order.
+        // The order the invoice came from is finished and linked to it, as the cashier closes a parked order;
+        // the order list shows it so.
         private void tutupSO()
         {
             if (kodeso == "") return;
@@ -80,6 +81,7 @@ namespace TALDEDOR
                 cmd.ExecuteNonQuery();
             }
             kodeso = "";
+            My.MyProject.Forms.FLISTORDERPENJUALAN.data_record();
         }
 
         // A unit chosen: its price at the customer's tier, its conversion and buying price.

@@ -34,12 +34,14 @@ LEFT JOIN mspelanggan p ON p.kodepelanggan = r.kodepelanggan
 LEFT JOIN mssales s ON s.kodesales = r.kodesales
 WHERE r.dlt = '0';
 
--- Credit invoices with what customer payments paid on them (as vwpelanggan counts it).
+-- Credit invoices with what customer payments paid on them; sisa also takes off the returns that cut
+-- the invoice (as vwpelanggan and the payment screen count it).
 CREATE VIEW vwlaporanpiutang AS
 SELECT v.kodesi, v.tanggalfaktur, v.tanggaljatuhtempo, v.kodepelanggan, v.namapelanggan, v.total,
-       COALESCE(b.bayar,0) AS bayar, v.total - COALESCE(b.bayar,0) AS sisa
+       COALESCE(b.bayar,0) AS bayar, v.total - COALESCE(r.returan,0) - COALESCE(b.bayar,0) AS sisa
 FROM vwsiheader v
 LEFT JOIN (SELECT kodesi, SUM(bayar) AS bayar FROM trshdetail WHERE dlt = '0' GROUP BY kodesi) b ON b.kodesi = v.kodesi
+LEFT JOIN (SELECT kodesi, SUM(total) AS returan FROM trsrheader WHERE dlt = '0' GROUP BY kodesi) r ON r.kodesi = v.kodesi
 WHERE v.status = 'KREDIT';
 
 -- Stock movements (vw_hitung_hpp, base units) with the item's name.

@@ -1192,10 +1192,12 @@ SELECT h.kodesi, h.tanggalfaktur, d.satuan, d.hargasatuan, d.diskon1, d.diskon2,
 FROM trsidetail d JOIN trsiheader h ON h.kodesi = d.kodesi
 WHERE h.DLT = '0' AND d.DLT = '0';
 
--- Open receivable per customer: credit invoices less what customer payments paid on them.
+-- Open receivable per customer: credit invoices less the returns that cut them and what customer payments paid on them.
 CREATE VIEW vwpelanggan AS
 SELECT p.kodepelanggan, p.namapelanggan,
-       COALESCE((SELECT SUM(v.total - COALESCE((SELECT SUM(d.bayar) FROM trshdetail d
+       COALESCE((SELECT SUM(v.total - COALESCE((SELECT SUM(r.total) FROM trsrheader r
+                                                WHERE r.kodesi = v.kodesi AND r.dlt = '0'),0)
+                                    - COALESCE((SELECT SUM(d.bayar) FROM trshdetail d
                                                 WHERE d.kodesi = v.kodesi AND d.dlt = '0'),0))
                  FROM vwsiheader v
                  WHERE v.kodepelanggan = p.kodepelanggan AND v.status = 'KREDIT'),0) AS piutang
@@ -1336,13 +1338,26 @@ FROM (
         WHERE DLT = '0' AND kodebarang <> '' GROUP BY kodesi) t ON t.kodesi = h.kodesi
   CROSS JOIN (SELECT COALESCE(MAX(UPPER(metodeppn) = 'INCLUSIVE'),1) AS inklusif FROM msppn) x
   WHERE h.DLT = '0'
-  -- sales return: D return per line, D VAT, D charge, K receivable
+  -- sales return: D return per line, D VAT, D charge, K receivable; D stock, K cost of sales per line
+  -- at the value the return put back into FIFO (its RETUR_JUAL row in trstock_movement)
   UNION ALL
   SELECT 'RETUR PENJUALAN', h.kodesr, h.tanggalfaktur, p.namapelanggan, h.kodeakunretur,
          d.hargatotal - x.inklusif * d.pajakdetail
   FROM trsrdetail d JOIN trsrheader h ON h.kodesr = d.kodesr
   LEFT JOIN mspelanggan p ON p.kodepelanggan = h.kodepelanggan
   CROSS JOIN (SELECT COALESCE(MAX(UPPER(metodeppn) = 'INCLUSIVE'),1) AS inklusif FROM msppn) x
+  WHERE h.dlt = '0'
+  UNION ALL
+  SELECT 'RETUR PENJUALAN', h.kodesr, h.tanggalfaktur, p.namapelanggan, d.kodeakunpersediaan, m.nilai_in
+  FROM trsrdetail d JOIN trsrheader h ON h.kodesr = d.kodesr
+  JOIN trstock_movement m ON m.transaksi_type = 'RETUR_JUAL' AND m.transaksi_no = d.kodesr AND m.ref_detail_id = d.id
+  LEFT JOIN mspelanggan p ON p.kodepelanggan = h.kodepelanggan
+  WHERE h.dlt = '0'
+  UNION ALL
+  SELECT 'RETUR PENJUALAN', h.kodesr, h.tanggalfaktur, p.namapelanggan, d.kodeakunhpp, -m.nilai_in
+  FROM trsrdetail d JOIN trsrheader h ON h.kodesr = d.kodesr
+  JOIN trstock_movement m ON m.transaksi_type = 'RETUR_JUAL' AND m.transaksi_no = d.kodesr AND m.ref_detail_id = d.id
+  LEFT JOIN mspelanggan p ON p.kodepelanggan = h.kodepelanggan
   WHERE h.dlt = '0'
   UNION ALL
   SELECT 'RETUR PENJUALAN', h.kodesr, h.tanggalfaktur, p.namapelanggan, h.kodeakunpajak, t.pajak

@@ -77,7 +77,8 @@ CREATE TRIGGER trsidetail_fifo_ai AFTER INSERT ON trsidetail FOR EACH ROW
 CREATE TRIGGER trsidetail_fifo_ad AFTER DELETE ON trsidetail FOR EACH ROW
   CALL sp_fifo_batal('PENJUALAN', OLD.kodesi, OLD.ID)$$
 
--- A purchase return takes its base units out at the line's own cost; a sales return brings them back in at
+-- A purchase return takes its base units out of the oldest open layers at their own cost (the line's own cost
+-- only for what no layer covers); a sales return brings them back in at
 -- the item's HPP (as vw_hitung_hpp values it). The return editors rewrite their lines on every save.
 CREATE TRIGGER trprdetail_fifo_ai AFTER INSERT ON trprdetail FOR EACH ROW
   CALL sp_fifo_posting('RETUR_BELI', NEW.kodepr, NEW.ID, NEW.kodebarang, COALESCE(NEW.kodelokasi,''),

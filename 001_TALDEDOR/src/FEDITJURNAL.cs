@@ -1295,6 +1295,7 @@ namespace TALDEDOR
 
         private void txtdebet_KeyPress(object sender, KeyPressEventArgs e)
         {
+            CaretDalamTeks(this.txtdebet);
             if (e.KeyChar != '\r')
             {
                 return;
@@ -1311,6 +1312,7 @@ namespace TALDEDOR
 
         private void txtkredit_KeyPress(object sender, KeyPressEventArgs e)
         {
+            CaretDalamTeks(this.txtkredit);
             if (e.KeyChar != '\r')
             {
                 return;

@@ -953,9 +953,10 @@ namespace TALDEDOR
         {
           try
           {
-            Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("update trdendadetail set status = 'LUNAS' where kodedenda = @kodedenda and angsuranke = @angsuranke", Koneksi.sqlConnection);
+            Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("update trdendadetail set status = 'LUNAS' where kodedenda = @kodedenda and angsuranke = @angsuranke and kodepeminjam = @kodepeminjam", Koneksi.sqlConnection);
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodedenda", this.ListView1.Items[index2].SubItems[0].Text);
             Koneksi.sqlCommand.Parameters.AddWithValue("@angsuranke", this.ListView1.Items[index2].SubItems[1].Text);
+            Koneksi.sqlCommand.Parameters.AddWithValue("@kodepeminjam", this.LookUpEdit1.GetColumnValue("kodepeminjam").ToString());
             Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
             Koneksi.sqlReader.Read();
           }

@@ -216,7 +216,8 @@ namespace TALDEDOR
                 Koneksi.sqlReader.Close();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("update trdendadetail set status = 'KREDIT' where kodedenda = @kodedenda and angsuranke = @angsuranke", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("update trdendadetail set status = 'KREDIT' where kodedenda = @kodedenda and angsuranke = @angsuranke and kodepeminjam = (select kodepeminjam from trpembayarandenda where kodepembayarandenda = @kodepembayarandenda)", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@kodepembayarandenda", ListView1.Items[rowIndex].SubItems[0].Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodedenda", ListView1.Items[rowIndex].SubItems[1].Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@angsuranke", ListView1.Items[rowIndex].SubItems[2].Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();

@@ -166,6 +166,8 @@ namespace TALDEDOR.Tests
                 ed.txtqty.Text = qty;
                 Key(ed.txtppn, '\r');
             }
+            // The footer's Biaya box is not saved, so a fee typed there leaves the Total at what is saved.
+            ed.txtbiaya.Text = "25000";
             Assert.That(ed.lbltotal.Text, Is.EqualTo("165,000"));
             string print = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "print");
             var before = Directory.Exists(print) ? Directory.GetFiles(print) : new string[0];

@@ -414,9 +414,10 @@ namespace TALDEDOR.Tests
         [Test]
         public void PayAPenaltyPrintItAndCancelIt()
         {
-            Query("insert into mspeminjam (kodepeminjam, namapeminjam) values ('KOPE01', 'EKA DENDA')");
-            Query("insert into trdendaheader (kodedenda, tanggal, totaldenda) values ('KOPE-D1', now(), 15000)");
-            Query("insert into trdendadetail (kodedenda, kodepeminjam, angsuranke, denda, status) values ('KOPE-D1', 'KOPE01', 1, 10000, 'KREDIT'), ('KOPE-D1', 'KOPE01', 2, 5000, 'KREDIT')");
+            // One penalty run over two borrowers, each with an instalment 1.
+            Query("insert into mspeminjam (kodepeminjam, namapeminjam) values ('KOPE01', 'EKA DENDA'), ('KOPE02', 'FANI DENDA')");
+            Query("insert into trdendaheader (kodedenda, tanggal, totaldenda) values ('KOPE-D1', now(), 23000)");
+            Query("insert into trdendadetail (kodedenda, kodepeminjam, angsuranke, denda, status) values ('KOPE-D1', 'KOPE01', 1, 10000, 'KREDIT'), ('KOPE-D1', 'KOPE01', 2, 5000, 'KREDIT'), ('KOPE-D1', 'KOPE02', 1, 8000, 'KREDIT')");
             var list = Open<FLISTPEMBAYARANDENDA>(MainForm().BRPEMBAYARANDENDA);
             list.brtambah.PerformClick();
             Pump();
@@ -431,18 +432,21 @@ namespace TALDEDOR.Tests
             ed.Button1.PerformClick();
             Pump();
             Assert.That(Row("select kodepeminjam, total from trpembayarandenda where kodepembayarandenda = @p0", kode), Is.EqualTo("KOPE01;10000.00"));
-            Assert.That(Row("select group_concat(status order by angsuranke) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("LUNAS,KREDIT"));
+            string statuses = "select group_concat(concat(kodepeminjam, ':', angsuranke, ':', status) order by kodepeminjam, angsuranke) from trdendadetail where kodedenda = 'KOPE-D1'";
+            Assert.That(Row(statuses), Is.EqualTo("KOPE01:1:LUNAS,KOPE01:2:KREDIT,KOPE02:1:KREDIT"));
 
             Pick(list.GridView1, "kodepembayarandenda", kode);
             string bukti = Printed<FCETAKPEMBAYARANDENDA>(() => list.CETAKPEMBAYARANDENDAToolStripMenuItem.PerformClick());
             Assert.That(bukti, Does.Contain(kode).And.Contain("EKA DENDA"));
 
+            // The other borrower pays its instalment 1; cancelling the first payment leaves that line paid.
+            Query("update trdendadetail set status = 'LUNAS' where kodepeminjam = 'KOPE02'");
             Pick(list.GridView1, "kodepembayarandenda", kode);
             WhenDialog<FKONFIRMASIPEMBAYARANDENDA>(k => k.Button1.PerformClick());
             list.brhapus.PerformClick();
             Pump();
             Assert.That(Scalar("select count(*) from trpembayarandenda where kodepembayarandenda = @p0", kode), Is.EqualTo(0));
-            Assert.That(Row("select group_concat(status order by angsuranke) from trdendadetail where kodedenda = 'KOPE-D1'"), Is.EqualTo("KREDIT,KREDIT"));
+            Assert.That(Row(statuses), Is.EqualTo("KOPE01:1:KREDIT,KOPE01:2:KREDIT,KOPE02:1:LUNAS"));
         }
 
         [Test]

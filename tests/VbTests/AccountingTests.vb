@@ -17,28 +17,49 @@ Public Class AccountingTests
         Pump(50)
     End Sub
 
-    ''' <summary>Clears the amount box with BackSpace, types the amount at the caret and adds the line (Enter).</summary>
+    ''' <summary>A window message to a box, as Mono's message loop hands it on (WM_CHAR a typed key, WM_LBUTTONDOWN/UP a click).</summary>
+    Private Shared Sub Send(box As Control, msg As Integer, wParam As Integer, Optional lParam As Integer = 0)
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {Message.Create(box.Handle, msg, New IntPtr(wParam), New IntPtr(lParam))})
+    End Sub
+
+    ''' <summary>Types the amount key by key where the caret is, in the focused box, and adds the line (Enter).</summary>
     Private Shared Sub TypeAmount(box As TextBox, amount As String)
-        box.SelectAll()
-        box.SelectedText = ""
+        box.Focus()
         For Each c In amount
-            box.SelectedText = c
+            Send(box, &H102, AscW(c))
         Next
         Enter(box)
     End Sub
 
-    ''' <summary>A new entry from the list's bar item, with one debit and one credit line (accounts by name).</summary>
-    Private Shared Function NewEntry(item As DevExpress.XtraBars.BarItem, debit As String, d As String, credit As String, k As String) As FEDITJURNAL
+    ''' <summary>A new entry from the list's bar item: its debit lines, then its credit lines ("account:amount", accounts by
+    ''' name), each amount typed right after the box's previous line was added.</summary>
+    Private Shared Function NewEntry(item As DevExpress.XtraBars.BarItem, debit As String(), credit As String()) As FEDITJURNAL
         Click(item)
         Dim e = Opened(Of FEDITJURNAL)()
         e.ComboBox1.Text = "SUBJEK UJI"
         e.txtketerangan.Text = "uji akuntansi"
-        e.LookUpEdit1.EditValue = debit
-        TypeAmount(e.txtdebet, d)
-        e.LookUpEdit2.EditValue = credit
-        TypeAmount(e.txtkredit, k)
+        For Each d In debit
+            e.LookUpEdit1.EditValue = d.Split(":"c)(0)
+            TypeAmount(e.txtdebet, d.Split(":"c)(1))
+        Next
+        For Each k In credit
+            e.LookUpEdit2.EditValue = k.Split(":"c)(0)
+            TypeAmount(e.txtkredit, k.Split(":"c)(1))
+        Next
         Return e
     End Function
+
+    ''' <summary>A click at each point of the amount box, each followed by BackSpace: the box is back at 0 every time.
+    ''' The clicks go high and low by turns, so that two in a row are not a double click.</summary>
+    Private Shared Sub ClickAndBackSpace(box As TextBox)
+        For x = 0 To box.ClientSize.Width - 1
+            Dim y = If(x Mod 2 = 0, 3, box.ClientSize.Height - 4)
+            Send(box, &H201, 1, (y << 16) Or x)
+            Send(box, &H202, 0, (y << 16) Or x)
+            Send(box, &H102, 8)
+            Assert.That(box.Text, [Is].EqualTo("0"), "click at " & x)
+        Next
+    End Sub
 
     ''' <summary>SIMPAN; the voucher the save shows is closed once it has printed.</summary>
     Private Shared Function Save(e As FEDITJURNAL) As String
@@ -83,12 +104,11 @@ Public Class AccountingTests
     <Test>
     Public Sub AGeneralJournalEntryIsSavedWithItsLines()
         Dim list = JournalList()
-        ' Two debit and two credit lines, each amount typed after clearing its box: stored as typed.
-        Dim e = NewEntry(list.brtambah, "Biaya Angkut", "150000", "Bank", "150000")
-        e.LookUpEdit1.EditValue = "Kas"
-        TypeAmount(e.txtdebet, "1500000")
-        e.LookUpEdit2.EditValue = "Pendapatan Lain-lain"
-        TypeAmount(e.txtkredit, "1500000")
+        ' Two debit and two credit lines, each amount typed after the previous line was added: stored as typed.
+        Dim e = NewEntry(list.brtambah, {"Biaya Angkut:150000", "Kas:1500000"}, {"Bank:150000", "Pendapatan Lain-lain:1500000"})
+        ' A click anywhere in either amount box and BackSpace leave the journal open, the amount at 0.
+        ClickAndBackSpace(e.txtdebet)
+        ClickAndBackSpace(e.txtkredit)
         Dim kode = Save(e)
         Assert.That(kode, Does.StartWith("JU" & Format(Now, "yyMM")))
         Assert.That(Scalar("select concat(jurnal, ' ', tipe, ' ', D, ' ', K, ' ', subjek, ' ', kodepengguna) from trjurnalheader where kodejurnal = @p0", kode),
@@ -103,8 +123,8 @@ Public Class AccountingTests
     Public Sub CashInAndCashOutAreRecordedAndTheirVouchersPrinted()
         Dim list = JournalList()
         Dim before = Vouchers().Length
-        Dim km = Save(NewEntry(list.brkasmasuk, "Kas", "50000", "Pendapatan Lain-lain", "50000"))
-        Dim kk = Save(NewEntry(list.brkaskeluar, "Biaya Angkut", "20000", "Kas", "20000"))
+        Dim km = Save(NewEntry(list.brkasmasuk, {"Kas:50000"}, {"Pendapatan Lain-lain:50000"}))
+        Dim kk = Save(NewEntry(list.brkaskeluar, {"Biaya Angkut:20000"}, {"Kas:20000"}))
         Assert.That({km.Substring(0, 6), kk.Substring(0, 6)}, [Is].EqualTo({"KM" & Format(Now, "yyMM"), "KK" & Format(Now, "yyMM")}))
         Assert.That(Query("select concat(kodejurnal, ' ', jurnal) from trjurnalheader where kodejurnal in (@p0, @p1) order by kodejurnal", km, kk).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()),
                     [Is].EqualTo({kk & " KAS KELUAR", km & " KAS MASUK"}))
@@ -128,7 +148,7 @@ Public Class AccountingTests
         Assert.That(CInt(Scalar("select count(*) from mstutupbuku where bulan = '01' and tahun = '2001'")), [Is].EqualTo(1))
 
         Click(MainForm().BRLISTJURNAL)
-        Dim e = NewEntry(Opened(Of FLISTJURNAL)().brtambah, "Biaya Angkut", "10000", "Kas", "10000")
+        Dim e = NewEntry(Opened(Of FLISTJURNAL)().brtambah, {"Biaya Angkut:10000"}, {"Kas:10000"})
         e.DateTimePicker1.Value = New Date(2001, 1, 15)
         Dim kode = Save(e)
         Assert.That(Messages.Last(), Does.Contain("Sudah Terdapat Tutup Buku"))
@@ -150,7 +170,7 @@ Public Class AccountingTests
         Query("insert into trjurnalheader (kodejurnal, tanggal, D, K, jurnal) values ('JU-ACCT-U', now(), 40000, 0, 'JURNAL UMUM')")
         Query("insert into trjurnaldetail (kodejurnal, kodeakun, D, K) values ('JU-ACCT-U', '6101', 40000, 0)")
         Try
-            Dim e = NewEntry(JournalList().brtambah, "Biaya Angkut", "100000", "Kas", "60000")
+            Dim e = NewEntry(JournalList().brtambah, {"Biaya Angkut:100000"}, {"Kas:60000"})
             Assert.That(Messages, Has.Some.Contain("tidak balance").And.Contain("JU-ACCT-U"))
             Dim kode = Save(e)
             Assert.That(Scalar("select count(*) from trjurnalheader where kodejurnal = @p0", kode), [Is].EqualTo(0))

@@ -64,7 +64,7 @@ Public Class ReportTests
             c("SaldoStock", Function(f) f.BRLPRSTOCK, GetType(FFILTERLAPORANSTOCK), 1, "CHBARANG:RPTBRG", "kodebarang", "RPTBRG", "saldo", 43),
             c("Jurnal", Function(f) f.BRLPRAKUNTANSI, GetType(FFILTERLAPORANAKUNTANSI), 0, "CHAKUN:6101", "kodeph", "RPTJU1", "debet", 700),
             c("RekapPerAkun", Function(f) f.BRLPRAKUNTANSI, GetType(FFILTERLAPORANAKUNTANSI), 1, "CHAKUN:6101", "kodeakun", "6101", "debet", 700),
-            c("Piutang", Function(f) f.BRLPRPIUTANG, GetType(FFILTERLAPORANPIUTANG), 0, "", "kodesi", "RPTSI1 RPTPA2", "sisa", 600),
+            c("Piutang", Function(f) f.BRLPRPIUTANG, GetType(FFILTERLAPORANPIUTANG), 0, "", "kodesi", "RPTSI1 RPTPA2", "sisa", 550),
             c("PembayaranPiutang", Function(f) f.BRLPRPIUTANG, GetType(FFILTERLAPORANPIUTANG), 1, "CHPELANGGAN:RPTPEL", "kodesh", "RPTSH1", "bayar", 300),
             c("Pengiriman", Function(f) f.BRLPRPENGIRIMAN, GetType(FFILTERLAPORANPENGIRIMAN), 0, "", "kodesi", "RPTSI1 RPTSI3", "qty", 7)}
     End Function
@@ -93,6 +93,26 @@ Public Class ReportTests
         Assert.That(baru, Has.Count.EqualTo(1), "no print preview")
         baru(0).Close()
         Kontrol(Of Button)(f, "Button2").PerformClick()
+    End Sub
+
+    ''' <summary>RPTSI1 (500) cut by the return RPTSR1 (50) and paid 300: the invoice editor's Piutang label and the
+    ''' payment screen count the return as LAPORAN PIUTANG does (150 due, 550 with the opening receivable).</summary>
+    <Test>
+    Public Sub AReceivableCutByAReturnIsTheSameOnTheInvoiceEditorAndThePaymentScreen()
+        Click(MainForm().BRPENJUALAN)
+        Click(Opened(Of FLISTPENJUALAN)().brtambah)
+        Dim si = Opened(Of FEDITPENJUALAN)()
+        si.lookupsupplier.Text = "RPT PELANGGAN"
+        Pump()
+        Assert.That(si.lblpiutang.Text, [Is].EqualTo("550"))
+        si.Close()
+        Click(MainForm().BRPEMBAYARANPENJUALAN)
+        Click(Opened(Of FLISTPEMBAYARANPIUTANG)().brtambah)
+        Dim sh = Opened(Of FEDITPEMBAYARANPIUTANG)()
+        sh.txtkodepi.Text = "RPTSI1"
+        SalesTests.PilihBarang(Of FLISTPIUTANG)(sh.txtkodepi, "kodesi", "RPTSI1")
+        Assert.That(sh.txtnominalbayar.Text, [Is].EqualTo("150"))
+        sh.Close()
     End Sub
 
     <Test>

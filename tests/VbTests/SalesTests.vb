@@ -78,11 +78,13 @@ Public Class SalesTests
         Dim d = Query("select kodebarang, qty, hargatotal, kodelokasi, hbkonversi from trsidetail where kodesi = @p0", kodesi).Rows(0)
         Assert.That({d(0), CDec(d(1)), CDec(d(2)), d(3), CDec(d(4))}, [Is].EqualTo({Barang, 2D, 24000D, "GDNG03", 10000D}))
         Assert.That(Query("select status, kodesi from trsoheader where kodeso = 'SOSLS-T02'").Rows(0).ItemArray, [Is].EqualTo({"FINISH", kodesi}))
-        ' The list still shows the row as loaded; BUAT PENJUALAN reads the order's status now and opens no second invoice.
-        Click(list.brpenjualan)
-        Assert.That(Messages.Last(), Does.Contain("sudah diproses"))
+        ' The open list shows the order invoiced: HAPUS refuses it.
+        list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodeso", "SOSLS-T02")
+        Assert.That(list.GridView1.GetFocusedDataRow()("status"), [Is].EqualTo("FINISH"))
+        Click(list.brhapus)
+        Assert.That(Messages.Last(), Does.Contain("tidak dapat dihapus"))
         pesan = Messages.Count
-        Assert.That(Opened(Of FEDITPENJUALAN)(), [Is].Null)
+        Assert.That(Scalar("select dlt from trsoheader where kodeso = 'SOSLS-T02'"), [Is].EqualTo("0"))
         Assert.That(Cetakan("INVOICE"), Does.Contain(kodesi).And.Contain("PELANGGAN UJI JUAL"))
     End Sub
 
@@ -140,6 +142,9 @@ Public Class SalesTests
         ' Back into the stock screen's FIFO at the item's HPP.
         Assert.That(Query("select source_type, kodelokasi, qty_sisa, hpp_unit from trfifo_layer where source_no = @p0", kodesr).Rows(0).ItemArray,
                     [Is].EqualTo(New Object() {"RETUR_JUAL", "GDNG03", 2D, 10000D}))
+        ' Its postings put that value back on the stock account, off the cost of sales.
+        Assert.That(Scalar("select concat(sum(if(kodeakun = '1301', SALDOD - SALDOK, 0)), ' ', sum(if(kodeakun = '5101', SALDOD - SALDOK, 0)), ' ', sum(SALDOD - SALDOK)) from vwakunjurnalbfexport where kodeph = @p0", kodesr),
+                    [Is].EqualTo("20000.00 -20000.00 0.00"))
         Assert.That(Cetakan("CETAKRETURPENJUALAN"), Does.Contain(kodesr).And.Contain("SISLS-T04"))
     End Sub
 

@@ -116,9 +116,10 @@ namespace TALDEDOR
                 box.Text = "0";
             }
             double value;
-            if (double.TryParse(box.Text, NumberStyles.Number, CultureInfo.CurrentCulture, out value) && Strings.FormatNumber(value, 0) != box.Text)
+            string text = double.TryParse(box.Text, NumberStyles.Number, CultureInfo.CurrentCulture, out value) ? Strings.FormatNumber(value, 0) : box.Text;
+            if (text != box.Text)
             {
-                box.Text = Strings.FormatNumber(value, 0);
+                box.Text = text;
             }
             if (box.SelectionStart == 0)
             {

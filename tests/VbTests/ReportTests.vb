@@ -106,11 +106,7 @@ Public Class ReportTests
         Pump()
         Assert.That(si.lblpiutang.Text, [Is].EqualTo("550"))
         si.Close()
-        Click(MainForm().BRPEMBAYARANPENJUALAN)
-        Click(Opened(Of FLISTPEMBAYARANPIUTANG)().brtambah)
-        Dim sh = Opened(Of FEDITPEMBAYARANPIUTANG)()
-        sh.txtkodepi.Text = "RPTSI1"
-        SalesTests.PilihBarang(Of FLISTPIUTANG)(sh.txtkodepi, "kodesi", "RPTSI1")
+        Dim sh = SalesTests.Pembayaran("RPTSI1")
         Assert.That(sh.txtnominalbayar.Text, [Is].EqualTo("150"))
         sh.Close()
     End Sub

@@ -152,12 +152,8 @@ Public Class SalesTests
     Public Sub CustomerPaymentSettlesTheInvoiceAndPrintsTheReceipt()
         Faktur("SISLS-T05", 4)
         Login("ADMIN", "admin")
-        Click(MainForm().BRPEMBAYARANPENJUALAN)
+        Dim sh = Pembayaran("SISLS-T05")
         Dim list = Opened(Of FLISTPEMBAYARANPIUTANG)()
-        Click(list.brtambah)
-        Dim sh = Opened(Of FEDITPEMBAYARANPIUTANG)()
-        sh.txtkodepi.Text = "SISLS-T05"
-        PilihBarang(Of FLISTPIUTANG)(sh.txtkodepi, "kodesi", "SISLS-T05")
         Assert.That(sh.txtnominalbayar.Text, [Is].EqualTo("48000"))
         Enter(sh.txtnominalbayar)
         Dim kodesh = sh.txtkodeph.Text
@@ -282,6 +278,16 @@ Public Class SalesTests
         Query("insert into trsidetail (kodesi, kodebarang, qty, satuan, hargasatuan, hargatotal, PPN, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) " &
               "values (@p0, @p1, @p2, 'PCS', 12000, @p2 * 12000, 'N', '4101', '5101', '1301', 1, 10000, 'GDNG03')", kodesi, Barang, qty)
     End Sub
+
+    ''' <summary>PEMBAYARAN PENJUALAN › TAMBAH, the invoice picked from the open receivables (FLISTPIUTANG).</summary>
+    Friend Shared Function Pembayaran(kodesi As String) As FEDITPEMBAYARANPIUTANG
+        Click(MainForm().BRPEMBAYARANPENJUALAN)
+        Click(Opened(Of FLISTPEMBAYARANPIUTANG)().brtambah)
+        Dim sh = Opened(Of FEDITPEMBAYARANPIUTANG)()
+        sh.txtkodepi.Text = kodesi
+        PilihBarang(Of FLISTPIUTANG)(sh.txtkodepi, "kodesi", kodesi)
+        Return sh
+    End Function
 
     ''' <summary>Raises a control's event handler (OnKeyPress, OnDoubleClick, ...) as a user's key or mouse would.</summary>
     Friend Shared Sub Raise(c As Control, nama As String, e As EventArgs)

@@ -127,14 +127,14 @@ namespace TALDEDOR
             }
         }
 
-        /// <summary>A click on the very right edge of the last digit leaves Mono's caret one past the text, where
-        /// BackSpace throws; the amount boxes' key handlers put it back at the end first.</summary>
-        private static void CaretDalamTeks(TextBox box)
+        /// <summary>A click on the very right edge of the last digit leaves Mono's caret and the selection's end one
+        /// past the text, where the next key (BackSpace, Delete, Shift+Left then a digit) throws; the amount boxes
+        /// put them back inside the text once the click is done.</summary>
+        private void CaretDalamTeks(object sender, MouseEventArgs e)
         {
-            if (box.SelectionStart > box.TextLength)
-            {
-                box.SelectionStart = box.TextLength;
-            }
+            TextBox box = (TextBox)sender;
+            int awal = Math.Min(box.SelectionStart, box.TextLength);
+            box.Select(awal, Math.Min(box.SelectionStart + box.SelectionLength, box.TextLength) - awal);
         }
 
         private void txtdebet_TextChanged(object sender, EventArgs e)

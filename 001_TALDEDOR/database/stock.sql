@@ -77,6 +77,12 @@ CREATE TRIGGER trsidetail_fifo_ai AFTER INSERT ON trsidetail FOR EACH ROW
 CREATE TRIGGER trsidetail_fifo_ad AFTER DELETE ON trsidetail FOR EACH ROW
   CALL sp_fifo_batal('PENJUALAN', OLD.kodesi, OLD.ID)$$
 
+-- A sale deleted from its list keeps its lines, marked DLT = '1'; they give their units back as a deleted line does.
+CREATE TRIGGER trsidetail_fifo_au AFTER UPDATE ON trsidetail FOR EACH ROW
+  IF OLD.DLT = '0' AND NEW.DLT = '1' THEN
+    CALL sp_fifo_batal('PENJUALAN', OLD.kodesi, OLD.ID);
+  END IF$$
+
 -- A purchase return takes its base units out of the oldest open layers at their own cost (the line's own cost
 -- only for what no layer covers); a sales return brings them back in at
 -- the item's HPP (as vw_hitung_hpp values it). The return editors rewrite their lines on every save.

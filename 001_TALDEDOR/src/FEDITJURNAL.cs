@@ -170,6 +170,7 @@ namespace TALDEDOR
             this.txtkredit.TextAlign = HorizontalAlignment.Right;
             this.txtkredit.TextChanged += new EventHandler(this.txtkredit_TextChanged);
             this.txtkredit.KeyPress += new KeyPressEventHandler(this.txtkredit_KeyPress);
+            this.txtkredit.MouseUp += new MouseEventHandler(this.CaretDalamTeks);
             // LookUpEdit2
             this.LookUpEdit2.Location = new Point(20, 35);
             this.LookUpEdit2.Margin = new Padding(2, 3, 2, 3);
@@ -642,6 +643,7 @@ namespace TALDEDOR
             this.txtdebet.TextAlign = HorizontalAlignment.Right;
             this.txtdebet.TextChanged += new EventHandler(this.txtdebet_TextChanged);
             this.txtdebet.KeyPress += new KeyPressEventHandler(this.txtdebet_KeyPress);
+            this.txtdebet.MouseUp += new MouseEventHandler(this.CaretDalamTeks);
             // Label18
             this.Label18.AutoSize = true;
             this.Label18.Location = new Point(424, 17);
@@ -1295,7 +1297,6 @@ namespace TALDEDOR
 
         private void txtdebet_KeyPress(object sender, KeyPressEventArgs e)
         {
-            CaretDalamTeks(this.txtdebet);
             if (e.KeyChar != '\r')
             {
                 return;
@@ -1312,7 +1313,6 @@ namespace TALDEDOR
 
         private void txtkredit_KeyPress(object sender, KeyPressEventArgs e)
         {
-            CaretDalamTeks(this.txtkredit);
             if (e.KeyChar != '\r')
             {
                 return;

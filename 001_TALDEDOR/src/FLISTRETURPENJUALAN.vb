@@ -1,11 +1,12 @@
 Imports MySql.Data.MySqlClient
 
 Namespace TALDEDOR
-''' <summary>The sales returns (trsrheader). TAMBAH and EDIT open the return editor FEDITRETURPENJUALAN; HAPUS marks a return deleted.</summary>
+''' <summary>The sales returns (trsrheader). TAMBAH and EDIT open the return editor FEDITRETURPENJUALAN; HAPUS marks a return deleted and
+''' deletes its lines, whose trigger (stock.sql) takes their units back out of the stock.</summary>
 Public Class FLISTRETURPENJUALAN
 
     Sub data_record()
-        IsiGrid(GridControl1, GridView1, "select h.kodesr, h.tanggalfaktur, h.kodepelanggan, p.namapelanggan, h.kodesi, h.kodesales, s.namasales, h.subtotal, h.pajak, h.biaya, h.total from trsrheader h left join mspelanggan p on p.kodepelanggan = h.kodepelanggan left join mssales s on s.kodesales = h.kodesales where h.dlt = '0' order by h.kodesr desc")
+        IsiGrid(GridControl1, GridView1, "select h.kodesr, h.tanggalfaktur, h.kodepelanggan, p.namapelanggan, h.kodesi, h.kodesales, s.namasales, a.namaakun as namaakuntotal, h.subtotal, h.pajak, h.biaya, h.total from trsrheader h left join mspelanggan p on p.kodepelanggan = h.kodepelanggan left join mssales s on s.kodesales = h.kodesales left join msakun a on a.kodeakun = h.kodeakuntotal where h.dlt = '0' order by h.kodesr desc")
     End Sub
 
     Private Sub FLISTRETURPENJUALAN_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -31,6 +32,7 @@ Public Class FLISTRETURPENJUALAN
             .lookupsales.EditValue = row("kodesales").ToString()
             .dttanggal.Value = CDate(row("tanggalfaktur"))
             .txtbiaya.Text = Format(row("biaya"), "0.##")
+            .LookUpEdit2.EditValue = row("namaakuntotal").ToString()
             If row("kodesi").ToString() <> "" Then
                 .CheckBox1.Checked = True
                 .LookUpEdit1.EditValue = row("kodesi").ToString()
@@ -44,7 +46,7 @@ Public Class FLISTRETURPENJUALAN
         If row Is Nothing Then Exit Sub
         If MsgBox("Apakah retur " & row("kodesr").ToString() & " akan dihapus?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         bukaDB()
-        Using cmd As New MySqlCommand("update trsrheader set dlt = '1' where kodesr = @kodesr", sqlConnection)
+        Using cmd As New MySqlCommand("delete from trsrdetail where kodesr = @kodesr; update trsrheader set dlt = '1' where kodesr = @kodesr", sqlConnection)
             cmd.Parameters.AddWithValue("@kodesr", row("kodesr").ToString())
             cmd.ExecuteNonQuery()
         End Using

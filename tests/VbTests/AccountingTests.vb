@@ -49,15 +49,40 @@ Public Class AccountingTests
         Return e
     End Function
 
-    ''' <summary>A click at each point of the amount box, each followed by BackSpace: the box is back at 0 every time.
-    ''' The clicks go high and low by turns, so that two in a row are not a double click.</summary>
-    Private Shared Sub ClickAndBackSpace(box As TextBox)
+    ''' <summary>Shift held down or let go, as Mono's X11 keyboard state tells the boxes.</summary>
+    Private Shared Sub Shift(down As Boolean)
+        Dim driver = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetField("driver", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim keyboard = driver.GetType().GetField("Keyboard", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static).GetValue(driver)
+        DirectCast(keyboard.GetType().GetField("key_state_table", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(keyboard), Byte())(&H10) = If(down, &H80, 0)
+    End Sub
+
+    ''' <summary>A click at each point of the amount box, each followed by BackSpace, by Delete, and by Shift+Left then a
+    ''' digit and BackSpace: the box is back at 0 every time. The clicks go high and low by turns, so that two in a row
+    ''' are not a double click.</summary>
+    Private Shared Sub ClickThenKeys(box As TextBox)
+        Dim keys As Action() = {
+            Sub() Send(box, &H102, 8),
+            Sub() Send(box, &H100, &H2E),
+            Sub()
+                Shift(True)
+                Try
+                    Send(box, &H100, &H25)
+                Finally
+                    Shift(False)
+                End Try
+                Send(box, &H102, AscW("5"c))
+                Send(box, &H102, 8)
+            End Sub}
+        Dim clicks = 0
         For x = 0 To box.ClientSize.Width - 1
-            Dim y = If(x Mod 2 = 0, 3, box.ClientSize.Height - 4)
-            Send(box, &H201, 1, (y << 16) Or x)
-            Send(box, &H202, 0, (y << 16) Or x)
-            Send(box, &H102, 8)
-            Assert.That(box.Text, [Is].EqualTo("0"), "click at " & x)
+            For k = 0 To keys.Length - 1
+                Dim y = If(clicks Mod 2 = 0, 3, box.ClientSize.Height - 4)
+                clicks += 1
+                Send(box, &H201, 1, (y << 16) Or x)
+                Send(box, &H202, 0, (y << 16) Or x)
+                keys(k)()
+                Assert.That(box.Text, [Is].EqualTo("0"), "click at " & x & ", keys " & k)
+            Next
         Next
     End Sub
 
@@ -106,9 +131,9 @@ Public Class AccountingTests
         Dim list = JournalList()
         ' Two debit and two credit lines, each amount typed after the previous line was added: stored as typed.
         Dim e = NewEntry(list.brtambah, {"Biaya Angkut:150000", "Kas:1500000"}, {"Bank:150000", "Pendapatan Lain-lain:1500000"})
-        ' A click anywhere in either amount box and BackSpace leave the journal open, the amount at 0.
-        ClickAndBackSpace(e.txtdebet)
-        ClickAndBackSpace(e.txtkredit)
+        ' A click anywhere in either amount box, then BackSpace, Delete or Shift+Left and a digit, leave the journal open.
+        ClickThenKeys(e.txtdebet)
+        ClickThenKeys(e.txtkredit)
         Dim kode = Save(e)
         Assert.That(kode, Does.StartWith("JU" & Format(Now, "yyMM")))
         Assert.That(Scalar("select concat(jurnal, ' ', tipe, ' ', D, ' ', K, ' ', subjek, ' ', kodepengguna) from trjurnalheader where kodejurnal = @p0", kode),

@@ -122,7 +122,7 @@ Public Class SalesTests
     <Test>
     Public Sub SalesReturnAgainstAnInvoiceIsSavedAndPrinted()
         Faktur("SISLS-T04", 5)
-        Login("ADMIN", "admin")
+        Dim stok = StokGudang()
         Click(MainForm().BRRETURPENJUALAN)
         Click(Opened(Of FLISTRETURPENJUALAN)().brtambah)
         Dim sr = Opened(Of FEDITRETURPENJUALAN)()
@@ -132,11 +132,12 @@ Public Class SalesTests
         PilihBarang(Of FLISTBARANGRETURJUAL)(sr.txtnmbarang, "KodeSI", "SISLS-T04")
         sr.txtqty.Text = "2"
         Enter(sr.txtpotongan)
+        sr.LookUpEdit2.Text = "Piutang Dagang"
         Dim kodesr = sr.txtkodepo.Text
         sr.Button1.PerformClick()
         Pump()
-        Dim h = Query("select kodepelanggan, kodesi, total, kodeakunretur, kodesales from trsrheader where kodesr = @p0", kodesr).Rows(0)
-        Assert.That({h(0), h(1), CDec(h(2)), h(3), h(4)}, [Is].EqualTo({Pelanggan, "SISLS-T04", 24000D, "4103", "SLS001"}))
+        Dim h = Query("select kodepelanggan, kodesi, total, kodeakunretur, kodesales, kodeakuntotal from trsrheader where kodesr = @p0", kodesr).Rows(0)
+        Assert.That({h(0), h(1), CDec(h(2)), h(3), h(4), h(5)}, [Is].EqualTo({Pelanggan, "SISLS-T04", 24000D, "4103", "SLS001", "1201"}))
         Dim d = Query("select kodebarang, qty, hargasatuan, kodelokasi from trsrdetail where kodesr = @p0", kodesr).Rows(0)
         Assert.That({d(0), CDec(d(1)), CDec(d(2)), d(3)}, [Is].EqualTo({Barang, 2D, 12000D, "GDNG03"}))
         ' Back into the stock screen's FIFO at the item's HPP.
@@ -146,6 +147,17 @@ Public Class SalesTests
         Assert.That(Scalar("select concat(sum(if(kodeakun = '1301', SALDOD - SALDOK, 0)), ' ', sum(if(kodeakun = '5101', SALDOD - SALDOK, 0)), ' ', sum(SALDOD - SALDOK)) from vwakunjurnalbfexport where kodeph = @p0", kodesr),
                     [Is].EqualTo("20000.00 -20000.00 0.00"))
         Assert.That(Cetakan("CETAKRETURPENJUALAN"), Does.Contain(kodesr).And.Contain("SISLS-T04"))
+        ' EDIT from the list and SIMPAN again keep the account; HAPUS takes the units back out of STOCK GUDANG.
+        Dim list = Opened(Of FLISTRETURPENJUALAN)()
+        list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesr", kodesr)
+        Click(list.bredit)
+        Opened(Of FEDITRETURPENJUALAN)().Button1.PerformClick()
+        Pump()
+        Assert.That(Scalar("select kodeakuntotal from trsrheader where kodesr = @p0", kodesr), [Is].EqualTo("1201"))
+        list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesr", kodesr)
+        Click(list.brhapus)
+        pesan = Messages.Count
+        Assert.That(StokGudang(), [Is].EqualTo(stok))
     End Sub
 
     <Test>
@@ -187,19 +199,27 @@ Public Class SalesTests
 
     <Test>
     Public Sub ASaleIsDeletedWithThePasskeyAndNotWithAWrongOne()
-        Faktur("SISLS-T09", 1)
-        Login("ADMIN", "admin")
-        Click(MainForm().BRPENJUALAN)
-        Dim list = Opened(Of FLISTPENJUALAN)()
-        For Each kunci In {"salah", "hapus123"}
-            list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesi", "SISLS-T09")
-            Passkey(kunci)
-            Click(list.brhapus)
-            Assert.That(CStr(Scalar("select DLT from trsiheader where kodesi = 'SISLS-T09'")), [Is].EqualTo(If(kunci = "salah", "0", "1")))
-        Next
-        Assert.That(Messages.Skip(pesan).Count(Function(m) m.Contains("Passkey salah!")), [Is].EqualTo(1))
-        Assert.That(Baris(list.GridControl1, "kodesi", "SISLS-T09"), [Is].EqualTo(-1))
-        pesan = Messages.Count
+        ' The item has stock (bought at its HPP), so the sale takes its unit from a FIFO layer.
+        Query("insert into trpiheader (kodepi, tanggalfaktur) values ('PISLS-T09', now()); insert into trpidetail (kodepi, kodebarang, qty, satuan, hargatotal, kodelokasi) values ('PISLS-T09', @p0, 5, 'PCS', 50000, 'GDNG03')", Barang)
+        Try
+            Dim stok = StokGudang()
+            Faktur("SISLS-T09", 1)
+            Click(MainForm().BRPENJUALAN)
+            Dim list = Opened(Of FLISTPENJUALAN)()
+            For Each kunci In {"salah", "hapus123"}
+                list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesi", "SISLS-T09")
+                Passkey(kunci)
+                Click(list.brhapus)
+                Assert.That(CStr(Scalar("select DLT from trsiheader where kodesi = 'SISLS-T09'")), [Is].EqualTo(If(kunci = "salah", "0", "1")))
+            Next
+            Assert.That(Messages.Skip(pesan).Count(Function(m) m.Contains("Passkey salah!")), [Is].EqualTo(1))
+            Assert.That(Baris(list.GridControl1, "kodesi", "SISLS-T09"), [Is].EqualTo(-1))
+            pesan = Messages.Count
+            ' The deleted sale's unit is back in STOCK GUDANG.
+            Assert.That(StokGudang(), [Is].EqualTo(stok))
+        Finally
+            Query("delete from trpidetail where kodepi = 'PISLS-T09'; delete from trpiheader where kodepi = 'PISLS-T09'")
+        End Try
     End Sub
 
     <Test>
@@ -287,6 +307,12 @@ Public Class SalesTests
         sh.txtkodepi.Text = kodesi
         PilihBarang(Of FLISTPIUTANG)(sh.txtkodepi, "kodesi", kodesi)
         Return sh
+    End Function
+
+    ''' <summary>The test item's quantity in STOCK GUDANG (opened from the ribbon).</summary>
+    Private Shared Function StokGudang() As Decimal
+        Dim s = StockTests.StockGudang(Barang)
+        Return CDec(If(s.GridView1.GetRowCellValue(s.GridView1.FocusedRowHandle, "QtyK"), 0D))
     End Function
 
     ''' <summary>Raises a control's event handler (OnKeyPress, OnDoubleClick, ...) as a user's key or mouse would.</summary>

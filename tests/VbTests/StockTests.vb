@@ -6,7 +6,7 @@ Namespace TALDEDOR
 Public Class StockTests
 
     ''' <summary>STOCK GUDANG opened from the ribbon, its row of the item focused.</summary>
-    Private Shared Function StockGudang(kodebarang As String) As FSTOCKGUDANG
+    Friend Shared Function StockGudang(kodebarang As String) As FSTOCKGUDANG
         Login("ADMIN", "admin")
         Click(MainForm().BRSTOCKGUDANG)
         Dim s = Opened(Of FSTOCKGUDANG)()

@@ -127,14 +127,19 @@ namespace TALDEDOR
             }
         }
 
-        /// <summary>A click on the very right edge of the last digit leaves Mono's caret and the selection's end one
-        /// past the text, where the next key (BackSpace, Delete, Shift+Left then a digit) throws; the amount boxes
-        /// put them back inside the text once the click is done.</summary>
-        private void CaretDalamTeks(object sender, MouseEventArgs e)
+        /// <summary>The amount boxes. For a click, double-click or drag on the pixel column where a one-digit amount
+        /// ends, Mono's hit test puts the caret one past the text, where the next key or the double-click's word
+        /// selection throws; the boxes move such a hit one pixel left, where the caret lands at the end of the text.</summary>
+        private class KotakAngka : TextBox
         {
-            TextBox box = (TextBox)sender;
-            int awal = Math.Min(box.SelectionStart, box.TextLength);
-            box.Select(awal, Math.Min(box.SelectionStart + box.SelectionLength, box.TextLength) - awal);
+            protected override void WndProc(ref Message m)
+            {
+                if ((m.Msg == 0x200 || m.Msg == 0x201 || m.Msg == 0x203) && (short)(long)m.LParam == GetPositionFromCharIndex(TextLength).X)
+                {
+                    m.LParam = new IntPtr((long)m.LParam - 1);
+                }
+                base.WndProc(ref m);
+            }
         }
 
         private void txtdebet_TextChanged(object sender, EventArgs e)

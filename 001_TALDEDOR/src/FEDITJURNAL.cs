@@ -49,7 +49,7 @@ namespace TALDEDOR
             this.ComboBox2 = new ComboBox();
             this.Label16 = new Label();
             this.Label17 = new Label();
-            this.txtkredit = new TextBox();
+            this.txtkredit = new KotakAngka();
             this.LookUpEdit2 = new LookUpEdit();
             this.BarButtonItem14 = new BarButtonItem();
             this.BarButtonItem13 = new BarButtonItem();
@@ -109,7 +109,7 @@ namespace TALDEDOR
             this.Label14 = new Label();
             this.LookUpEdit1 = new LookUpEdit();
             this.CBODIVISI1 = new LookUpEdit();
-            this.txtdebet = new TextBox();
+            this.txtdebet = new KotakAngka();
             this.Label18 = new Label();
             ((ISupportInitialize)this.LookUpEdit2.Properties).BeginInit();
             this.Panel4.SuspendLayout();
@@ -170,7 +170,6 @@ namespace TALDEDOR
             this.txtkredit.TextAlign = HorizontalAlignment.Right;
             this.txtkredit.TextChanged += new EventHandler(this.txtkredit_TextChanged);
             this.txtkredit.KeyPress += new KeyPressEventHandler(this.txtkredit_KeyPress);
-            this.txtkredit.MouseUp += new MouseEventHandler(this.CaretDalamTeks);
             // LookUpEdit2
             this.LookUpEdit2.Location = new Point(20, 35);
             this.LookUpEdit2.Margin = new Padding(2, 3, 2, 3);
@@ -643,7 +642,6 @@ namespace TALDEDOR
             this.txtdebet.TextAlign = HorizontalAlignment.Right;
             this.txtdebet.TextChanged += new EventHandler(this.txtdebet_TextChanged);
             this.txtdebet.KeyPress += new KeyPressEventHandler(this.txtdebet_KeyPress);
-            this.txtdebet.MouseUp += new MouseEventHandler(this.CaretDalamTeks);
             // Label18
             this.Label18.AutoSize = true;
             this.Label18.Location = new Point(424, 17);

@@ -57,8 +57,8 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>A click at each point of the amount box, each followed by BackSpace, by Delete, and by Shift+Left then a
-    ''' digit and BackSpace: the box is back at 0 every time. The clicks go high and low by turns, so that two in a row
-    ''' are not a double click.</summary>
+    ''' digit and BackSpace: the box is back at 0 every time. Then a double click there selects the amount, and a digit
+    ''' typed takes its place. The clicks go high and low by turns, so that two in a row are not a double click.</summary>
     Private Shared Sub ClickThenKeys(box As TextBox)
         Dim keys As Action() = {
             Sub() Send(box, &H102, 8),
@@ -83,6 +83,15 @@ Public Class AccountingTests
                 keys(k)()
                 Assert.That(box.Text, [Is].EqualTo("0"), "click at " & x & ", keys " & k)
             Next
+            Dim at = (If(clicks Mod 2 = 0, 3, box.ClientSize.Height - 4) << 16) Or x
+            clicks += 1
+            For Each msg In {&H201, &H202, &H203, &H202}
+                Send(box, msg, If(msg = &H202, 0, 1), at)
+            Next
+            Assert.That(box.SelectedText, [Is].EqualTo("0"), "double click at " & x)
+            Send(box, &H102, AscW("7"c))
+            Assert.That(box.Text, [Is].EqualTo("7"), "typed over at " & x)
+            Send(box, &H102, 8)
         Next
     End Sub
 
@@ -131,7 +140,8 @@ Public Class AccountingTests
         Dim list = JournalList()
         ' Two debit and two credit lines, each amount typed after the previous line was added: stored as typed.
         Dim e = NewEntry(list.brtambah, {"Biaya Angkut:150000", "Kas:1500000"}, {"Bank:150000", "Pendapatan Lain-lain:1500000"})
-        ' A click anywhere in either amount box, then BackSpace, Delete or Shift+Left and a digit, leave the journal open.
+        ' A click anywhere in either amount box, then BackSpace, Delete or Shift+Left and a digit, and a double click there
+        ' then a digit, leave the journal open.
         ClickThenKeys(e.txtdebet)
         ClickThenKeys(e.txtkredit)
         Dim kode = Save(e)

@@ -15,10 +15,10 @@ Namespace TALDEDOR
 Public Class FDASHBOARD
     Private ReadOnly fmtId As New CultureInfo("id-ID")
     ''' <summary>
-    ''' Set once when the form is created. Every daily query keeps using this date on each refresh,
-    ''' while the trend chart reads Date.Today again each time.
+    ''' Set when the form is created and again at the start of each refresh, so the daily queries
+    ''' and the trend chart use the same current date.
     ''' </summary>
-    Private ReadOnly today As String = DateTime.Now.ToString("yyyy-MM-dd")
+    Private today As String = DateTime.Now.ToString("yyyy-MM-dd")
     Private _trendChart As Chart
     Private _summaryStrip As TableLayoutPanel
     Private _valPembelian As Label
@@ -346,7 +346,7 @@ Public Class FDASHBOARD
     End Function
 
     ''' <summary>
-    ''' Any failure returns 0, so a failed query shows "Rp 0,-", the same as a day with no data. The
+    ''' Any failure shows the error message and returns 0. The
     ''' connection is closed in every case.
     ''' </summary>
     Private Function GetSumDecimal(sql As String, ParamArray prms() As MySqlParameter) As Decimal
@@ -360,7 +360,8 @@ Public Class FDASHBOARD
                     Decimal.TryParse(v.ToString(), result)
                 End If
             End Using
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
 
         Finally
             TutupDB()
@@ -536,6 +537,7 @@ Public Class FDASHBOARD
     ''' call opens and closes the database by itself.
     ''' </summary>
     Private Sub RefreshAll()
+        today = DateTime.Now.ToString("yyyy-MM-dd")
         datapembelian()
         datapelunasanpi()
         datapelunasansi()

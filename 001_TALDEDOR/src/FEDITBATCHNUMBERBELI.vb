@@ -167,9 +167,11 @@ Public Class FEDITBATCHNUMBERBELI
         Catch ex As Exception
             TutupDB()
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
         ' Each insert runs on its own connection. A failed row shows a message and the loop goes
         ' on, so the rows before and after it are still stored.
+        Dim gagal As Boolean = False
         For i = 0 To GridView1.RowCount - 1
             Try
                 bukaDB()
@@ -193,8 +195,12 @@ Public Class FEDITBATCHNUMBERBELI
             Catch ex As Exception
                 TutupDB()
                 MsgBox(ex.ToString)
+                gagal = True
             End Try
         Next
+        If gagal Then
+            Exit Sub
+        End If
         ' Passes the summed quantity back to the purchase form and refreshes its lists and
         ' subtotal.
         With My.MyProject.Forms.FEDITPEMBELIAN

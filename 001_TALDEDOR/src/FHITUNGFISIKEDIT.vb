@@ -177,10 +177,9 @@ Public Class FHITUNGFISIKEDIT
             Dim colLabaRugi As New GridColumn()
             colLabaRugi.FieldName = "labarugi"
             colLabaRugi.Caption = "labarugi"
-            colLabaRugi.UnboundType = DevExpress.Data.UnboundColumnType.Integer
+            colLabaRugi.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
             ' For example, hitung 8 against qty 10 gives selisih -2, and with hb 2500 labarugi is
-            ' -5000. The column is typed Integer, so it holds whole numbers and N2 only adds
-            ' decimals on screen.
+            ' -5000.
             colLabaRugi.UnboundExpression = "[hb] * [selisih]"
 
             GridView1.Columns.Add(colLabaRugi)
@@ -349,8 +348,8 @@ Public Class FHITUNGFISIKEDIT
     End Sub
 
     ''' <summary>
-    ''' Reads jumlahedit from the newest log row for this code. If there is none, editan keeps its
-    ''' current value. tanggal is written as yyyy-MM-dd HH:mm:ss, so ordering by it sorts
+    ''' Reads jumlahedit from the newest log row for this code. If there is none, editan starts
+    ''' from 0. tanggal is written as yyyy-MM-dd HH:mm:ss, so ordering by it sorts
     ''' chronologically.
     ''' </summary>
     Sub ambiledit()
@@ -358,6 +357,7 @@ Public Class FHITUNGFISIKEDIT
         bukaDB()
         sqlCommand.Connection = sqlConnection
         sqlCommand.CommandType = CommandType.Text
+        editan = 0
         sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1"
         sqlCommand.Parameters.Clear()
         sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text)
@@ -374,15 +374,16 @@ Public Class FHITUNGFISIKEDIT
         If Not EnsureTransaksiPeriodeTerbuka(dttanggal.Value, "Hitung Fisik") Then Return
 
         hitung()
+        If String.Equals(statushitungfisik, "NEW", StringComparison.OrdinalIgnoreCase) Then kodeotomatis()
         bukaDB()
         sqlCommand = New MySqlCommand("Select * from trhitungfisikheader where kodehf = @kodehf", sqlConnection)
         sqlCommand.Parameters.AddWithValue("@kodehf", txtkodepo.Text)
         sqlReader = sqlCommand.ExecuteReader
         sqlReader.Read()
 
-        ' Whether a header with this code already exists selects insert or update. Both branches
-        ' then replace all detail lines.
-        If Not sqlReader.HasRows Then
+        ' Whether a header with this code already exists selects insert or update, except that a
+        ' new document always inserts. Both branches then replace all detail lines.
+        If Not sqlReader.HasRows OrElse String.Equals(statushitungfisik, "NEW", StringComparison.OrdinalIgnoreCase) Then
             If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
 
             ' Tambah Master
@@ -400,6 +401,9 @@ Public Class FHITUNGFISIKEDIT
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+                Try : TutupDB() : Catch : End Try
+                Return
             End Try
             If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
 
@@ -456,9 +460,8 @@ Public Class FHITUNGFISIKEDIT
             If Not sqlReader Is Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             ' Edit Master
             Try
-                sqlCommand = New MySqlCommand("update trhitungfisikheader set tanggal = @tanggal, tanggalcreated = @tanggalcreated, tanggaledit = @tanggaledit, total = @total, keterangan = @keterangan, kodeakun = @kodeakun, kodedivisi = @kodedivisi where kodehf = @kodehf", sqlConnection)
+                sqlCommand = New MySqlCommand("update trhitungfisikheader set tanggal = @tanggal, tanggaledit = @tanggaledit, total = @total, keterangan = @keterangan, kodeakun = @kodeakun, kodedivisi = @kodedivisi where kodehf = @kodehf", sqlConnection)
                 sqlCommand.Parameters.AddWithValue("@tanggal", Format(dttanggal.Value, "yyyy-MM-dd HH:mm:ss"))
-                sqlCommand.Parameters.AddWithValue("@tanggalcreated", Format(Now, "yyyy-MM-dd HH:mm:ss"))
                 sqlCommand.Parameters.AddWithValue("@tanggaledit", Format(Now, "yyyy-MM-dd HH:mm:ss"))
                 sqlCommand.Parameters.AddWithValue("@total", CDbl(TextBox1.Text))
                 sqlCommand.Parameters.AddWithValue("@keterangan", txtketerangan.Text)
@@ -905,9 +908,9 @@ Public Class FHITUNGFISIKEDIT
         Try
             bukaDB()
             adapter = New MySqlDataAdapter("select kodebarang, barcode, namabarang, kategori, merk, sum(saldo) as qty, satuan, hb, namasupplier, kodelokasi, sum(saldo) as hitung FROM vwstockhitungfisikpertanggal where aktif = 'AKTIF' and tanggalfaktur < @tanggalfaktur group by kodebarang, kodelokasi", konek)
-            ' The cutoff is 00:00:01 on the day after the chosen date, so the whole chosen day is
+            ' The cutoff is 00:00:00 on the day after the chosen date, so the whole chosen day is
             ' included.
-            adapter.SelectCommand.Parameters.AddWithValue("@tanggalfaktur", Format(dttanggal.Value.AddDays(1), "yyyy-MM-dd 00:00:01"))
+            adapter.SelectCommand.Parameters.AddWithValue("@tanggalfaktur", Format(dttanggal.Value.AddDays(1), "yyyy-MM-dd 00:00:00"))
             table = New DataTable()
             adapter.Fill(table)
             GridControl1.DataSource = table

@@ -203,7 +203,7 @@ Public Class FINPUTHUTANGAWAL
     End Sub
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' A zero amount blocks Enter, so no empty entry is added.
-        If CDbl(TextBox1.Text) = 0 Then Exit Sub
+        If Not IsNumeric(TextBox1.Text) OrElse CDbl(TextBox1.Text) = 0 Then Exit Sub
 
         If e.KeyChar = Chr(13) Then
 
@@ -255,15 +255,15 @@ Public Class FINPUTHUTANGAWAL
         Call hitungsub()
     End Sub
     ''' <summary>
-    ''' For each row, deletes and reinserts the header, then the detail. Each statement reports its
-    ''' own error and does not stop the later steps. A purchase code listed twice ends with the
-    ''' values of its last row.
+    ''' For each row, deletes and reinserts the header, then the detail, in one transaction. A failing
+    ''' statement reports its error, rolls that row back and stops the save with the form left open.
+    ''' A purchase code listed twice ends with the values of its last row.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Only one open reader is allowed per connection, so it is closed before every command.
         If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         For I = 0 To LW.Items.Count - 1
-
+            Dim trans As MySqlTransaction = sqlConnection.BeginTransaction()
             Try
                 sqlCommand = New MySqlCommand("delete from trpiheader where kodepi = @kodepi", sqlConnection)
                 sqlCommand.Parameters.AddWithValue("@kodepi", LW.Items.Item(I).SubItems(0).Text)
@@ -272,6 +272,9 @@ Public Class FINPUTHUTANGAWAL
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+                trans.Rollback()
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             Try
@@ -289,6 +292,9 @@ Public Class FINPUTHUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+                trans.Rollback()
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
 
@@ -301,6 +307,9 @@ Public Class FINPUTHUTANGAWAL
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+                trans.Rollback()
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             Try
@@ -313,8 +322,12 @@ Public Class FINPUTHUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+                trans.Rollback()
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
+            trans.Commit()
 
         Next
 

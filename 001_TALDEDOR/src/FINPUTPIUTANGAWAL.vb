@@ -16,6 +16,7 @@ Public Class FINPUTPIUTANGAWAL
             End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Return
         End Try
         ' ValueMember is namapelanggan rather than the code, because ListView1_DoubleClick
         ' restores the selection from the name column.
@@ -161,7 +162,7 @@ Public Class FINPUTPIUTANGAWAL
     End Sub
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Enter adds the entry only when the amount is not zero.
-        If TextBox1.Text <> 0 Then
+        If IsNumeric(TextBox1.Text) AndAlso TextBox1.Text <> 0 Then
             If e.KeyChar = Chr(13) Then
                 Call isilistview()
                 Call hitungsub()
@@ -199,13 +200,15 @@ Public Class FINPUTPIUTANGAWAL
         ' example, a layer with qty_sisa 0 and qty_pakai 5 goes back to 5 and is marked OPEN.
         Using cmdUpdateLayer As New MySqlCommand(
         "UPDATE trfifo_layer l " &
-        "JOIN trfifo_consumption c ON c.layer_id = l.layer_id " &
+        "JOIN (SELECT layer_id, SUM(qty_pakai) AS qty_pakai " &
+        "      FROM trfifo_consumption " &
+        "      WHERE out_type = 'PENJUALAN' " &
+        "        AND out_no = @kodesi " &
+        "      GROUP BY layer_id) c ON c.layer_id = l.layer_id " &
         "SET l.qty_sisa = l.qty_sisa + c.qty_pakai, " &
         "    l.status_layer = CASE WHEN (l.qty_sisa + c.qty_pakai) > 0 THEN 'OPEN' ELSE l.status_layer END, " &
         "    l.updated_at = NOW(), " &
-        "    l.updated_by = @user " &
-        "WHERE c.out_type = 'PENJUALAN' " &
-        "  AND c.out_no = @kodesi",
+        "    l.updated_by = @user",
         sqlConnection)
 
             cmdUpdateLayer.Parameters.AddWithValue("@kodesi", nomorSi)
@@ -268,20 +271,34 @@ Public Class FINPUTPIUTANGAWAL
         Call hitungsub()
     End Sub
 
+    Private Sub batalkansimpan(trans As MySqlTransaction)
+        If sqlReader IsNot Nothing Then
+            If Not sqlReader.IsClosed Then sqlReader.Close()
+        End If
+        Try
+            trans.Rollback()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If sqlReader IsNot Nothing Then
             If Not sqlReader.IsClosed Then sqlReader.Close()
         End If
         Call bukaDB()
-        ' Every listed invoice is cleared and written again under the same kodesi. Each step has
-        ' its own Try, so a failing step shows a message and the loop goes on with the next step
-        ' and the next invoice. There is no transaction around them.
+        ' Every listed invoice is cleared and written again under the same kodesi, each invoice in
+        ' its own transaction. A failing step shows a message, that invoice is rolled back and
+        ' saving stops with the form left open.
         For i As Integer = 0 To ListView1.Items.Count - 1
             Dim nomorSi As String = ListView1.Items.Item(i).SubItems(0).Text
+            Dim trans As MySqlTransaction = sqlConnection.BeginTransaction()
             Try
                 RollbackFifoPenjualan(nomorSi)
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing Then
                 If Not sqlReader.IsClosed Then sqlReader.Close()
@@ -294,6 +311,8 @@ Public Class FINPUTPIUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing Then
                 If Not sqlReader.IsClosed Then sqlReader.Close()
@@ -305,6 +324,8 @@ Public Class FINPUTPIUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing Then
                 If Not sqlReader.IsClosed Then sqlReader.Close()
@@ -325,6 +346,8 @@ Public Class FINPUTPIUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing Then
                 If Not sqlReader.IsClosed Then sqlReader.Close()
@@ -344,10 +367,19 @@ Public Class FINPUTPIUTANGAWAL
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
             End Try
             If sqlReader IsNot Nothing Then
                 If Not sqlReader.IsClosed Then sqlReader.Close()
             End If
+            Try
+                trans.Commit()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+                batalkansimpan(trans)
+                Exit Sub
+            End Try
         Next
         If sqlReader IsNot Nothing Then
             If Not sqlReader.IsClosed Then sqlReader.Close()

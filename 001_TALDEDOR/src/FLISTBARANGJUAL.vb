@@ -28,7 +28,7 @@ Public Class FLISTBARANGJUAL
         filter()
         Try
             bukaDB()
-            Dim da As New MySqlDataAdapter("select * from vwbarangjual2", konek)
+            Dim da As New MySqlDataAdapter("select * from vwbarangjual2 " + aktif, konek)
             Dim dt As New DataTable
             da.Fill(dt)
 
@@ -107,6 +107,7 @@ Public Class FLISTBARANGJUAL
         data_record()
     End Sub
     Sub pilihan()
+        If GridView1.GetFocusedDataRow Is Nothing Then Exit Sub
         If transaksi = "SO" Then
             ' Item indexes follow the column order of vwbarangjual2, so changing that view's
             ' columns changes what is read here.

@@ -637,11 +637,18 @@ Public Class FPENGEMBALIAN
                 sqlCommand.Parameters.AddWithValue("@kodeakuntotal", LookUpEdit1.GetColumnValue("kodeakun").ToString)
                 ' Each statement runs through ExecuteReader, and the returned reader must be
                 ' closed before the connection accepts the next command. If a step fails, its
-                ' error is shown in a message box and the method continues with the next step.
+                ' error is shown in a message box. A failed header ends the save here; after any
+                ' other failed step the method continues with the next step.
                 sqlReader = sqlCommand.ExecuteReader
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If Not sqlReader Is Nothing Then
+                    If Not sqlReader.IsClosed Then
+                        sqlReader.Close()
+                    End If
+                End If
+                Exit Sub
             End Try
             If Not sqlReader Is Nothing Then
                 If Not sqlReader.IsClosed Then

@@ -271,6 +271,7 @@ Public Class FSETTINGHARGA
         ' rows would otherwise be counted in RowCount.
         endgrouping()
         bukaDB()
+        Dim trans As MySqlTransaction = sqlConnection.BeginTransaction()
         ' hapus master terlebih dahulu 
         For i As Integer = 0 To GridView1.RowCount - 1 Step 1
             ' menghapus barang berdasarkan tingkat harga
@@ -280,7 +281,7 @@ Public Class FSETTINGHARGA
                 End If
             End If
             Try
-                sqlCommand = New MySqlCommand("delete from msbarangkonversi where kodebarang = @kodebarang and satuan = @satuan and kodetingkat = @kodetingkat", sqlConnection)
+                sqlCommand = New MySqlCommand("delete from msbarangkonversi where kodebarang = @kodebarang and satuan = @satuan and kodetingkat = @kodetingkat", sqlConnection, trans)
                 ' The grid's kodebarang holds code-dash-name. The first 10 characters are taken as
                 ' the product code, so codes must be exactly 10 characters long.
                 sqlCommand.Parameters.AddWithValue("@kodebarang", Microsoft.VisualBasic.Left(GridView1.GetRowCellValue(i, "kodebarang").ToString, 10))
@@ -298,7 +299,7 @@ Public Class FSETTINGHARGA
             End If
         Next
 
-        ' Inserts run only after every delete. Errors are shown per row and the loop goes on.
+        ' Inserts run only after every delete. An insert error is shown and the whole save is rolled back.
         For i As Integer = 0 To GridView1.RowCount - 1 Step 1
             Try
                 ' The key is the code plus "-A" plus the row position, for example
@@ -320,7 +321,7 @@ Public Class FSETTINGHARGA
                 ' The percentage applies first, then the fixed amount. For example, persen 10,
                 ' rupiah 500 and harga 20000 give 1.10 × 20000 + 500 = 22500.
                 harga = ((100 + persen) / 100) * CDec(GridView1.GetRowCellValue(i, "harga").ToString) + rupiah
-                sqlCommand = New MySqlCommand("insert msbarangkonversi(kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat, ID) values(@kodebarang, @satuan, @konversi, @hbkonversi, @hjkonversi, @kodetingkat, @id)", sqlConnection)
+                sqlCommand = New MySqlCommand("insert msbarangkonversi(kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat, ID) values(@kodebarang, @satuan, @konversi, @hbkonversi, @hjkonversi, @kodetingkat, @id)", sqlConnection, trans)
                 sqlCommand.Parameters.AddWithValue("@kodebarang", Microsoft.VisualBasic.Left(GridView1.GetRowCellValue(i, "kodebarang").ToString, 10))
                 sqlCommand.Parameters.AddWithValue("@satuan", GridView1.GetRowCellValue(i, "satuan").ToString)
                 sqlCommand.Parameters.AddWithValue("@konversi", CDbl(GridView1.GetRowCellValue(i, "konversi").ToString))
@@ -333,6 +334,13 @@ Public Class FSETTINGHARGA
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                If Not sqlReader Is Nothing Then
+                    If Not sqlReader.IsClosed Then
+                        sqlReader.Close()
+                    End If
+                End If
+                trans.Rollback()
+                Exit Sub
             End Try
             If Not sqlReader Is Nothing Then
                 If Not sqlReader.IsClosed Then
@@ -340,6 +348,7 @@ Public Class FSETTINGHARGA
                 End If
             End If
         Next
+        trans.Commit()
         trhistori()
         Me.Close()
     End Sub

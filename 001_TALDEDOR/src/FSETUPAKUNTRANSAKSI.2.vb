@@ -80,14 +80,18 @@ Partial Public Class FSETUPAKUNTRANSAKSI
                 LOOKUPAKUNKREDIT.EditValue = sqlReader.Item("kodeakun")
             Loop
         End If
+        If sqlReader IsNot Nothing Then
+            If Not sqlReader.IsClosed Then
+                sqlReader.Close()
+            End If
+        End If
     End Sub
     ''' <summary>
     ''' Shows the running profit-and-loss balance account, which is stored under form 'LABA RUGI
     ''' BERJALAN' with deskripsi 'NERACA'.
     ''' </summary>
     Sub ISIAKUNLABARUGI()
-        ' This also closes a reader left open by an earlier loader, such as the credit-account
-        ' read at the end of ISIAKUNKASIR.
+        ' This also closes a reader left open by an earlier query on the shared connection.
         If sqlReader IsNot Nothing Then
             If Not sqlReader.IsClosed Then
                 sqlReader.Close()

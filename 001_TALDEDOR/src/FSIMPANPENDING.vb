@@ -8,6 +8,7 @@ Namespace TALDEDOR
 ''' </summary>
 Public Class FSIMPANPENDING
     Dim dttable As DataTable
+    Private simpangagal As Boolean
     Public namaperusahaan, alamatperusahaan, telp, email As String
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FLISTPELANGGAN.Show()
@@ -26,6 +27,7 @@ Public Class FSIMPANPENDING
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         SIMPAN()
+        If simpangagal Then Exit Sub
         AccessControlHelper.RefreshOpenFormDataRecord(GetType(FLISTPENJUALAN))
         Me.Close()
         ' The cashier's cart is emptied for the next sale in place of the parked one.
@@ -35,10 +37,11 @@ Public Class FSIMPANPENDING
 
     ''' <summary>
     ''' Saves the header first and then the lines. Each statement runs in its own Try, so a failing
-    ''' statement shows its message and the rest still run.
+    ''' line statement shows its message and the rest still run. A failing header stops the save.
     ''' </summary>
     Sub SIMPAN()
         Dim kodepelanggan As String
+        simpangagal = False
 
         ' A sale with no customer entered is stored under customer P00001.
         If txtkdpelanggan.Text = "" Then
@@ -81,6 +84,9 @@ Public Class FSIMPANPENDING
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                simpangagal = True
+                If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
+                Exit Sub
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
 
@@ -125,6 +131,7 @@ Public Class FSIMPANPENDING
                     ' A bad line is skipped with a message and the loop moves on, so the saved
                     ' lines can differ from the cart.
                     MsgBox(ex.ToString)
+                    simpangagal = True
                 End Try
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Next
@@ -151,6 +158,9 @@ Public Class FSIMPANPENDING
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                simpangagal = True
+                If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
+                Exit Sub
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Try
@@ -188,6 +198,7 @@ Public Class FSIMPANPENDING
                     sqlReader.Read()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
+                    simpangagal = True
                 End Try
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Next

@@ -1296,7 +1296,7 @@ Public Class FSTOCKGUDANG
                 ' Returns the qty taken by each orphan consumption and reopens the layer once it
                 ' has stock again.
                 Dim qRollbackLayer = "UPDATE trfifo_layer l " &
-                                     "JOIN tmp_orphan_consumption oc ON oc.layer_id = l.layer_id " &
+                                     "JOIN (SELECT layer_id, SUM(qty_pakai) AS qty_pakai FROM tmp_orphan_consumption GROUP BY layer_id) oc ON oc.layer_id = l.layer_id " &
                                      "SET l.qty_sisa = l.qty_sisa + oc.qty_pakai, " &
                                      "    l.status_layer = CASE WHEN (l.qty_sisa + oc.qty_pakai) > 0 THEN 'OPEN' ELSE l.status_layer END, " &
                                      "    l.updated_at = NOW(), " &
@@ -1553,7 +1553,7 @@ Public Class FSTOCKGUDANG
         Dim qty As Decimal = ToDecimalSafe(GridView1.GetRowCellValue(rowHandle, "QtyK"))
 
         GridView1.SetRowCellValue(rowHandle, "HPP", hpp)
-        GridView1.SetRowCellValue(rowHandle, "Total", qty * hpp)
+        GridView1.SetRowCellValue(rowHandle, "total", qty * hpp)
     End Sub
 
     ''' <summary>

@@ -48,7 +48,13 @@ Partial Public Class Form1
                 End Using
             End Using
 
-        Catch
+        Catch ex As Exception
+            PopupHelper.Show(
+                "Gagal memuat hak akses pengguna: " & ex.Message,
+                "Hak Akses",
+                MessageBoxButtons.OK,
+                MessageBoxIcon.Exclamation
+            )
         Finally
             TutupDB()
         End Try

@@ -420,10 +420,10 @@ Partial Public Class Form1
         ' straight away. In both cases FormClosing can still cancel.
         If HAKAKSES.Caption = "OWNER" Then
             TUTUPBUKUHARIAN.ShowDialog()
+            Me.Close()
         Else
             Me.Close()
         End If
-        Me.Close()
     End Sub
     Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         ' The role caption is compared trimmed and case-insensitively, and a null caption counts

@@ -10,9 +10,9 @@ namespace TALDEDOR
 {
     public static class AutoUpdateManager
     {
-        private const string DefaultVersionUrl = "http://updates.example/apossoftwarefull/Version.txt";
-        private const string DefaultZipUrl = "http://updates.example/apossoftwarefull/TALDEDOR.zip";
-        private const string DefaultSha256Url = "http://updates.example/apossoftwarefull/sha256.txt";
+        private const string DefaultVersionUrl = "https://updates.example/apossoftwarefull/Version.txt";
+        private const string DefaultZipUrl = "https://updates.example/apossoftwarefull/TALDEDOR.zip";
+        private const string DefaultSha256Url = "https://updates.example/apossoftwarefull/sha256.txt";
         private const string UpdaterExeName = "TALDEDORUpdater.exe";
         private const string TempUpdaterFolderName = "TALDEDOR_UPDATER_RUN";
 

@@ -1205,6 +1205,7 @@ namespace TALDEDOR
 				Exception ex2 = ex;
 				Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
+				return;
 			}
 			LookUpEdit lpdokter = this.LPDOKTER;
 			lpdokter.Properties.DataSource = null;
@@ -1238,6 +1239,7 @@ namespace TALDEDOR
 				Exception ex2 = ex;
 				Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
+				return;
 			}
 			LookUpEdit lppasien = this.LPPASIEN;
 			lppasien.Properties.DataSource = null;
@@ -1336,6 +1338,7 @@ namespace TALDEDOR
 				Exception ex2 = ex;
 				Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
+				return;
 			}
 			LookUpEdit lpakun = this.LPAKUN;
 			lpakun.Properties.DataSource = null;
@@ -1351,7 +1354,7 @@ namespace TALDEDOR
 
 		public void cari_barang()
 		{
-			string text = this.txtnmbarang.Text.Replace(" ", "%");
+			string text = this.txtnmbarang.Text.Replace("'", "''").Replace(" ", "%");
 			My.MyProject.Forms.FLISTHARGATINDAKKAN.GridView1.ActiveFilterString = string.Concat(new string[]
 			{
 				"[tindakkan] like '%",
@@ -1468,6 +1471,7 @@ namespace TALDEDOR
 					Exception ex2 = ex;
 					Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				try
@@ -1538,6 +1542,7 @@ namespace TALDEDOR
 					Exception ex8 = ex7;
 					Interaction.MsgBox(ex8.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				this.ambiledit();
@@ -1604,6 +1609,7 @@ namespace TALDEDOR
 				this.email = Koneksi.sr.ReadLine().Trim();
 			}
 			Koneksi.sr.Close();
+			Koneksi.sqlConnection.Close();
 			Koneksi.sqlConnection = new MySqlConnection(string.Concat(new string[]
 			{
 				"SERVER = '",
@@ -1718,6 +1724,7 @@ namespace TALDEDOR
 			Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 			Koneksi.sqlCommand.CommandType = CommandType.Text;
 			Koneksi.sqlCommand.Parameters.Clear();
+			Koneksi.editan = 0;
 			Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
 			Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", this.txtkodekonsultasi.Text);
 			Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();

@@ -36,7 +36,7 @@ namespace TALDEDOR
         {
             try
             {
-                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, id from vwpodetail where kodepo = @kodepo order by namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, id from vwpodetail where kodepo = @kodepo order by namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                 Koneksi.sqlAdapter = new MySqlDataAdapter(Koneksi.sqlCommand);
@@ -191,7 +191,7 @@ namespace TALDEDOR
 
         public void cari_barang()
         {
-            string key = txtnmbarang.Text.Replace(" ", "%");
+            string key = txtnmbarang.Text.Replace("'", "''").Replace(" ", "%");
             MyProject.Forms.FLISTBARANGBELI.GridView1.ActiveFilterString = "[NamaBarang] like '%" + key + "%' or [Barcode] like '%" + key + "%' ";
         }
 
@@ -316,7 +316,7 @@ namespace TALDEDOR
             ListView1.SelectedItems[0].Remove();
             lblitem.Text = Conversions.ToString(ListView1.Items.Count);
             hitungsub();
-            lbltotal.Text = Strings.Format(totalbayar + Conversions.ToDecimal(txtbiaya.Text), "###,###.##");
+            lbltotal.Text = Strings.Format(totalbayar + Conversions.ToDecimal(txtbiaya.Text), "#,##0.##");
         }
 
         public void isilookupgudang()
@@ -366,6 +366,7 @@ namespace TALDEDOR
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
+            Koneksi.editan = 0;
             Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
             Koneksi.sqlCommand.Parameters.Clear();
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);
@@ -461,12 +462,15 @@ namespace TALDEDOR
                     var err = ex;
                     Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trpodetail where kodepo = @kodepo", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trpodetail where kodepo = @kodepo", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -477,6 +481,9 @@ namespace TALDEDOR
                     var err = ex;
                     Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();
@@ -486,7 +493,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trpodetail(kodepo, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepo, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @ppn, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trpodetail(kodepo, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepo, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @ppn, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", ListView1.Items[l].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToDecimal(ListView1.Items[l].SubItems[2].Text));
@@ -513,12 +520,16 @@ namespace TALDEDOR
                         var err = ex;
                         Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
 
                     Koneksi.sqlReader.Close();
                 }
 
                 Koneksi.sqlReader.Close();
+                trans.Commit();
                 tambahtrhistori();
             }
             else
@@ -545,13 +556,16 @@ namespace TALDEDOR
                     var err = ex;
                     Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();
                 Koneksi.sqlReader.Close();
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trpodetail where kodepo = @kodepo", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trpodetail where kodepo = @kodepo", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -562,6 +576,9 @@ namespace TALDEDOR
                     var err = ex;
                     Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();
@@ -571,7 +588,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trpodetail(kodepo, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepo, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @ppn, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trpodetail(kodepo, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepo, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @ppn, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", ListView1.Items[m].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToDecimal(ListView1.Items[m].SubItems[2].Text));
@@ -598,12 +615,16 @@ namespace TALDEDOR
                         var err = ex;
                         Interaction.MsgBox(err.ToString(), MsgBoxStyle.OkOnly, null);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
 
                     Koneksi.sqlReader.Close();
                 }
 
                 Koneksi.sqlReader.Close();
+                trans.Commit();
                 edittrhistori();
             }
 

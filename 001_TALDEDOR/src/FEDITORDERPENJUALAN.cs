@@ -1394,7 +1394,7 @@ namespace TALDEDOR
 		{
 			try
 			{
-				Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, format(qty,0), satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
+				Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
 				Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", this.txtkodepo.Text);
 				Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 				Koneksi.sqlAdapter = new MySqlDataAdapter(Koneksi.sqlCommand);
@@ -1583,7 +1583,7 @@ namespace TALDEDOR
 		}
 		public void cari_barang()
 		{
-			string filterString = this.txtnmbarang.Text.Replace(" ", "%");
+			string filterString = this.txtnmbarang.Text.Replace(" ", "%").Replace("'", "''");
 			TALDEDOR.My.MyProject.Forms.FLISTBARANGJUAL.GridView1.ActiveFilterString = "[NamaBarang] like '%" + filterString + "%' or [Barcode] like '%" + filterString + "%' ";
 		}
 		public void hitungpajakdetail()
@@ -1663,7 +1663,7 @@ namespace TALDEDOR
 		{
 			if (e.KeyChar == '\r')
 			{
-				if (Operators.CompareString(this.cbosatuan.Text, "", false) == 0)
+				if (Operators.CompareString(this.cbosatuan.Text, "", false) == 0 && this.cbosatuan.Properties.Items.Count > 0)
 				{
 					this.cbosatuan.Text = Conversions.ToString(this.cbosatuan.Properties.Items[0]);
 				}
@@ -1819,6 +1819,7 @@ namespace TALDEDOR
 			Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 			Koneksi.sqlCommand.CommandType = CommandType.Text;
 			Koneksi.sqlCommand.Parameters.Clear();
+			Koneksi.editan = 0;
 			Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
 			Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", this.txtkodepo.Text);
 			Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
@@ -1998,9 +1999,9 @@ namespace TALDEDOR
 						Koneksi.sqlReader.Close();
 					}
 					Koneksi.sqlReader.Close();
+					this.edittrhistori();
 				}
 				Koneksi.sqlReader.Close();
-				this.edittrhistori();
 				My.MyProject.Forms.FLISTORDERPENJUALAN.data_record();
 				base.Close();
 			}

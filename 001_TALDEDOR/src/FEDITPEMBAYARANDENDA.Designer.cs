@@ -907,6 +907,7 @@ namespace TALDEDOR
           ProjectData.SetProjectError(ex);
           int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
           ProjectData.ClearProjectError();
+          return;
         }
         Koneksi.sqlReader.Close();
         try
@@ -924,6 +925,7 @@ namespace TALDEDOR
         }
         Koneksi.sqlReader.Close();
         int num1 = checked (this.ListView1.Items.Count - 1);
+        bool[] gagal = new bool[this.ListView1.Items.Count];
         int index1 = 0;
         while (index1 <= num1)
         {
@@ -940,6 +942,7 @@ namespace TALDEDOR
           catch (Exception ex)
           {
             ProjectData.SetProjectError(ex);
+            gagal[index1] = true;
             int num2 = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
             ProjectData.ClearProjectError();
           }
@@ -951,6 +954,7 @@ namespace TALDEDOR
         int index2 = 0;
         while (index2 <= num3)
         {
+          if (!gagal[index2])
           try
           {
             Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("update trdendadetail set status = 'LUNAS' where kodedenda = @kodedenda and angsuranke = @angsuranke and kodepeminjam = @kodepeminjam", Koneksi.sqlConnection);

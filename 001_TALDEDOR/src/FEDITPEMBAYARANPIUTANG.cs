@@ -169,7 +169,7 @@ namespace TALDEDOR
                     {
                         Koneksi.sqlCommand = new MySqlCommand("insert into trbgmasuk(kodebg, tanggalcreated, tanggaljatuhtempo, kepada, nominal, kodesh, kodeakun, status) values(@kodebg, @tanggalcreated, @tanggaljatuhtempo, @kepada, @nominal, @kodesh, '', 'KREDIT')", Koneksi.sqlConnection);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodebg", txtnobg.Text);
-                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaljatuhtempo", Strings.Format(dtjatuhtempobg.Value, "yyyy-MM-dd"));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kepada", txttujuanbg.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@nominal", Conversions.ToDecimal(txtnominalbg.Text));
@@ -222,6 +222,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
+                return;
             }
             DevExpress.XtraEditors.LookUpEdit with = lookupakun1;
             with.Properties.DataSource = null;
@@ -236,7 +237,7 @@ namespace TALDEDOR
 
         public void cari_nota()
         {
-            string s = txtkodepi.Text.Replace(" ", "%");
+            string s = txtkodepi.Text.Replace(" ", "%").Replace("'", "''");
             My.MyProject.Forms.FLISTPIUTANG.GridView1.ActiveFilterString = "[namapelanggan] like '%" + s + "%' or [kodesi] like '%" + s + "%' ";
         }
 
@@ -366,7 +367,7 @@ namespace TALDEDOR
         public void ubahstatus()
         {
             Koneksi.sqlReader.Close();
-            int num = ListView1.Items.Count - 1;
+            int num = 0;
             for (int i = 0; i <= num; i++)
             {
                 try
@@ -633,6 +634,7 @@ namespace TALDEDOR
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
+            Koneksi.editan = 0;
             Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
             Koneksi.sqlCommand.Parameters.Clear();
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodeph.Text);
@@ -664,8 +666,8 @@ namespace TALDEDOR
                     Koneksi.sqlCommand = new MySqlCommand("insert into trshheader( kodesh, tanggal, tanggalcreated, tanggaledit, subtotal, potongan, bayar, kodeakun, denganbg, kodeakunpotongan) values(@kodesh, @tanggal, @tanggalcreated, @tanggaledit, @subtotal, @potongan, @bayar, @kodeakun, @denganbg, @kodeakunpotongan)", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodesh", txtkodeph.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(dttanggal.Value, "yyyy-MM-dd HH:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@subtotal", Conversions.ToDecimal(lblsubtotal.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@potongan", Conversions.ToDecimal(txtpotongan.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@bayar", Conversions.ToDecimal(txttotalhutang.Text));
@@ -678,6 +680,7 @@ namespace TALDEDOR
                 catch (Exception exception1)
                 {
                     Interaction.MsgBox(exception1.ToString(), MsgBoxStyle.OkOnly, null);
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 try
@@ -727,7 +730,7 @@ namespace TALDEDOR
                         Koneksi.sqlReader.Close();
                         Koneksi.sqlCommand = new MySqlCommand("update trsiheader set status = @status, tanggaledit = @tanggaledit where kodesi = @kodesi", Koneksi.sqlConnection);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@status", ListView1.CheckedItems[j].SubItems[8].Text);
-                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", ListView1.CheckedItems[j].SubItems[0].Text);
                         Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                         Koneksi.sqlReader.Read();
@@ -751,7 +754,7 @@ namespace TALDEDOR
                 {
                     Koneksi.sqlCommand = new MySqlCommand("update trshheader set tanggal = @tanggal, tanggaledit=@tanggaledit, subtotal=@subtotal, potongan=@potongan, bayar =@bayar, kodeakun =@kodeakun, denganbg = @denganbg, kodeakunpotongan = @kodeakunpotongan, kodedivisi = @kodedivisi where kodesh = @kodesh", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(dttanggal.Value, "yyyy-MM-dd HH:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@subtotal", Conversions.ToDecimal(lblsubtotal.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@potongan", Conversions.ToDecimal(txtpotongan.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@bayar", Conversions.ToDecimal(txttotalhutang.Text));
@@ -766,6 +769,7 @@ namespace TALDEDOR
                 catch (Exception exception9)
                 {
                     Interaction.MsgBox(exception9.ToString(), MsgBoxStyle.OkOnly, null);
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 try
@@ -815,7 +819,7 @@ namespace TALDEDOR
                         Koneksi.sqlReader.Close();
                         Koneksi.sqlCommand = new MySqlCommand("update trsiheader set status = @status, tanggaledit = @tanggaledit where kodesi = @kodesi", Koneksi.sqlConnection);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@status", ListView1.CheckedItems[j].SubItems[8].Text);
-                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", ListView1.CheckedItems[j].SubItems[0].Text);
                         Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                         Koneksi.sqlReader.Read();

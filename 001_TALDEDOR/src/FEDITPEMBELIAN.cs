@@ -2911,7 +2911,7 @@ namespace TALDEDOR
             try
             {
                 Koneksi.bukaDB();
-                Koneksi.sqlCommand = new MySqlCommand("select a.kodebarang, b.namabarang, a.qty, a.satuan, format(a.hargasatuan,0), a.diskon1, a.diskon2, a.diskon3, format(a.potongan,0), format(a.hargatotal,0), a.PPN, a.pajakdetail, a.kodeakunpenjualan, a.kodeakunhpp, a.kodeakunpersediaan, a.konversi, a.kodeakunpotongan, a.kodelokasi, a.sisastock, a.hbterakhir, a.hpp, a.ID from trpidetail a inner join msbarang b on a.kodebarang = b.kodebarang where a.kodepi = @kodepi order by b.namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select a.kodebarang, b.namabarang, a.qty, a.satuan, a.hargasatuan, a.diskon1, a.diskon2, a.diskon3, a.potongan, a.hargatotal, a.PPN, a.pajakdetail, a.kodeakunpenjualan, a.kodeakunhpp, a.kodeakunpersediaan, a.konversi, a.kodeakunpotongan, a.kodelokasi, a.sisastock, a.hbterakhir, a.hpp, a.ID from trpidetail a inner join msbarang b on a.kodebarang = b.kodebarang where a.kodepi = @kodepi order by b.namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodepi", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                 Koneksi.sqlAdapter = new MySqlDataAdapter(Koneksi.sqlCommand);
@@ -2947,7 +2947,7 @@ namespace TALDEDOR
             try
             {
                 Koneksi.bukaDB();
-                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodeakunpotongan, kodelokasi, sisastock, hbterakhir, hpp, ID from vwpodetail where kodepo = @kodepo order by namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodeakunpotongan, kodelokasi, sisastock, hbterakhir, hpp, ID from vwpodetail where kodepo = @kodepo order by namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodepo", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                 Koneksi.sqlAdapter = new MySqlDataAdapter(Koneksi.sqlCommand);
@@ -2986,6 +2986,7 @@ namespace TALDEDOR
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                 Koneksi.sqlCommand.CommandType = CommandType.Text;
+                Koneksi.editan = 0;
                 Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
                 Koneksi.sqlCommand.Parameters.Clear();
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);
@@ -3176,7 +3177,7 @@ namespace TALDEDOR
                         updateHeaderCommand.Parameters.AddWithValue("@kodeakunpajak", kodeakunppn);
                         updateHeaderCommand.Parameters.AddWithValue("@kodeakuntotal", kodeakuntotal);
                         updateHeaderCommand.Parameters.AddWithValue("@kodedivisi", ((DevExpress.XtraBars.BarItem)My.MyProject.Forms.Form1.divisi).Caption);
-                        updateHeaderCommand.Parameters.AddWithValue("@tanggalmasuk", Strings.Format(tanggalmasuk.Value, "yyyy-MM-dd"));
+                        updateHeaderCommand.Parameters.AddWithValue("@tanggalmasuk", Strings.Format(tanggalmasuk.Value, "yyyy-MM-dd HH:mm:ss"));
                         updateHeaderCommand.Parameters.AddWithValue("@subtotal", Conversions.ToDecimal(lblsubtotal.Text));
                         updateHeaderCommand.Parameters.AddWithValue("@dpp", decimal.Subtract(Conversions.ToDecimal(lblsubtotal.Text), Conversions.ToDecimal(txtbiaya.Text)));
                         updateHeaderCommand.Parameters.AddWithValue("@pajak", Conversions.ToDecimal(lblpajak.Text));

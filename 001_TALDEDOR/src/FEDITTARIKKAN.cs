@@ -79,6 +79,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
+                return;
             }
 
 
@@ -107,6 +108,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
+                return;
             }
 
 
@@ -135,6 +137,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
+                return;
             }
 
             var lookup = lookupakun;
@@ -198,6 +201,7 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
+                    return;
                 }
             }
             if (Koneksi.sqlReader.HasRows)
@@ -223,6 +227,7 @@ namespace TALDEDOR
                 catch (Exception ex2)
                 {
                     Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
+                    return;
                 }
             }
             Koneksi.sqlReader.Close();
@@ -232,8 +237,8 @@ namespace TALDEDOR
 
         private void lookupeditjenis_EditValueChanged(object sender, EventArgs e)
         {
-            TextBox1.Text = lookupeditjenis.GetColumnValue("minimal").ToString();
-            kodeakun = lookupeditjenis.GetColumnValue("kodeakunsimpan").ToString();
+            TextBox1.Text = Conversions.ToString(lookupeditjenis.GetColumnValue("minimal"));
+            kodeakun = Conversions.ToString(lookupeditjenis.GetColumnValue("kodeakunsimpan"));
         }
         private void lookupeditanggota_TextChanged(object sender, EventArgs e)
         {
@@ -247,6 +252,8 @@ namespace TALDEDOR
 
         private void TextBox1_Leave(object sender, EventArgs e)
         {
+            if (!Information.IsNumeric(TextBox1.Text))
+                return;
             decimal tarikkan = Conversions.ToDecimal(TextBox1.Text);
             decimal saldo = Conversions.ToDecimal(lblsaldo.Text);
             if (tarikkan > saldo)

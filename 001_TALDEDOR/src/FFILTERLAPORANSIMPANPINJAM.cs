@@ -87,6 +87,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                return;
             }
 
             LOOKUPANGGOTA.Properties.DataSource = null;
@@ -115,6 +116,7 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                return;
             }
 
             LOOKUPPEMINJAM.Properties.DataSource = null;
@@ -143,13 +145,14 @@ namespace TALDEDOR
             catch (Exception ex)
             {
                 Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                return;
             }
 
             LOOKUPUNITKERJA.Properties.DataSource = null;
             LOOKUPUNITKERJA.Properties.DataSource = tabel_unit;
             LOOKUPUNITKERJA.Properties.ValueMember = tabel_unit.Columns[0].ColumnName;
             LOOKUPUNITKERJA.Properties.DisplayMember = tabel_unit.Columns[0].ColumnName;
-            LOOKUPUNITKERJA.Properties.AutoSearchColumnIndex = 1;
+            LOOKUPUNITKERJA.Properties.AutoSearchColumnIndex = 0;
             LOOKUPUNITKERJA.Properties.BestFitMode = DevExpress.XtraEditors.Controls.BestFitMode.BestFit;
             LOOKUPUNITKERJA.Properties.BestFit();
             Koneksi.sqlReader.Close();

@@ -36,6 +36,7 @@ namespace TALDEDOR
         private string d;
         private string k;
         private string id;
+        private bool detailtersimpan;
 
         public FHITUNGFISIK()
         {
@@ -329,11 +330,15 @@ namespace TALDEDOR
             kodeotomatis();
             data_record();
             isilookupakun();
+            if (GridControl1.DataSource == null)
+            {
+                return;
+            }
 
             GridColumn kolomSelisih = new GridColumn();
             kolomSelisih.FieldName = "selisih";
             kolomSelisih.Caption = "selisih";
-            kolomSelisih.UnboundType = UnboundColumnType.Integer;
+            kolomSelisih.UnboundType = UnboundColumnType.Decimal;
             kolomSelisih.UnboundExpression = "[hitung] - [qty]";
             GridView1.Columns.Add(kolomSelisih);
             kolomSelisih.VisibleIndex = 11;
@@ -342,7 +347,7 @@ namespace TALDEDOR
             GridColumn kolomLabaRugi = new GridColumn();
             kolomLabaRugi.FieldName = "labarugi";
             kolomLabaRugi.Caption = "labarugi";
-            kolomLabaRugi.UnboundType = UnboundColumnType.Integer;
+            kolomLabaRugi.UnboundType = UnboundColumnType.Decimal;
             kolomLabaRugi.UnboundExpression = "[HB] * [selisih]";
             GridView1.Columns.Add(kolomLabaRugi);
             kolomLabaRugi.VisibleIndex = 12;
@@ -459,6 +464,7 @@ namespace TALDEDOR
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = System.Data.CommandType.Text;
+            Koneksi.editan = 0;
             Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
             Koneksi.sqlCommand.Parameters.Clear();
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);
@@ -475,9 +481,11 @@ namespace TALDEDOR
 
         private void simpandetail()
         {
+            MySqlTransaction transaksi = Koneksi.sqlConnection.BeginTransaction();
             try
             {
                 Koneksi.sqlCommand = new MySqlCommand("delete from trhitungfisikdetail where kodehf = @kodehf", Koneksi.sqlConnection);
+                Koneksi.sqlCommand.Transaction = transaksi;
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodehf", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                 Koneksi.sqlReader.Read();
@@ -493,6 +501,7 @@ namespace TALDEDOR
                 try
                 {
                     Koneksi.sqlCommand = new MySqlCommand("insert into trhitungfisikdetail(kodehf, kodebarang, qtyawal, qtyfisik, selisih, satuan, harga, totalharga, konversi, kodeakun, kodelokasi)  values (@kodehf, @kodebarang, @qtyawal, @qtyfisik, @selisih, @satuan, @harga, @totalharga, '1', @kodeakun, @kodelokasi)", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand.Transaction = transaksi;
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodehf", txtkodepo.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", GridView1.GetRowCellValue(i, "kodebarang").ToString());
                     Koneksi.sqlCommand.Parameters.AddWithValue("@qtyawal", Conversions.ToDouble(GridView1.GetRowCellValue(i, "qty").ToString()));
@@ -509,10 +518,16 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     Interaction.MsgBox(ex.ToString());
+                    Koneksi.sqlReader.Close();
+                    transaksi.Rollback();
+                    detailtersimpan = false;
+                    return;
                 }
                 Koneksi.sqlReader.Close();
             }
             Koneksi.sqlReader.Close();
+            transaksi.Commit();
+            detailtersimpan = true;
         }
 
         private void Button1_Click(object sender, EventArgs e)
@@ -543,9 +558,14 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     Interaction.MsgBox(ex.ToString());
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 simpandetail();
+                if (!detailtersimpan)
+                {
+                    return;
+                }
                 tambahtrhistori();
             }
             else
@@ -553,9 +573,8 @@ namespace TALDEDOR
                 Koneksi.sqlReader.Close();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("update trhitungfisikheader set tanggal = @tanggal, tanggalcreated = @tanggalcreated, tanggaledit = @tanggaledit, total = @total, keterangan = @keterangan, kodeakun = @kodeakun, kodedivisi = @kodedivisi where kodehf = @kodehf", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("update trhitungfisikheader set tanggal = @tanggal, tanggaledit = @tanggaledit, total = @total, keterangan = @keterangan, kodeakun = @kodeakun, kodedivisi = @kodedivisi where kodehf = @kodehf", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(dttanggal.Value, "yyyy-MM-dd HH:mm:ss"));
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalcreated", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@total", Conversions.ToDouble(TextBox1.Text));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@keterangan", txtketerangan.Text);
@@ -571,6 +590,10 @@ namespace TALDEDOR
                 }
                 Koneksi.sqlReader.Close();
                 simpandetail();
+                if (!detailtersimpan)
+                {
+                    return;
+                }
             }
             Koneksi.sqlReader.Close();
             Koneksi.kodeprint = txtkodepo.Text;

@@ -228,6 +228,8 @@ namespace TALDEDOR
                     var exception2 = exception1;
                     Interaction.MsgBox(exception2.ToString());
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
             }
@@ -246,6 +248,8 @@ namespace TALDEDOR
                 var exception4 = exception3;
                 Interaction.MsgBox(exception4.ToString());
                 ProjectData.ClearProjectError();
+                Koneksi.sqlReader.Close();
+                return;
             }
             Koneksi.sqlReader.Close();
 

@@ -580,7 +580,7 @@ namespace TALDEDOR
             try
             {
                 Koneksi.bukaDB();
-                var adapter = new MySql.Data.MySqlClient.MySqlDataAdapter("select * from vwbarangjual2 where qtyk <> 0 UNION ALL select * from vwbarangjual2 where jenis = 'JASA'", Koneksi.konek);
+                var adapter = new MySql.Data.MySqlClient.MySqlDataAdapter("select * from vwbarangjual2 " + aktif + " and (qtyk <> 0 or jenis = 'JASA')", Koneksi.konek);
                 var table = new DataTable();
                 adapter.Fill(table);
                 GridControl1.DataSource = table;
@@ -606,11 +606,21 @@ namespace TALDEDOR
             data_record();
         }
 
+        protected override void OnVisibleChanged(EventArgs e)
+        {
+            if (Visible)
+                sudahdipilih = false;
+            base.OnVisibleChanged(e);
+        }
+
         public void pilihan()
         {
+            if (sudahdipilih)
+                return;
             var row = GridView1.GetFocusedDataRow();
             if (row != null)
             {
+                sudahdipilih = true;
                 TALDEDOR.My.MyProject.Forms.FKASIR2.txtnamabarang.Text = row["NamaBarang"].ToString();
                 Koneksi.kodebarang = row["KodeBarang"].ToString();
                 TALDEDOR.My.MyProject.Forms.FKASIR2.txtkodebarang.Text = Koneksi.kodebarang;
@@ -679,5 +689,6 @@ namespace TALDEDOR
         // ===== Backing fields / state =====
         private DataTable dttable;
         private string aktif;
+        private bool sudahdipilih;
     }
 }

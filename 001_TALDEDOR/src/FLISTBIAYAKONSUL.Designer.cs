@@ -1436,19 +1436,22 @@ namespace TALDEDOR
 		}
 		private void FLISTBIAYAKONSUL_Load(System.Object sender, System.EventArgs e)
 		{
-			this.CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+			this.CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
 			this.TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
 			this.data_record();
 			this.button();
 			var temp = this.GridView1;
 			temp.ShowFindPanel();
 			temp.OptionsView.ShowFooter = true;
-			temp.Columns["biaya"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "biaya", "{0:n2}");
-			temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "biaya", temp.Columns["biaya"], "{0:n2}");
-			temp.Columns["ppn"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "ppn", "{0:n2}");
-			temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "ppn", temp.Columns["ppn"], "{0:n2}");
-			temp.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
-			temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", temp.Columns["total"], "{0:n2}");
+			if (temp.Columns["biaya"] != null)
+			{
+				temp.Columns["biaya"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "biaya", "{0:n2}");
+				temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "biaya", temp.Columns["biaya"], "{0:n2}");
+				temp.Columns["ppn"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "ppn", "{0:n2}");
+				temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "ppn", temp.Columns["ppn"], "{0:n2}");
+				temp.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
+				temp.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", temp.Columns["total"], "{0:n2}");
+			}
 			temp = null;
 			this.GridControl1.ContextMenuStrip = this.ContextMenuStrip1;
 		}
@@ -1478,6 +1481,10 @@ namespace TALDEDOR
 		
 		private void BTNEDIT_ItemClick(System.Object sender, DevExpress.XtraBars.ItemClickEventArgs e)
 		{
+			if (this.GridView1.GetFocusedDataRow() == null)
+			{
+				return;
+			}
 			My.MyProject.Forms.FEDITBIAYAKONSULTASIDOKTER.Show();
 			My.MyProject.Forms.FEDITBIAYAKONSULTASIDOKTER.Focus();
 			My.MyProject.Forms.FEDITBIAYAKONSULTASIDOKTER.txtkodekonsultasi.Text = this.GridView1.GetFocusedDataRow()["kodekonsultasi"].ToString();
@@ -1493,6 +1500,10 @@ namespace TALDEDOR
 		
 		private void BTNHAPUS_ItemClick(System.Object sender, DevExpress.XtraBars.ItemClickEventArgs e)
 		{
+			if (this.GridView1.GetFocusedDataRow() == null)
+			{
+				return;
+			}
 			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah Biaya Konsultasi Dokter " + Conversions.ToString(this.GridView1.GetFocusedDataRow()["kodekonsultasi"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null))) == 6)
 			{
 				Koneksi.sqlReader.Close();
@@ -1510,6 +1521,7 @@ namespace TALDEDOR
 					Exception ex = ex1;
 					Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				try

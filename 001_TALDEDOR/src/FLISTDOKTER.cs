@@ -331,6 +331,10 @@ namespace TALDEDOR
 
         private void bredit_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             Koneksi.editan = -1;
             FEDITDOKTER fEDITDOKTER = new FEDITDOKTER();
             fEDITDOKTER.txtkddokter.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[0]);
@@ -379,6 +383,10 @@ namespace TALDEDOR
 
         private void brhapus_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             if (Interaction.MsgBox("Apakah DOKTER " + GridView1.GetFocusedDataRow()["namadokter"] + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
@@ -405,6 +413,8 @@ namespace TALDEDOR
                 {
                     Exception ex4 = ex;
                     Interaction.MsgBox(ex4.ToString());
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 hapustrhistori();

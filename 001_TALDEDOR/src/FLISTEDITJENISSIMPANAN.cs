@@ -81,7 +81,7 @@ namespace TALDEDOR
 					Koneksi.sqlCommand.Parameters.AddWithValue("@minimal", Conversions.ToString(Conversions.ToDecimal(this.TextBox1.Text)));
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kunci", this.kunci);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@persen", Conversions.ToString(Conversions.ToDecimal(this.TextBox2.Text)));
-					Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateAndTime.Now, "yyyy-MM-dd hh:mm:ss"));
+					Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
 					Koneksi.sqlCommand.Parameters.AddWithValue("@akun", this.lookupakun.GetColumnValue("kodeakun").ToString());
 					Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 					Koneksi.sqlReader.Read();
@@ -91,6 +91,7 @@ namespace TALDEDOR
 					ProjectData.SetProjectError(ex);
 					Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					return;
 				}
 			}
 			if (Koneksi.sqlReader.HasRows)
@@ -114,6 +115,7 @@ namespace TALDEDOR
 					ProjectData.SetProjectError(ex4);
 					Interaction.MsgBox(ex4.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					return;
 				}
 			}
 			Koneksi.sqlReader.Close();
@@ -139,6 +141,7 @@ namespace TALDEDOR
 				ProjectData.SetProjectError(ex);
 				Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
+				return;
 			}
 			DevExpress.XtraEditors.LookUpEdit lookUpEdit = this.lookupakun;
 			lookUpEdit.Properties.DataSource = null;

@@ -181,6 +181,8 @@ namespace TALDEDOR
         {
             if (Operators.CompareString(Koneksi.transaksi, "TINDAKKAN", false) == 0)
             {
+                if (GridView1.GetFocusedDataRow() is null)
+                    return;
                 Koneksi.kodetindakkan = GridView1.GetFocusedDataRow()["kodetindakkan"].ToString();
                 TALDEDOR.My.MyProject.Forms.FEDITBIAYAKONSULTASIDOKTER.txtnmbarang.Text = GridView1.GetFocusedDataRow()["tindakkan"].ToString();
                 TALDEDOR.My.MyProject.Forms.FEDITBIAYAKONSULTASIDOKTER.txtharga.Text = GridView1.GetFocusedDataRow()["biaya"].ToString();

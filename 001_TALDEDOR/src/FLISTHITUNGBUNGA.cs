@@ -1156,6 +1156,8 @@ namespace TALDEDOR
 
         private void BarButtonItem14_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (this.GridView1.GetFocusedDataRow() == null)
+                return;
             if (Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah kode bunga ", this.GridView1.GetFocusedDataRow()["kodebunga"]), " Akan dihapus?"), MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.sqlReader.Close();
@@ -1172,6 +1174,8 @@ namespace TALDEDOR
                     var exception = ex;
                     Interaction.MsgBox(exception.ToString());
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 try

@@ -13,6 +13,7 @@ using DevExpress.XtraGrid.Views.Base;
 using DevExpress.XtraGrid.Views.Grid;
 using System.Drawing;
 using System.Diagnostics;
+using System.Globalization;
 using System.Windows.Forms;
 using TALDEDOR.My;
 using TALDEDOR.My.Resources;
@@ -582,17 +583,24 @@ namespace TALDEDOR
 
 		private void FLISTIPUTPINJAMAN_Load(object sender, EventArgs e)
 		{
-			CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+			CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", CultureInfo.InvariantCulture));
 			TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
 			data_record();
 			GridView1.OptionsView.ShowFooter = true;
-			GridView1.Columns["jumlah"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", "{0:n2}");
-			GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", GridView1.Columns["jumlah"], "{0:n2}");
+			if (GridView1.Columns["jumlah"] != null)
+			{
+				GridView1.Columns["jumlah"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", "{0:n2}");
+				GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", GridView1.Columns["jumlah"], "{0:n2}");
+			}
 			GridControl1.ContextMenuStrip = ContextMenuStrip1;
 		}
 
 		private void BarButtonItem13_ItemClick(object sender, ItemClickEventArgs e)
 		{
+			if (GridView1.GetFocusedDataRow() == null)
+			{
+				return;
+			}
 			Koneksi.bukaDB();
 			Koneksi.sqlCommand = new MySqlCommand("Select * from trangsuran where kodepinjaman = @kodepinjaman and status = 'LUNAS'", Koneksi.sqlConnection);
 			Koneksi.sqlCommand.Parameters.AddWithValue("@kodepinjaman", GridView1.GetFocusedDataRow()[0].ToString());
@@ -633,6 +641,10 @@ namespace TALDEDOR
 
 		private void BarButtonItem14_ItemClick(object sender, ItemClickEventArgs e)
 		{
+			if (GridView1.GetFocusedDataRow() == null)
+			{
+				return;
+			}
 			Koneksi.sqlReader.Close();
 			if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah kodepinjaman " + Conversions.ToString(GridView1.GetFocusedDataRow()["kodepinjaman"]) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
 			{
@@ -661,6 +673,8 @@ namespace TALDEDOR
 					Exception ex2 = ex;
 					Interaction.MsgBox(ex2.ToString());
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				Koneksi.sqlReader.Close();

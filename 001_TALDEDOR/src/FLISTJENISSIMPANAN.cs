@@ -360,6 +360,8 @@ namespace TALDEDOR
 
         private void BTNEDIT_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+                return;
             FLISTEDITJENISSIMPANAN fEditJenisSimpanan = new FLISTEDITJENISSIMPANAN()
             {
                 txtkodesupplier =
@@ -395,6 +397,8 @@ namespace TALDEDOR
         private void BTNHAPUS_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             Koneksi.sqlReader.Close();
+            if (GridView1.GetFocusedDataRow() == null)
+                return;
             if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah jenissimpanan " + Conversions.ToString(GridView1.GetFocusedDataRow()["jenissimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null))) == 6d)
             {
                 Koneksi.bukaDB();

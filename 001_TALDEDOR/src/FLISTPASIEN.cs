@@ -54,6 +54,10 @@ namespace TALDEDOR
 
         private void brhapus_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             if (Interaction.MsgBox("Apakah Pasien " + GridView1.GetFocusedDataRow()["namapasien"] + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
@@ -82,6 +86,8 @@ namespace TALDEDOR
                         ProjectData.SetProjectError(ex);
                         Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     hapustrhistori();
@@ -115,6 +121,10 @@ namespace TALDEDOR
 
         private void bredit_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             Koneksi.editan = -1;
             FEDITPASIEN fEDITPASIEN = new FEDITPASIEN();
             fEDITPASIEN.txtkodepasien.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[0]);

@@ -124,7 +124,7 @@ namespace TALDEDOR
         #region FLISTPEMBAYARANANGSURAN_Load
         private void FLISTPEMBAYARANANGSURAN_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = DateAndTime.Now.ToString("MMM").ToUpper();
+            CBOBULAN.EditValue = DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture).ToUpper();
             TXTTAHUN.EditValue = DateAndTime.Now.ToString("yyyy");
             data_record();
 
@@ -133,16 +133,19 @@ namespace TALDEDOR
             view.OptionsView.ShowFooter = true;
 
             // kolom total
-            view.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
-            view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", view.Columns["total"], "{0:n2}");
+            if (view.Columns["total"] != null)
+            {
+                view.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
+                view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", view.Columns["total"], "{0:n2}");
 
-            // kolom bayar
-            view.Columns["bayar"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "bayar", "{0:n2}");
-            view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "bayar", view.Columns["bayar"], "{0:n2}");
+                // kolom bayar
+                view.Columns["bayar"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "bayar", "{0:n2}");
+                view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "bayar", view.Columns["bayar"], "{0:n2}");
 
-            // kolom kembalian
-            view.Columns["kembalian"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "kembalian", "{0:n2}");
-            view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "kembalian", view.Columns["kembalian"], "{0:n2}");
+                // kolom kembalian
+                view.Columns["kembalian"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "kembalian", "{0:n2}");
+                view.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "kembalian", view.Columns["kembalian"], "{0:n2}");
+            }
         }
         #endregion
 
@@ -188,6 +191,10 @@ namespace TALDEDOR
         #region HAPUS
         private void BarButtonItem14_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Pembayaran Angsuran ", GridView1.GetFocusedDataRow()["kodepembayaran"]), " Akan dihapus?"), MsgBoxStyle.YesNo, null))) == 6.0)
             {
                 My.MyProject.Forms.FKONFIRMASIPENGHAPUSANPEMBAYARAN.ShowDialog();

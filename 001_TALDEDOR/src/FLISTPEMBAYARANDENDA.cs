@@ -108,14 +108,17 @@ namespace TALDEDOR
 
         private void FLISTPEMBAYARANDENDA_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
             GridControl1.ContextMenuStrip = ContextMenuStrip1;
             GridView gv = GridView1;
             gv.OptionsView.ShowFooter = true;
-            gv.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
-            gv.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", gv.Columns["total"], "{0:n2}");
+            if (gv.Columns["total"] != null)
+            {
+                gv.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}");
+                gv.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", gv.Columns["total"], "{0:n2}");
+            }
         }
 
         private void BarButtonItem12_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)

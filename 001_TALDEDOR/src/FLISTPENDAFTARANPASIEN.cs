@@ -1,5 +1,6 @@
 using System;
 using System.ComponentModel;
+using System.Globalization;
 using System.Diagnostics;
 using System.Runtime.CompilerServices;
 using DevExpress.Utils.Menu;
@@ -969,6 +970,11 @@ namespace TALDEDOR
 
         void brhapus_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
+
             if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah Pendaftaran Pasien " + Conversions.ToString(Operators.ConcatenateObject("", GridView1.GetFocusedDataRow()["idpendaftaran"])) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
             {
                 Koneksi.sqlReader.Close();
@@ -986,6 +992,7 @@ namespace TALDEDOR
                     var ex2 = ex;
                     Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();
@@ -1009,6 +1016,10 @@ namespace TALDEDOR
 
         void bredit_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.Show();
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.txtnopendaftaran.Text = GridView1.GetFocusedDataRow()["idpendaftaran"].ToString();
             My.MyProject.Forms.FPENDAFTARANPASIENEDIT.lppasien.EditValue = GridView1.GetFocusedDataRow()["kodepasien"].ToString();
@@ -1033,7 +1044,7 @@ namespace TALDEDOR
 
         void FLISTPENDAFTARANPASIEN_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = DateAndTime.Now.ToString("MMM", CultureInfo.InvariantCulture).ToUpperInvariant();
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
             button();

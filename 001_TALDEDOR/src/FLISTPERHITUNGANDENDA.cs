@@ -965,8 +965,11 @@ namespace TALDEDOR
             {
                 var gView1 = this.GridView1;
                 gView1.OptionsView.ShowFooter = true;
-                gView1.Columns["totaldenda"].Summary.Add(global::DevExpress.Data.SummaryItemType.Sum, "totaldenda", "{0:n2}");
-                gView1.GroupSummary.Add(global::DevExpress.Data.SummaryItemType.Sum, "totaldenda", gView1.Columns["totaldenda"], "{0:n2}");
+                if (gView1.Columns["totaldenda"] != null)
+                {
+                    gView1.Columns["totaldenda"].Summary.Add(global::DevExpress.Data.SummaryItemType.Sum, "totaldenda", "{0:n2}");
+                    gView1.GroupSummary.Add(global::DevExpress.Data.SummaryItemType.Sum, "totaldenda", gView1.Columns["totaldenda"], "{0:n2}");
+                }
             }
 
             this.GridControl1.ContextMenuStrip = this.ContextMenuStrip1;
@@ -986,6 +989,8 @@ namespace TALDEDOR
 
         private void BarButtonItem14_ItemClick(object sender, global::DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (this.GridView1.GetFocusedDataRow() == null)
+                return;
             if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah Denda " + this.GridView1.GetFocusedDataRow()["kodedenda"] + " Akan dihapus?", global::Microsoft.VisualBasic.MsgBoxStyle.YesNo))) == 6)
             {
                 Koneksi.sqlReader.Close();
@@ -999,6 +1004,7 @@ namespace TALDEDOR
                 catch (global::System.Exception ex)
                 {
                     Interaction.MsgBox(ex.ToString(), global::Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                    return;
                 }
 
                 Koneksi.sqlReader.Close();

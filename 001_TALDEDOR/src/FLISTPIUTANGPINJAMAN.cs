@@ -136,16 +136,19 @@ namespace TALDEDOR
 
         private void FLISTPIUTANGPINJAMAN_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
             GridView1.OptionsView.ShowFooter = true;
-            GridView1.Columns["angsuranpokok"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranpokok", "{0:n2}");
-            GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranpokok", GridView1.Columns["angsuranpokok"], "{0:n2}");
-            GridView1.Columns["angsuranbunga"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranbunga", "{0:n2}");
-            GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranbunga", GridView1.Columns["angsuranbunga"], "{0:n2}");
-            GridView1.Columns["totalangsuran"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "totalangsuran", "{0:n2}");
-            GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "totalangsuran", GridView1.Columns["totalangsuran"], "{0:n2}");
+            if (GridView1.Columns["angsuranpokok"] != null)
+            {
+                GridView1.Columns["angsuranpokok"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranpokok", "{0:n2}");
+                GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranpokok", GridView1.Columns["angsuranpokok"], "{0:n2}");
+                GridView1.Columns["angsuranbunga"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranbunga", "{0:n2}");
+                GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "angsuranbunga", GridView1.Columns["angsuranbunga"], "{0:n2}");
+                GridView1.Columns["totalangsuran"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "totalangsuran", "{0:n2}");
+                GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "totalangsuran", GridView1.Columns["totalangsuran"], "{0:n2}");
+            }
         }
 
         private void CBOBULAN_EditValueChanged(object sender, EventArgs e)

@@ -1627,12 +1627,15 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 
 	private void FLISTSIMPANAN_Load(object sender, EventArgs e)
 	{
-		CBOBULAN.EditValue = RuntimeHelpers.GetObjectValue(Strings.UCase(Strings.Format(DateAndTime.Now, "MMM")));
+		CBOBULAN.EditValue = RuntimeHelpers.GetObjectValue(Strings.UCase(DateAndTime.Now.ToString("MMM", global::System.Globalization.CultureInfo.InvariantCulture)));
 		TXTTAHUN.EditValue = RuntimeHelpers.GetObjectValue(Strings.Format(DateAndTime.Now, "yyyy"));
 		data_record();
 		GridView1.OptionsView.ShowFooter = true;
-		GridView1.Columns["jumlah"].Summary.Add(SummaryItemType.Sum, "jumlah", "{0:n2}");
-		GridView1.GroupSummary.Add(SummaryItemType.Sum, "jumlah", GridView1.Columns["jumlah"], "{0:n2}");
+		if (GridView1.Columns["jumlah"] != null)
+		{
+			GridView1.Columns["jumlah"].Summary.Add(SummaryItemType.Sum, "jumlah", "{0:n2}");
+			GridView1.GroupSummary.Add(SummaryItemType.Sum, "jumlah", GridView1.Columns["jumlah"], "{0:n2}");
+		}
 		GridControl1.ContextMenuStrip = ContextMenuStrip1;
 	}
 
@@ -1646,6 +1649,10 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 	private void BarButtonItem14_ItemClick(object sender, ItemClickEventArgs e)
 	{
 		Koneksi.sqlReader.Close();
+		if (GridView1.GetFocusedDataRow() == null)
+		{
+			return;
+		}
 		if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah kodesimpanan " + RuntimeHelpers.GetObjectValue(GridView1.GetFocusedDataRow()["kodesimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
 		{
 			try
@@ -1669,6 +1676,10 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 
 	private void BarButtonItem13_ItemClick(object sender, ItemClickEventArgs e)
 	{
+		if (GridView1.GetFocusedDataRow() == null)
+		{
+			return;
+		}
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.Show();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.Focus();
 		TALDEDOR.My.MyProject.Forms.FTRANSAKSISIMPANAN.TextEdit1.Text = GridView1.GetFocusedDataRow()["kodesimpanan"].ToString();

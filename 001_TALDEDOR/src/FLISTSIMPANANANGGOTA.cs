@@ -390,6 +390,10 @@ namespace TALDEDOR
         private void FLISTSIMPANANANGGOTA_Load(object sender, EventArgs e)
         {
             data_record();
+            if (GridView1.Columns["simpananpokok"] == null)
+            {
+                return;
+            }
             var r = GridView1;
             r.OptionsView.ShowFooter = true;
             r.Columns["simpananpokok"].Summary.Add(SummaryItemType.Sum, "simpananpokok", "{0:n2}");

@@ -966,13 +966,16 @@ namespace TALDEDOR
 
         private void FLISTTARIKKAN_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
             var withBlock = GridView1;
             withBlock.OptionsView.ShowFooter = true;
-            withBlock.Columns["jumlah"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", "{0:n2}");
-            withBlock.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", withBlock.Columns["jumlah"], "{0:n2}");
+            if (withBlock.Columns["jumlah"] != null)
+            {
+                withBlock.Columns["jumlah"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", "{0:n2}");
+                withBlock.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "jumlah", withBlock.Columns["jumlah"], "{0:n2}");
+            }
             withBlock = null;
             GridControl1.ContextMenuStrip = ContextMenuStrip1;
         }
@@ -986,6 +989,11 @@ namespace TALDEDOR
 
         private void BarButtonItem14_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
+
             Koneksi.sqlReader.Close();
             if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah kodetarikkan " + GridView1.GetFocusedDataRow()["kodetarikkan"] + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6d)
             {
@@ -1011,6 +1019,11 @@ namespace TALDEDOR
 
         private void BarButtonItem13_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
+
             My.MyProject.Forms.FEDITTARIKKAN.Show();
             My.MyProject.Forms.FEDITTARIKKAN.Focus();
             My.MyProject.Forms.FEDITTARIKKAN.TextEdit1.Text = GridView1.GetFocusedDataRow()["kodetarikkan"].ToString();

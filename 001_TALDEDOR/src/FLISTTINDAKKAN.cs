@@ -587,6 +587,8 @@ namespace TALDEDOR
 
         private void bredit_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() is null)
+                return;
             My.MyProject.Forms.FEDITTINDAKKAN.txtkodetindakkan.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[0]);
             My.MyProject.Forms.FEDITTINDAKKAN.txttindakkan.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[1]);
             My.MyProject.Forms.FEDITTINDAKKAN.txtbiaya.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[2]);
@@ -629,6 +631,8 @@ namespace TALDEDOR
 
         private void brhapus_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() is null)
+                return;
             if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah TINDAKKAN " + GridView1.GetFocusedDataRow()["tindakkan"] + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6d)
             {
                 Koneksi.bukaDB();
@@ -655,6 +659,8 @@ namespace TALDEDOR
                     catch (Exception ex)
                     {
                         Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                        Koneksi.sqlReader.Close();
+                        return;
                     }
 
                     Koneksi.sqlReader.Close();

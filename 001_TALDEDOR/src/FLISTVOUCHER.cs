@@ -1520,14 +1520,17 @@ namespace TALDEDOR
 
         private void FLISTVOUCHER_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
             button();
             DevExpress.XtraGrid.Views.Grid.GridView gridView1 = GridView1;
             gridView1.OptionsView.ShowFooter = true;
-            gridView1.Columns["nominal"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "nominal", "{0:n2}");
-            gridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "nominal", gridView1.Columns["nominal"], "{0:n2}");
+            if (gridView1.Columns["nominal"] != null)
+            {
+                gridView1.Columns["nominal"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "nominal", "{0:n2}");
+                gridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "nominal", gridView1.Columns["nominal"], "{0:n2}");
+            }
             gridView1 = null;
         }
 
@@ -1550,6 +1553,10 @@ namespace TALDEDOR
 
         private void BarButtonItem13_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.TextBox1.Text = Conversions.ToString(GridView1.GetFocusedDataRow()["kodevoucher"]);
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker1.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["tanggal"]);
             TALDEDOR.My.MyProject.Forms.FEDITVOUCHER.DateTimePicker2.Value = Conversions.ToDate(GridView1.GetFocusedDataRow()["exp"]);
@@ -1560,6 +1567,10 @@ namespace TALDEDOR
 
         private void BarButtonItem14_ItemClick(object sender, ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Voucher ", GridView1.GetFocusedDataRow()["kodevoucher"]), " Akan dihapus?"), MsgBoxStyle.YesNo))) == (double)Constants.vbYes)
             {
                 Koneksi.bukaDB();

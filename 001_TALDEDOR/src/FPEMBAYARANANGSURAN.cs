@@ -128,6 +128,7 @@ namespace TALDEDOR
                 var ex2 = ex;
                 Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
                 ProjectData.ClearProjectError();
+                return;
             }
             DevExpress.XtraEditors.LookUpEdit LookUpEditX = LookUpEditAnggota;
             LookUpEditX.Properties.DataSource = null;
@@ -176,9 +177,11 @@ namespace TALDEDOR
             if (Koneksi.sqlReader.HasRows == false)
             {
                 Koneksi.sqlReader.Close();
+                MySqlTransaction trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
                     Koneksi.sqlCommand = new MySqlCommand("insert into trpembayaranangsuran(kodepembayaran, tanggal, kodepeminjam, total, bayar, kembalian, akunkasmasuk) values (@kodepembayaran, @tanggal, @kodepeminjam, @total, @bayar, 0, @akunkasmasuk)", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand.Transaction = trans;
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepembayaran", TextEdit1.Text);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodepeminjam", LookUpEditAnggota.GetColumnValue("kodepeminjam").ToString());
@@ -194,6 +197,9 @@ namespace TALDEDOR
                     var ex2 = ex;
                     Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 int count = checked(ListView1.CheckedItems.Count - 1);
@@ -203,6 +209,7 @@ namespace TALDEDOR
                     try
                     {
                         Koneksi.sqlCommand = new MySqlCommand("update trangsuran set status = 'LUNAS' where kodepinjaman = @kodepinjaman and angsuranke = @angsuranke", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand.Transaction = trans;
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepinjaman", ListView1.CheckedItems[Index].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@angsuranke", ListView1.CheckedItems[Index].SubItems[5].Text);
                         Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
@@ -214,6 +221,9 @@ namespace TALDEDOR
                         var ex2 = ex;
                         Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     System.Threading.Interlocked.Increment(ref Index);
@@ -226,6 +236,7 @@ namespace TALDEDOR
                     try
                     {
                         Koneksi.sqlCommand = new MySqlCommand("insert into trpembayaranangsurandetail(kodepembayaran, kodepinjaman, tanggalangsuran, angsuranpokok, angsuranbunga, totalangsuran, kodeakun, angsuranke, kodeakunbunga) values(@kodepembayaran, @kodepinjaman, @tanggalangsuran, @angsuranpokok, @angsuranbunga, @totalangsuran, @kodeakun, @angsuranke, @kodeakunbunga)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand.Transaction = trans;
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepembayaran", TextEdit1.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodepinjaman", ListView1.CheckedItems[Index0].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@tanggalangsuran", ListView1.CheckedItems[Index0].SubItems[1].Text);
@@ -244,11 +255,15 @@ namespace TALDEDOR
                         var ex2 = ex;
                         Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     System.Threading.Interlocked.Increment(ref Index0);
                 }
                 Koneksi.sqlReader.Close();
+                trans.Commit();
             }
             if (Koneksi.sqlReader.HasRows)
             {
@@ -295,6 +310,7 @@ namespace TALDEDOR
                 var ex2 = ex;
                 Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
                 ProjectData.ClearProjectError();
+                return;
             }
             DevExpress.XtraEditors.LookUpEdit LookUpEditX = LookUpEditAkun;
             LookUpEditX.Properties.DataSource = null;

@@ -1063,6 +1063,7 @@ namespace TALDEDOR
             catch (Exception errorLoad)
             {
                 Interaction.MsgBox(errorLoad.ToString(), MsgBoxStyle.OkOnly);
+                return;
             }
 
             LookUpEdit edit = LookUpEditAnggota;
@@ -1155,6 +1156,7 @@ namespace TALDEDOR
             catch (Exception errorLoad)
             {
                 Interaction.MsgBox(errorLoad.ToString(), MsgBoxStyle.OkOnly);
+                return;
             }
 
             LookUpEdit edit = LookUpEdit1;
@@ -1274,6 +1276,8 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
 

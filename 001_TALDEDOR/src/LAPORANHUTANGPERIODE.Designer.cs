@@ -391,7 +391,7 @@ namespace TALDEDOR
             // 
             this.namaperusahaan.Description = "namaperusahaan";
             this.namaperusahaan.Name = "namaperusahaan";
-            this.namaperusahaan.Type = typeof(System.DateTime);
+            this.namaperusahaan.Type = typeof(string);
             // 
             // daritanggal
             // 

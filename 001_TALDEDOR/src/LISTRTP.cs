@@ -122,11 +122,11 @@ namespace TALDEDOR
 
         private void LISTRTP_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(Conversions.ToDate(DateAndTime.Now), "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(Conversions.ToDate(DateAndTime.Now), "yyyy");
             data_record();
 
-            DevExpress.XtraGrid.Views.Grid.GridView gv = GridView1; gv.OptionsView.ShowFooter = true; gv.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}"); gv.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", gv.Columns["total"], "{0:n2}");
+            DevExpress.XtraGrid.Views.Grid.GridView gv = GridView1; gv.OptionsView.ShowFooter = true; if (gv.Columns["total"] != null) { gv.Columns["total"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "total", "{0:n2}"); gv.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "total", gv.Columns["total"], "{0:n2}"); }
             GridControl1.ContextMenuStrip = ContextMenuStrip1;
         }
 
@@ -183,6 +183,8 @@ namespace TALDEDOR
                 var ex1 = ex;
                 Interaction.MsgBox(ex1.ToString(), MsgBoxStyle.OkOnly, null);
                 ProjectData.ClearProjectError();
+                Koneksi.sqlReader.Close();
+                return;
             }
 
             Koneksi.sqlReader.Close();
@@ -214,7 +216,10 @@ namespace TALDEDOR
 
         private void CETAKULANGSALESINVOICESToolStripMenuItem_Click(object sender, EventArgs e)
         {
-            Koneksi.kodeprint = GridView1.GetFocusedDataRow()["kodertp"].ToString();
+            var row = GridView1.GetFocusedDataRow();
+            if (row == null)
+                return;
+            Koneksi.kodeprint = row["kodertp"].ToString();
             My.MyProject.Forms.FCETAKRTP.ShowDialog();
         }
     }

@@ -286,20 +286,24 @@ Partial Public Class FSETUPAKUNTRANSAKSI
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ' Each picker must have a selection. With none, GetColumnValue gives Nothing and ToString
+        ' throws before the delete below runs.
+        Dim kdAkunBayar As String = MySqlHelper.EscapeString(LookUpEdit1.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunPpn As String = MySqlHelper.EscapeString(LookUpEdit2.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunPotongan As String = MySqlHelper.EscapeString(TXTKDAKUNPOTONGANPB.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunBiaya As String = MySqlHelper.EscapeString(LookUpEdit3.GetColumnValue("kodeakun").ToString)
         ' Saving replaces every row for the form: the old rows are deleted, then one row per
         ' account is inserted. The rows are told apart only by the deskripsi text.
         ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'PEMBELIAN'")
 
-        ' Each picker must have a selection. With none, GetColumnValue gives Nothing and ToString
-        ' throws, after the delete above has already run.
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN BAYAR', '" & MySqlHelper.EscapeString(LookUpEdit1.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN BAYAR', '" & kdAkunBayar & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
         ' Purchase mapping: LookUpEdit1 is payment, LookUpEdit2 tax, TXTKDAKUNPOTONGANPB discount
         ' and LookUpEdit3 cost. EscapeString lets a code containing a quote or backslash sit
         ' inside the SQL literal.
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN PPN', '" & MySqlHelper.EscapeString(LookUpEdit2.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN POTONGAN', '" & MySqlHelper.EscapeString(TXTKDAKUNPOTONGANPB.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN PPN', '" & kdAkunPpn & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN POTONGAN', '" & kdAkunPotongan & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
         ' Unlike the return and sales saves, this handler leaves the form open afterwards.
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN BIAYA', '" & MySqlHelper.EscapeString(LookUpEdit3.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PEMBELIAN', 'KODE AKUN BIAYA', '" & kdAkunBiaya & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
 
     End Sub
 
@@ -310,13 +314,16 @@ Partial Public Class FSETUPAKUNTRANSAKSI
     End Sub
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
+        Dim kdAkunBayar As String = MySqlHelper.EscapeString(LookUpEdit6.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunPpn As String = MySqlHelper.EscapeString(LookUpEdit5.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunBiaya As String = MySqlHelper.EscapeString(LookUpEdit4.GetColumnValue("kodeakun").ToString)
         ' Purchase returns store three rows with no discount row. The numbering runs backwards:
         ' LookUpEdit6 is payment, LookUpEdit5 tax and LookUpEdit4 cost.
         ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'RETUR PEMBELIAN'")
 
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN BAYAR', '" & MySqlHelper.EscapeString(LookUpEdit6.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN PPN', '" & MySqlHelper.EscapeString(LookUpEdit5.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN BIAYA', '" & MySqlHelper.EscapeString(LookUpEdit4.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN BAYAR', '" & kdAkunBayar & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN PPN', '" & kdAkunPpn & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('RETUR PEMBELIAN', 'KODE AKUN BIAYA', '" & kdAkunBiaya & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
         ' The form closes straight after saving, without the confirmation the exit buttons ask
         ' for.
         Me.Close()
@@ -335,15 +342,19 @@ Partial Public Class FSETUPAKUNTRANSAKSI
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
+        Dim kdAkunBayar As String = MySqlHelper.EscapeString(TXTKDAKUNBYRPJ.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunPpn As String = MySqlHelper.EscapeString(TXTKDAKUNPPNPJ.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunPotongan As String = MySqlHelper.EscapeString(TXTKDAKUNPOTONGANPJ.GetColumnValue("kodeakun").ToString)
+        Dim kdAkunBiaya As String = MySqlHelper.EscapeString(TXTKDAKUNBIAYAPJ.GetColumnValue("kodeakun").ToString)
         ' Sales mapping: TXTKDAKUNBYRPJ is payment, TXTKDAKUNPPNPJ tax, TXTKDAKUNPOTONGANPJ
         ' discount and TXTKDAKUNBIAYAPJ cost. Every picker needs a selection, as in the purchase
         ' save.
         ExecNonQuery("delete FROM  mssetupakun WHERE FORM = 'PENJUALAN'")
 
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN BAYAR', '" & MySqlHelper.EscapeString(TXTKDAKUNBYRPJ.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN PPN', '" & MySqlHelper.EscapeString(TXTKDAKUNPPNPJ.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN POTONGAN', '" & MySqlHelper.EscapeString(TXTKDAKUNPOTONGANPJ.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
-        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN BIAYA', '" & MySqlHelper.EscapeString(TXTKDAKUNBIAYAPJ.GetColumnValue("kodeakun").ToString) & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN BAYAR', '" & kdAkunBayar & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN PPN', '" & kdAkunPpn & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN POTONGAN', '" & kdAkunPotongan & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
+        ExecNonQuery("INSERT INTO mssetupakun(form, deskripsi, kodeakun, tanggaledit) VALUES ('PENJUALAN', 'KODE AKUN BIAYA', '" & kdAkunBiaya & "', '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "')")
 
         Me.Close()
 

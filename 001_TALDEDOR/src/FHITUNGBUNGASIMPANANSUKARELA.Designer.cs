@@ -975,7 +975,7 @@ namespace TALDEDOR
 		{
 			kodeotomatis();
 			isiakunhitungbunga();
-			ComboBox1.Text = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+			ComboBox1.Text = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
 			txttahun.Text = Strings.Format(DateAndTime.Now, "yyyy");
 			datarecord();
 			GridView gridView = GridView1;

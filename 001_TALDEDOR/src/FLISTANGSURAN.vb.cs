@@ -117,7 +117,7 @@ namespace TALDEDOR
 
         private void FLISTANGSURAN_Load(object sender, EventArgs e)
         {
-            CBOBULAN.EditValue = Strings.UCase(Strings.Format(DateAndTime.Now, "MMM"));
+            CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture));
             TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
             data_record();
         }

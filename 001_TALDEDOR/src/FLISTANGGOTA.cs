@@ -75,6 +75,10 @@ namespace TALDEDOR
 
         private void BTNHAPUS_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             var pilih = Convert.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Anggota ", GridView1.GetFocusedDataRow()["namaanggota"]), " Akan dihapus?"), MsgBoxStyle.YesNo)));
             if (Conversions.ToDouble(pilih) == 6d)
             {
@@ -115,6 +119,10 @@ namespace TALDEDOR
 
         private void BTNEDIT_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (GridView1.GetFocusedDataRow() == null)
+            {
+                return;
+            }
             var fe = new FEDITANGGOTA();
             fe.txtkodeanggota.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[0]);
             fe.txtnip.Text = Conversions.ToString(GridView1.GetFocusedDataRow()[1]);

@@ -27,7 +27,7 @@ namespace TALDEDOR
             {
                 Koneksi.bukaDB();
                 MySql.Data.MySqlClient.MySqlDataAdapter AA = new MySql.Data.MySqlClient.MySqlDataAdapter("select kodepinjaman, angsuranke, tanggal, kodepeminjam, namapeminjam, alamat, sum(angsuranpokok) as angsuranpokok, sum(angsuranbunga) as angsuranbunga, sum(totalangsuran) as totalangsuran, sum(angsuranbunga) as denda from vwlisthutangangsuran where tanggal <= @tanggal group by kodepinjaman, kodepeminjam, namapeminjam, alamat, angsuranke", Koneksi.konek);
-                AA.SelectCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss"));
+                AA.SelectCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
                 DataTable DT = new DataTable();
                 AA.Fill(DT);
                 txtdenda.DataSource = DT;
@@ -168,11 +168,11 @@ namespace TALDEDOR
                 {
                     Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trdendaheader(kodedenda, tanggal, totaldenda, kodeakundenda, kodeakunpenghasilan, tanggaledit) values(@kode, @tanggal, @totaldenda, @kodeakundenda, @kodeakunpenghasilan, @tanggaledit)", Koneksi.sqlConnection);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kode", txtkode.Text);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@totaldenda", Conversions.ToString(Conversions.ToDecimal(TextBox2.Text)));
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakundenda", KODEAKUNDENDA);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakunpenghasilan", KODEAKUNPENGHASILANDENDA);
-                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                    Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateTime.Now, "yyyy-MM-dd HH:mm:ss"));
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
                 }
@@ -211,7 +211,7 @@ namespace TALDEDOR
                         Koneksi.sqlCommand.Parameters.AddWithValue("@tunggakanbunga", Conversions.ToString(Conversions.ToDecimal(GridView1.GetRowCellValue(i, "angsuranbunga").ToString())));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@totaltunggakan", Conversions.ToString(Conversions.ToDecimal(GridView1.GetRowCellValue(i, "totalangsuran").ToString())));
                         Koneksi.sqlCommand.Parameters.AddWithValue("@denda", Conversions.ToString(Conversions.ToDecimal(GridView1.GetRowCellValue(i, "denda").ToString())));
-                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateTime.Now, "yyyy-MM-dd hh:mm:ss"));
+                        Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateTime.Now, "yyyy-MM-dd HH:mm:ss"));
                         Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                         Koneksi.sqlReader.Read();
                     }

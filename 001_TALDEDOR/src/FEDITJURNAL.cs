@@ -1414,6 +1414,7 @@ namespace TALDEDOR
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
+            Koneksi.editan = 0;
             Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
             Koneksi.sqlCommand.Parameters.Clear();
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", this.txtkodejurnal.Text);

@@ -60,7 +60,7 @@ namespace TALDEDOR
             {
                 Koneksi.bukaDB();
 
-                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, format(qty,0), satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, '' as kodeakunpotongan, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, '' as kodeakunpotongan, kodelokasi, id from vwdatarecordsodetail where kodeso = @kodeso order by namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 
@@ -97,7 +97,7 @@ namespace TALDEDOR
             {
                 Koneksi.bukaDB();
 
-                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, ID from vwdatarecordsidetail where kodesi = @kodesi order by namabarang", Koneksi.sqlConnection);
+                Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, ID from vwdatarecordsidetail where kodesi = @kodesi order by namabarang", Koneksi.sqlConnection);
                 Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", txtkodepo.Text);
                 Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 
@@ -340,7 +340,7 @@ namespace TALDEDOR
         public void cari_barang()
         {
             string word;
-            word = txtnmbarang.Text.Replace(" ", "%");
+            word = txtnmbarang.Text.Replace(" ", "%").Replace("'", "''");
 
             TALDEDOR.My.MyProject.Forms.FLISTBARANGJUAL.GridView1.ActiveFilterString = "[NamaBarang] like " + "'%" + word + "%'" + " or [KodeBarang] like " + "'%" + word + "%'";
         }
@@ -529,6 +529,7 @@ namespace TALDEDOR
             //mencari jumlah edit
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
+            Koneksi.editan = 0;
             Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
             Koneksi.sqlCommand.Parameters.Clear();
             Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);

@@ -1827,7 +1827,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 	{
 		try
 		{
-			Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, id from vwdatarecordsrdetail where kodesr = @kodesr order by namabarang", Koneksi.sqlConnection);
+			Koneksi.sqlCommand = new MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, id from vwdatarecordsrdetail where kodesr = @kodesr order by namabarang", Koneksi.sqlConnection);
 			Koneksi.sqlCommand.Parameters.AddWithValue("@kodesr", txtkodepo.Text);
 			Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 			Koneksi.sqlAdapter = new MySqlDataAdapter(Koneksi.sqlCommand);
@@ -2077,7 +2077,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 
 	public void cari_barang()
 	{
-		string value = txtnmbarang.Text.Replace(" ", "%");
+		string value = txtnmbarang.Text.Replace(" ", "%").Replace("'", "''");
 		MyProject.Forms.FLISTBARANGRETURJUAL.GridView1.ActiveFilterString = "[NamaBarang] like '%" + value + "%' or [Barcode] like '%" + value + "%' ";
 	}
 
@@ -2300,6 +2300,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 		Koneksi.bukaDB();
 		Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 		Koneksi.sqlCommand.CommandType = CommandType.Text;
+		Koneksi.editan = 0;
 		Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
 		Koneksi.sqlCommand.Parameters.Clear();
 		Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);

@@ -769,7 +769,7 @@ namespace TALDEDOR
 		{
 			try
 			{
-				Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("select kodebarang, namabarang, qty, satuan, format(hargasatuan,0), diskon1, diskon2, diskon3, format(potongan,0), format(hargatotal,0), PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, ID from vwdatarecordprdetail where kodepr = @kodepr order by namabarang", Koneksi.sqlConnection);
+				Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("select kodebarang, namabarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi, ID from vwdatarecordprdetail where kodepr = @kodepr order by namabarang", Koneksi.sqlConnection);
 				Koneksi.sqlCommand.Parameters.AddWithValue("@kodepr", txtkodepo.Text);
 				Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 				Koneksi.sqlAdapter = new MySql.Data.MySqlClient.MySqlDataAdapter(Koneksi.sqlCommand);
@@ -992,7 +992,7 @@ namespace TALDEDOR
 
 		public void cari_barang()
 		{
-			string filter = txtnmbarang.Text.Replace(" ", "%");
+			string filter = txtnmbarang.Text.Replace(" ", "%").Replace("'", "''");
 			TALDEDOR.My.MyProject.Forms.FLISTBARANGRETURBELI.GridView1.ActiveFilterString = "[NamaBarang] like '%" + filter + "%' or [Barcode] like '%" + filter + "%' ";
 		}
 
@@ -1150,6 +1150,7 @@ namespace TALDEDOR
 			Koneksi.bukaDB();
 			Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 			Koneksi.sqlCommand.CommandType = CommandType.Text;
+			Koneksi.editan = 0;
 			Koneksi.sqlCommand.CommandText = "select jumlahedit from xyz where kodetransaksi = @kodetransaksi order by tanggal desc limit 1";
 			Koneksi.sqlCommand.Parameters.Clear();
 			Koneksi.sqlCommand.Parameters.AddWithValue("@kodetransaksi", txtkodepo.Text);

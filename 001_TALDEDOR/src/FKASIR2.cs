@@ -2776,7 +2776,7 @@ namespace TALDEDOR
 
         public void cari_barang()
         {
-            string path = txtkodebarang.Text.Replace(" ", "%");
+            string path = txtkodebarang.Text.Replace(" ", "%").Replace("'", "''");
             My.MyProject.Forms.FLISTBARANGKASIR.GridView1.ActiveFilterString = "[NamaBarang] like '%" + path + "%' or [Barcode] like '%" + path + "%' ";
         }
 

@@ -309,6 +309,13 @@ namespace TALDEDOR.Tests
             Assert.That(new[] { ed.txtangsuranpokok.Text, ed.txtbunga.Text, ed.txttotalangsuran.Text, ed.txtbiaya.Text, ed.txtterima.Text }.Select(decimal.Parse),
                 Is.EqualTo(new[] { 100000m, 12000m, 112000m, 12000m, 1178000m }));
             ed.Button3.PerformClick();
+            // With no receiving account picked the loan insert fails, and no schedule is written for it.
+            var akun = ed.LookUpEdit1.EditValue;
+            ed.LookUpEdit1.EditValue = null;
+            ed.Button1.PerformClick();
+            Pump();
+            Assert.That(Scalar("select count(*) from trangsuran where kodepinjaman = @p0", kode), Is.EqualTo(0));
+            ed.LookUpEdit1.EditValue = akun;
             ed.Button1.PerformClick();
             Pump();
             Assert.That(Row("select kodepeminjam, jumlah, totalangsuran, terima from trpinjaman where kodepinjaman = @p0", kode), Is.EqualTo("KOPG01;1200000.00;112000.00;1178000.00"));
@@ -362,6 +369,13 @@ namespace TALDEDOR.Tests
             Assert.That(ed.ListView1.Items.Count, Is.EqualTo(3));
             ed.ListView1.Items.Cast<ListViewItem>().Single(i => i.SubItems[5].Text == "1").Checked = true;
             Assert.That(decimal.Parse(ed.txttotal.Text), Is.EqualTo(110000m));
+            // With no cash account picked the payment header fails, and no instalment is marked paid.
+            var akun = ed.LookUpEditAkun.EditValue;
+            ed.LookUpEditAkun.EditValue = null;
+            ed.Button1.PerformClick();
+            Pump();
+            Assert.That(Row("select group_concat(status order by angsuranke) from trangsuran where kodepinjaman = @p0", pinjaman), Is.EqualTo("KREDIT,KREDIT,KREDIT"));
+            ed.LookUpEditAkun.EditValue = akun;
             ed.Button1.PerformClick();
             Pump();
             Assert.That(Row("select kodepeminjam, total from trpembayaranangsuran where kodepembayaran = @p0", kode), Is.EqualTo("KOPA01;110000.00"));

@@ -221,6 +221,15 @@ Public Class PurchasingTests
         Assert.That(Scalar("select total from vwpiheader where kodepi = 'HABL-0001'"), [Is].EqualTo(300000D))
         Assert.That(Scalar("select count(*) from trfifo_layer where source_no = 'HABL-0001'"), [Is].EqualTo(0L))
         Assert.That(f.IsDisposed, [Is].True)
+
+        ' Saved again with no debt account picked, the header insert fails: the invoice is rolled back, not lost.
+        SettingsTests.InDialog(Of FINPUTHUTANGAWAL)(MainForm().BRHUTANGAWAL,
+            Sub(dlg)
+                dlg.LookUpAkunPiutang.EditValue = Nothing
+                dlg.Button1.PerformClick()
+                Pump()
+            End Sub)
+        Assert.That(Scalar("select concat(kodeakuntotal, ' ', total) from vwpiheader where kodepi = 'HABL-0001'"), [Is].EqualTo("2101 300000.00"))
     End Sub
 
     ''' <summary>A date in a closed month (mstutupbuku) is put back to today in the invoice and the return.</summary>

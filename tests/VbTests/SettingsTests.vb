@@ -144,6 +144,14 @@ Public Class SettingsTests
         Dim kodesi = ""
         Try
             Assert.That(CStr(Scalar("select group_concat(kodeakun) from mssetupakun where form = 'KASIR' and deskripsi = 'KODE AKUN TUNAI'")), [Is].EqualTo("1102"))
+            ' Saved with the credit account cleared, the save fails before it deletes the stored accounts.
+            Click(MainForm().BRSETUPAKUN)
+            s = Opened(Of FSETUPAKUNTRANSAKSI)()
+            s.XtraTabControl1.SelectedTabPage = s.XtraTabPage7
+            s.LOOKUPAKUNKREDIT.EditValue = Nothing
+            Assert.Throws(Of NullReferenceException)(Sub() s.Button13.PerformClick())
+            s.Close()
+            Assert.That(Scalar("select group_concat(kodeakun order by deskripsi) from mssetupakun where form = 'KASIR' and deskripsi in ('KODE AKUN TUNAI', 'KODE AKUN KREDIT')"), [Is].EqualTo("1201,1102"))
             InDialog(Of FKASIR2)(MainForm().BRKASIR,
                 Sub(k)
                     Scan(k, "8990000000031")

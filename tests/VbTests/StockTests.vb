@@ -91,6 +91,9 @@ Public Class StockTests
 
     <Test>
     Public Sub APhysicalCountPostsTheDifferenceAndPrintsItsProof()
+        ' An invoice dated at midnight after today is not in the count as of today (Go!).
+        Query("insert into trpiheader (kodepi, tanggalfaktur, kodesupplier, status) values ('PISTK-BESOK', curdate() + interval 1 day, 'SUP001', 'KREDIT')")
+        Query("insert into trpidetail (kodepi, kodebarang, qty, satuan, hargasatuan, hargatotal, konversi, kodelokasi) values ('PISTK-BESOK', 'BRG0000003', 7, 'PCS', 1000, 7000, 1, 'GDNG03')")
         Login("ADMIN", "admin")
         Click(MainForm().BRHITUNGFISIK)
         Dim list = Opened(Of FLISTHITUNGFISIK)()
@@ -98,8 +101,13 @@ Public Class StockTests
         Pump()
         Dim ed = Global.My.MyProject.Forms.FHITUNGFISIKEDIT
         Dim kodehf = ed.txtkodepo.Text, start = Date.Now
+        ed.Button3.PerformClick()
+        Pump()
+        Dim hariIni = CDec(Scalar("select sum(saldo) from vwstockhitungfisikpertanggal where kodebarang = 'BRG0000003' and kodelokasi = 'GDNG03' and tanggalfaktur < curdate() + interval 1 day"))
+        Query("delete from trpidetail where kodepi = 'PISTK-BESOK'; delete from trpiheader where kodepi = 'PISTK-BESOK'")
         For i = 0 To ed.GridView1.RowCount - 1
             If CStr(ed.GridView1.GetRowCellValue(i, "kodebarang")) = "BRG0000003" AndAlso CStr(ed.GridView1.GetRowCellValue(i, "kodelokasi")) = "GDNG03" Then
+                Assert.That(CDec(ed.GridView1.GetRowCellValue(i, "qty")), [Is].EqualTo(hariIni))
                 ed.GridView1.SetRowCellValue(i, "hitung", CDec(ed.GridView1.GetRowCellValue(i, "qty")) + 4)
             End If
         Next

@@ -1,4 +1,4 @@
--- Accounting screens (issue 13): the tables of the lists whose data no first-commit code reads or
+-- Accounting screens: the tables of the lists whose data no code of the program reads or
 -- writes (account groups, currencies, fixed assets, internal payables/receivables, payroll).
 -- Judul/sub judul akun, akun, tipe jurnal, tutup jurnal and the journals use the tables and views of
 -- schema.sql (msakun, vwakunjurnal, mstutupbuku, trjurnalheader, vwakunjurnalbfexport).

@@ -1,4 +1,4 @@
--- Master lists the ribbon opens whose data no first-commit file keeps (issue 11): consignors,
+-- Master lists the ribbon opens whose data no screen of the program keeps: consignors,
 -- sales route plans, employees, projects, outlet types and promotions. One example row each.
 -- Brands, categories and sales paths are read from msbarang / mssales / mspelanggan themselves.
 

@@ -1,4 +1,4 @@
--- Purchasing: the tables of the purchasing lists that no first-commit code writes (supplier payments,
+-- Purchasing: the tables of the purchasing lists that no code of the program writes (supplier payments,
 -- consignment, outgoing cheques), and the FIFO layers of purchase lines. Loaded after schema.sql and seed.sql.
 
 -- Supplier payments, one row per invoice paid (FLISTPEMBAYARANHUTANG; FDashboard sums bayardetail per day).

@@ -736,7 +736,7 @@ CREATE TABLE msjenissimpanan (
   PRIMARY KEY (kodejenissimpanan)
 ) ENGINE=InnoDB;
 
--- Deposits. The deposit form is not in the first commit; the columns mirror trtarikkan.
+-- Deposits. The columns mirror trtarikkan.
 CREATE TABLE trsimpanan (
   kodesimpanan varchar(30) NOT NULL,
   tanggal datetime NULL,
@@ -969,8 +969,7 @@ CREATE TABLE trkonsultasidetail (
   KEY (kodetindakkan)
 ) ENGINE=InnoDB;
 
--- Patient registration. The registration form is not in the first commit; the columns are the
--- ones vwpendaftaranheader shows.
+-- Patient registration. The columns are the ones vwpendaftaranheader shows.
 CREATE TABLE trpendaftaran (
   idpendaftaran varchar(30) NOT NULL,
   tanggal date NULL,
@@ -1141,7 +1140,7 @@ SELECT d.kodepr, d.kodebarang, b.namabarang, d.qty, d.satuan, d.hargasatuan, d.d
 FROM trprdetail d
 JOIN msbarang b ON b.kodebarang = d.kodebarang;
 
--- No supplier-payment table exists in the first commit (its form is missing): no rows yet.
+-- No screen of the program records supplier payments: no rows yet.
 CREATE VIEW vwpembayaranhutang AS
 SELECT CAST(NULL AS CHAR(30)) AS kodeph, CAST(NULL AS DATE) AS tanggal,
        CAST(0 AS DECIMAL(18,2)) AS bayardetail, '0' AS dlt
@@ -1206,7 +1205,7 @@ FROM mspelanggan p;
 CREATE VIEW vwsales AS
 SELECT kodesales, namasales, kodejalur, status FROM mssales;
 
--- Loyalty points: the points setup is not in the first commit, so no customer has points yet.
+-- Loyalty points: no screen of the program sets points up, so no customer has points yet.
 CREATE VIEW vwpoin AS
 SELECT kodepelanggan, CAST(0 AS DECIMAL(18,2)) AS poin FROM mspelanggan WHERE 1 = 0;
 
@@ -1499,7 +1498,7 @@ LEFT JOIN msakun a ON a.kodeakun = d.kodeakun
 LEFT JOIN msdivisi v ON v.kodedivisi = d.kodedivisi;
 
 -- Accounts allowed per journal and side: cash/bank accounts (11...) on the cash side of cash
--- journals, any posting account elsewhere. The journal-type setup is not in the first commit:
+-- journals, any posting account elsewhere. No screen of the program sets journal types up:
 -- one type, UMUM.
 CREATE VIEW vwakunjurnal AS
 SELECT a.kodeakun, a.namaakun, s.posisi, 'UMUM' AS tipe, j.jurnal

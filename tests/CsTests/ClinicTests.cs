@@ -9,7 +9,7 @@ using static TALDEDOR.AppHarness;
 
 namespace TALDEDOR.Tests
 {
-    // The clinic (issue 21): no ribbon item opens its lists, so each is opened as the program would (its default
+    // The clinic: no ribbon item opens its lists, so each is opened as the program would (its default
     // instance in Form1) and worked from there; the cashier bills a visit through FKASIR2's consultation lookup.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class ClinicTests

@@ -8,7 +8,7 @@ using static TALDEDOR.AppHarness;
 
 namespace TALDEDOR.Tests
 {
-    // The cashier's own rules (issue 16, FKASIR2): cart lines, returns, its reports and its stock check,
+    // The cashier's own rules (FKASIR2): cart lines, returns, its reports and its stock check,
     // from login and the ribbon's KASIR.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class KasirTests

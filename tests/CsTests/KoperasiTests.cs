@@ -10,7 +10,7 @@ using static TALDEDOR.AppHarness;
 
 namespace TALDEDOR.Tests
 {
-    // Savings and loans (issues 19, 20): from login and the ribbon.
+    // Savings and loans: from login and the ribbon.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class KoperasiTests
     {

@@ -7,7 +7,7 @@ using static TALDEDOR.SalesTests;
 
 namespace TALDEDOR.Tests
 {
-    // Sales (issue 15): the rules only the C# sales editors hold, from login and the ribbon.
+    // Sales: the rules only the C# sales editors hold, from login and the ribbon.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class SalesEditorTests
     {

@@ -4,7 +4,7 @@ using static TALDEDOR.AppHarness;
 
 namespace TALDEDOR.Tests
 {
-    // FPasskey and FSETUPWA (issue 12, C#): no place in the program opens them, so they are shown as new forms.
+    // FPasskey and FSETUPWA (C#): no place in the program opens them, so they are shown as new forms.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class SetupTests
     {

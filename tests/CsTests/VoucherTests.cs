@@ -5,7 +5,7 @@ using static TALDEDOR.AppHarness;
 
 namespace TALDEDOR.Tests
 {
-    // Vouchers (issue 11): issued, edited and deleted from the list the ribbon opens.
+    // Vouchers: issued, edited and deleted from the list the ribbon opens.
     [TestFixture, Apartment(System.Threading.ApartmentState.STA)]
     public class VoucherTests
     {

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 
 Namespace TALDEDOR
-''' <summary>Accounting (issue 13): journals, cash vouchers, period closing, the journal check and the lists, from the ribbon.</summary>
+''' <summary>Accounting: journals, cash vouchers, period closing, the journal check and the lists, from the ribbon.</summary>
 <TestFixture>
 Public Class AccountingTests
 

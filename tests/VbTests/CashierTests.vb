@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
 Namespace TALDEDOR
-''' <summary>The cashier (issue 16) from the ribbon's KASIR: payment, receipt, park and resume (the VB forms).</summary>
+''' <summary>The cashier from the ribbon's KASIR: payment, receipt, park and resume (the VB forms).</summary>
 <TestFixture>
 Public Class CashierTests
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DevExpress.XtraGrid.Views.Grid
 
 Namespace TALDEDOR
-''' <summary>Master data and administration screens (issue 11): from login and the ribbon.</summary>
+''' <summary>Master data and administration screens: from login and the ribbon.</summary>
 <TestFixture>
 Public Class MastersTests
 

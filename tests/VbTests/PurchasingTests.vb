@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DevExpress.XtraGrid.Views.Grid
 
 Namespace TALDEDOR
-''' <summary>Purchasing (issue 14): orders, invoices, returns, batch numbers, opening debts and the lists, from the ribbon.</summary>
+''' <summary>Purchasing: orders, invoices, returns, batch numbers, opening debts and the lists, from the ribbon.</summary>
 <TestFixture>
 Public Class PurchasingTests
 

@@ -3,7 +3,7 @@ Imports DevExpress.XtraBars
 
 Namespace TALDEDOR
 ''' <summary>
-''' The report screens (issue 18) and the owner's daily closing (issue 9): for May 2031 each report shows the
+''' The report screens and the owner's daily closing: for May 2031 each report shows the
 ''' documents of May (one dated on the 31st in the afternoon) and not those of 30 April or June, with their totals.
 ''' </summary>
 <TestFixture>

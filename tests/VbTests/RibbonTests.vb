@@ -1,5 +1,5 @@
 Namespace TALDEDOR
-''' <summary>Every ribbon item reaches its screen, one instance per screen (issue 10).</summary>
+''' <summary>Every ribbon item reaches its screen, one instance per screen.</summary>
 <TestFixture>
 Public Class RibbonTests
 

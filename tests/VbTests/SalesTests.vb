@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports DevExpress.XtraGrid
 
 Namespace TALDEDOR
-''' <summary>Sales (issue 15): orders, invoices, returns, customer payments, opening receivables, RTP and the lists.</summary>
+''' <summary>Sales: orders, invoices, returns, customer payments, opening receivables, RTP and the lists.</summary>
 <TestFixture>
 Public Class SalesTests
     Friend Const Pelanggan = "CSLS01", Barang = "BRGSLS0001", Barang2 = "BRGSLS0002"

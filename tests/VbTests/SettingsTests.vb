@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
 Namespace TALDEDOR
-''' <summary>The settings screens (issue 12): each setting saved is read back by its screen and by the code that uses it.</summary>
+''' <summary>The settings screens: each setting saved is read back by its screen and by the code that uses it.</summary>
 <TestFixture>
 Public Class SettingsTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 Namespace TALDEDOR
-''' <summary>The start (issue 9): login, rights, the close-time FIFO check and the update offer.</summary>
+''' <summary>The start: login, rights, the close-time FIFO check and the update offer.</summary>
 <TestFixture>
 Public Class StartTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 Namespace TALDEDOR
-''' <summary>Stock (issue 17) from login and the ribbon: stock per warehouse, stock card, HPP, physical count, lists.</summary>
+''' <summary>Stock from login and the ribbon: stock per warehouse, stock card, HPP, physical count, lists.</summary>
 <TestFixture>
 Public Class StockTests
 

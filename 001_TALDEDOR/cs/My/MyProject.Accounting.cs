@@ -1,4 +1,4 @@
-// Default instances of the accounting screens (issue 13) that the C# code names through MyProject.Forms.
+// Default instances of the accounting screens that the C# code names through MyProject.Forms.
 namespace TALDEDOR.My
 {
     internal static partial class MyProject

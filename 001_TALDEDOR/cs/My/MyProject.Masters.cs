@@ -1,4 +1,4 @@
-// Default instances of the master-data screens' C# forms (issue 11).
+// Default instances of the master-data screens' C# forms.
 namespace TALDEDOR.My
 {
     internal static partial class MyProject

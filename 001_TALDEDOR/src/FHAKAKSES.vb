@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Namespace TALDEDOR
 ''' <summary>
 ''' The rights MUNCULTOMBOL reads at login: per user one tr_form_akses row per ribbon key of
-''' Form1.3.vb and one modul_akses row per ribbon page (LIHAT 1 shows, 0 hides).
+''' Form1.Start.vb and one modul_akses row per ribbon page (LIHAT 1 shows, 0 hides).
 ''' </summary>
 Public Class FHAKAKSES
     Private ReadOnly daftarForm() As String = {

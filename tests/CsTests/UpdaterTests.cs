@@ -11,7 +11,7 @@ using NUnit.Framework;
 namespace TALDEDOR.Tests
 {
     // The updater's job end to end: a package built and served by stubs/update-server on 127.0.0.1,
-    // TALDEDORUpdater.exe started as Form1.4.vb's TryStartUpdaterOnClose starts it.
+    // TALDEDORUpdater.exe started as Form1.CloseAndMenu.vb's TryStartUpdaterOnClose starts it.
     [TestFixture]
     public class UpdaterTests
     {

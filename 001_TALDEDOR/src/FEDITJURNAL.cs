@@ -836,14 +836,14 @@ namespace TALDEDOR
 
         public void kodeotomatisJU()
         {
-            string text = Strings.Format(DateAndTime.Now, "MM");
-            string text2 = Strings.Format(DateAndTime.Now, "yy");
+            string bulan = Strings.Format(DateAndTime.Now, "MM");
+            string tahun = Strings.Format(DateAndTime.Now, "yy");
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
             Koneksi.sqlCommand.CommandText = "Select * from trjurnalheader where left(kodejurnal, 8)= @prefix order by right(kodejurnal, 6) asc";
             Koneksi.sqlCommand.Parameters.Clear();
-            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "JU" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
+            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "JU" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
             Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
             if (Koneksi.sqlReader.HasRows)
             {
@@ -857,8 +857,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "JU",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "00000",
                         this.txtkodejurnal.Text
@@ -869,8 +869,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "JU",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "0000",
                         this.txtkodejurnal.Text
@@ -881,8 +881,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "JU",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "000",
                         this.txtkodejurnal.Text
@@ -893,8 +893,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "JU",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "00",
                         this.txtkodejurnal.Text
@@ -905,8 +905,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "JU",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "0",
                         this.txtkodejurnal.Text
@@ -914,7 +914,7 @@ namespace TALDEDOR
                 }
                 else if (Strings.Len(this.txtkodejurnal.Text) == 6)
                 {
-                    this.txtkodejurnal.Text = "JU" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + this.txtkodejurnal.Text;
+                    this.txtkodejurnal.Text = "JU" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + this.txtkodejurnal.Text;
                 }
             }
             else
@@ -922,8 +922,8 @@ namespace TALDEDOR
                 this.txtkodejurnal.Text = string.Concat(new string[]
                 {
                     "JU",
-                    text2,
-                    text,
+                    tahun,
+                    bulan,
                     Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                     "000001"
                 });
@@ -933,14 +933,14 @@ namespace TALDEDOR
 
         public void kodeotomatisKK()
         {
-            string text = Strings.Format(DateAndTime.Now, "MM");
-            string text2 = Strings.Format(DateAndTime.Now, "yy");
+            string bulan = Strings.Format(DateAndTime.Now, "MM");
+            string tahun = Strings.Format(DateAndTime.Now, "yy");
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
             Koneksi.sqlCommand.CommandText = "Select * from trjurnalheader where left(kodejurnal, 8)= @prefix order by right(kodejurnal, 6) asc";
             Koneksi.sqlCommand.Parameters.Clear();
-            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "KK" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
+            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "KK" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
             Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
             if (Koneksi.sqlReader.HasRows)
             {
@@ -954,8 +954,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KK",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "00000",
                         this.txtkodejurnal.Text
@@ -966,8 +966,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KK",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "0000",
                         this.txtkodejurnal.Text
@@ -978,8 +978,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KK",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "000",
                         this.txtkodejurnal.Text
@@ -990,8 +990,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KK",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "00",
                         this.txtkodejurnal.Text
@@ -1002,8 +1002,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KK",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                         "0",
                         this.txtkodejurnal.Text
@@ -1011,7 +1011,7 @@ namespace TALDEDOR
                 }
                 else if (Strings.Len(this.txtkodejurnal.Text) == 6)
                 {
-                    this.txtkodejurnal.Text = "KK" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + this.txtkodejurnal.Text;
+                    this.txtkodejurnal.Text = "KK" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + this.txtkodejurnal.Text;
                 }
             }
             else
@@ -1019,8 +1019,8 @@ namespace TALDEDOR
                 this.txtkodejurnal.Text = string.Concat(new string[]
                 {
                     "KK",
-                    text2,
-                    text,
+                    tahun,
+                    bulan,
                     Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2),
                     "000001"
                 });
@@ -1030,14 +1030,14 @@ namespace TALDEDOR
 
         public void kodeotomatisKM()
         {
-            string text = Strings.Format(DateAndTime.Now, "MM");
-            string text2 = Strings.Format(DateAndTime.Now, "yy");
+            string bulan = Strings.Format(DateAndTime.Now, "MM");
+            string tahun = Strings.Format(DateAndTime.Now, "yy");
             Koneksi.bukaDB();
             Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
             Koneksi.sqlCommand.CommandType = CommandType.Text;
             Koneksi.sqlCommand.CommandText = "Select * from trjurnalheader where left(kodejurnal, 8)= @prefix order by right(kodejurnal, 6) asc";
             Koneksi.sqlCommand.Parameters.Clear();
-            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "KM" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2));
+            Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "KM" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2));
             Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
             if (Koneksi.sqlReader.HasRows)
             {
@@ -1051,8 +1051,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KM",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                         "00000",
                         this.txtkodejurnal.Text
@@ -1063,8 +1063,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KM",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                         "0000",
                         this.txtkodejurnal.Text
@@ -1075,8 +1075,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KM",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                         "000",
                         this.txtkodejurnal.Text
@@ -1087,8 +1087,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KM",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                         "00",
                         this.txtkodejurnal.Text
@@ -1099,8 +1099,8 @@ namespace TALDEDOR
                     this.txtkodejurnal.Text = string.Concat(new string[]
                     {
                         "KM",
-                        text2,
-                        text,
+                        tahun,
+                        bulan,
                         Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                         "0",
                         this.txtkodejurnal.Text
@@ -1108,7 +1108,7 @@ namespace TALDEDOR
                 }
                 else if (Strings.Len(this.txtkodejurnal.Text) == 6)
                 {
-                    this.txtkodejurnal.Text = "KM" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + this.txtkodejurnal.Text;
+                    this.txtkodejurnal.Text = "KM" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + this.txtkodejurnal.Text;
                 }
             }
             else
@@ -1116,8 +1116,8 @@ namespace TALDEDOR
                 this.txtkodejurnal.Text = string.Concat(new string[]
                 {
                     "KM",
-                    text2,
-                    text,
+                    tahun,
+                    bulan,
                     Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2),
                     "000001"
                 });

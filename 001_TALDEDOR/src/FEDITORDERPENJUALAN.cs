@@ -1425,14 +1425,14 @@ namespace TALDEDOR
 		}
 		public void kodeotomatis()
 		{
-			string text = Strings.Format(DateAndTime.Now, "MM");
-			string text2 = Strings.Format(DateAndTime.Now, "yy");
+			string bulan = Strings.Format(DateAndTime.Now, "MM");
+			string tahun = Strings.Format(DateAndTime.Now, "yy");
 			Koneksi.bukaDB();
 			Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 			Koneksi.sqlCommand.CommandType = CommandType.Text;
 			Koneksi.sqlCommand.Parameters.Clear();
 			Koneksi.sqlCommand.CommandText = "Select * from trsoheader where left(kodeso, 8)= @prefix order by right(kodeso,6) asc";
-			Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "SO" + text2 + text + Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2));
+			Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "SO" + tahun + bulan + Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2));
 			Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 			if (Koneksi.sqlReader.HasRows)
 			{
@@ -1446,8 +1446,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						"00000",
 						this.txtkodepo.Text
@@ -1458,8 +1458,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						"0000",
 						this.txtkodepo.Text
@@ -1470,8 +1470,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						"000",
 						this.txtkodepo.Text
@@ -1482,8 +1482,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						"00",
 						this.txtkodepo.Text
@@ -1494,8 +1494,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						"0",
 						this.txtkodepo.Text
@@ -1506,8 +1506,8 @@ namespace TALDEDOR
 					this.txtkodepo.Text = string.Concat(new string[]
 					{
 						"SO",
-						text2,
-						text,
+						tahun,
+						bulan,
 						Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 						this.txtkodepo.Text
 					});
@@ -1518,8 +1518,8 @@ namespace TALDEDOR
 				this.txtkodepo.Text = string.Concat(new string[]
 				{
 					"SO",
-					text2,
-					text,
+					tahun,
+					bulan,
 					Strings.Right(My.MyProject.Forms.Form1.divisi.Caption, 2),
 					"000001"
 				});

@@ -1859,14 +1859,14 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 
 	public void kodeotomatis()
 	{
-		string text = Strings.Format(DateAndTime.Now, "MM");
-		string text2 = Strings.Format(DateAndTime.Now, "yy");
+		string bulan = Strings.Format(DateAndTime.Now, "MM");
+		string tahun = Strings.Format(DateAndTime.Now, "yy");
 		Koneksi.bukaDB();
 		Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 		Koneksi.sqlCommand.CommandType = CommandType.Text;
 		Koneksi.sqlCommand.CommandText = "Select * from trsrheader where left(kodesr, 8)= @prefix order by right(kodesr, 6) asc";
 		Koneksi.sqlCommand.Parameters.Clear();
-		Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
+		Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2));
 		Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 		if (Koneksi.sqlReader.HasRows)
 		{
@@ -1877,32 +1877,32 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 			txtkodepo.Text = Conversions.ToString(Conversion.Val(Strings.Right(txtkodepo.Text, 6)) + 1.0);
 			if (Strings.Len(txtkodepo.Text) == 1)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "00000" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "00000" + txtkodepo.Text;
 			}
 			else if (Strings.Len(txtkodepo.Text) == 2)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "0000" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "0000" + txtkodepo.Text;
 			}
 			else if (Strings.Len(txtkodepo.Text) == 3)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "000" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "000" + txtkodepo.Text;
 			}
 			else if (Strings.Len(txtkodepo.Text) == 4)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "00" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "00" + txtkodepo.Text;
 			}
 			else if (Strings.Len(txtkodepo.Text) == 5)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "0" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "0" + txtkodepo.Text;
 			}
 			else if (Strings.Len(txtkodepo.Text) == 6)
 			{
-				txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "" + txtkodepo.Text;
+				txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "" + txtkodepo.Text;
 			}
 		}
 		else
 		{
-			txtkodepo.Text = "SR" + text2 + text + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "000001";
+			txtkodepo.Text = "SR" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.divisi.Caption, 2) + "000001";
 		}
 		Koneksi.sqlReader.Close();
 	}

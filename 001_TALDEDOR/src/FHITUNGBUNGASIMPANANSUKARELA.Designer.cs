@@ -832,14 +832,14 @@ namespace TALDEDOR
 
 		public void kodeotomatis()
 		{
-			string text = Strings.Format(DateAndTime.Now, "MM");
-			string text2 = Strings.Format(DateAndTime.Now, "yy");
+			string bulan = Strings.Format(DateAndTime.Now, "MM");
+			string tahun = Strings.Format(DateAndTime.Now, "yy");
 			Koneksi.bukaDB();
 			Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
 			Koneksi.sqlCommand.CommandType = CommandType.Text;
 			Koneksi.sqlCommand.CommandText = "Select * from trbungaheader where left(kodebunga, 8)= @prefix order by right(kodebunga, 6) asc";
 			Koneksi.sqlCommand.Parameters.Clear();
-			Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2));
+			Koneksi.sqlCommand.Parameters.AddWithValue("@prefix", "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2));
 			Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 			if (Koneksi.sqlReader.HasRows)
 			{
@@ -850,32 +850,32 @@ namespace TALDEDOR
 				txtkode.Text = Conversions.ToString(Conversion.Val(Strings.Right(txtkode.Text, 6)) + 1.0);
 				if (Strings.Len(txtkode.Text) == 1)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "00000" + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "00000" + txtkode.Text;
 				}
 				else if (Strings.Len(txtkode.Text) == 2)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "0000" + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "0000" + txtkode.Text;
 				}
 				else if (Strings.Len(txtkode.Text) == 3)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "000" + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "000" + txtkode.Text;
 				}
 				else if (Strings.Len(txtkode.Text) == 4)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "00" + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "00" + txtkode.Text;
 				}
 				else if (Strings.Len(txtkode.Text) == 5)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "0" + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "0" + txtkode.Text;
 				}
 				else if (Strings.Len(txtkode.Text) == 6)
 				{
-					txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + txtkode.Text;
+					txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + txtkode.Text;
 				}
 			}
 			else
 			{
-				txtkode.Text = "IN" + text2 + text + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "000001";
+				txtkode.Text = "IN" + tahun + bulan + Strings.Right(MyProject.Forms.Form1.KODE.Caption, 2) + "000001";
 			}
 			Koneksi.sqlReader.Close();
 		}

@@ -59,13 +59,13 @@ Partial Public Class Form1
     Private Sub NormalizeListFormGridNavigator(targetForm As Form)
         If targetForm Is Nothing OrElse targetForm.IsDisposed Then Exit Sub
         Try
-            ' Despite its name this is a stack, so controls are visited depth-first. Order does
-            ' not matter because each grid is styled on its own.
-            Dim queue As New Stack(Of Control)
-            queue.Push(targetForm)
+            ' Controls are visited depth-first. Order does not matter because each grid is styled on
+            ' its own.
+            Dim pending As New Stack(Of Control)
+            pending.Push(targetForm)
 
-            While queue.Count > 0
-                Dim current As Control = queue.Pop()
+            While pending.Count > 0
+                Dim current As Control = pending.Pop()
 
                 Dim grid = TryCast(current, DevExpress.XtraGrid.GridControl)
                 If grid IsNot Nothing Then
@@ -105,7 +105,7 @@ Partial Public Class Form1
                 End If
 
                 For Each child As Control In current.Controls
-                    queue.Push(child)
+                    pending.Push(child)
                 Next
             End While
         Catch

@@ -65,7 +65,7 @@ namespace TALDEDOR
 
         private void Button2_Click(object sender, EventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari Anggota?", MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari Anggota?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

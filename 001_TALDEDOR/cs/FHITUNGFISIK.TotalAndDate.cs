@@ -11,7 +11,7 @@ namespace TALDEDOR
         /// <summary>The total shows as a whole number with group separators.</summary>
         private void TextBox1_TextChanged(object sender, EventArgs e)
         {
-            if (Operators.CompareString(TextBox1.Text, "", false) == 0)
+            if (TextBox1.Text == "")
             {
                 TextBox1.Text = "0";
             }

@@ -84,8 +84,8 @@ Public Class FEDITBATCHNUMBERBELI
     End Sub
 
     Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
-        ' 6 is the Yes answer. After closing, the grid's Qty sum is written to the purchase form.
-        If MsgBox("Yakin Keluar Dari Input Batch Number?", vbYesNo + vbQuestion, "Exit") = 6 Then
+        ' After closing, the grid's Qty sum is written to the purchase form.
+        If MsgBox("Yakin Keluar Dari Input Batch Number?", vbYesNo + vbQuestion, "Exit") = MsgBoxResult.Yes Then
             Me.Close()
             My.MyProject.Forms.FEDITPEMBELIAN.txtqty.Text = CDec(GridView1.Columns("Qty").Summary(0).SummaryValue)
         End If

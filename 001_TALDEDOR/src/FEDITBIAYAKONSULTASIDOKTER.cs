@@ -1435,7 +1435,7 @@ namespace TALDEDOR
 
 		private void Button2_Click(object sender, EventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Keluar Dari Aplikasi?", MsgBoxStyle.YesNo, "Keluar"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Keluar Dari Aplikasi?", MsgBoxStyle.YesNo, "Keluar") == MsgBoxResult.Yes)
 			{
 				base.Close();
 			}

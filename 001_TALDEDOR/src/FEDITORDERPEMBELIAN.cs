@@ -122,14 +122,13 @@ namespace TALDEDOR
                 ProjectData.ClearProjectError();
             }
 
-            var lkp = lookupsupplier;
-            lkp.Properties.DataSource = null;
-            lkp.Properties.DataSource = dt;
-            lkp.Properties.ValueMember = dt.Columns[1].ColumnName;
-            lkp.Properties.DisplayMember = dt.Columns[1].ColumnName;
-            lkp.Properties.AutoSearchColumnIndex = 1;
-            lkp.Properties.BestFitMode = BestFitMode.BestFitResizePopup;
-            lkp.Properties.BestFit();
+            lookupsupplier.Properties.DataSource = null;
+            lookupsupplier.Properties.DataSource = dt;
+            lookupsupplier.Properties.ValueMember = dt.Columns[1].ColumnName;
+            lookupsupplier.Properties.DisplayMember = dt.Columns[1].ColumnName;
+            lookupsupplier.Properties.AutoSearchColumnIndex = 1;
+            lookupsupplier.Properties.BestFitMode = BestFitMode.BestFitResizePopup;
+            lookupsupplier.Properties.BestFit();
             Koneksi.sqlReader.Close();
             lookupsupplier.ItemIndex = 0;
         }

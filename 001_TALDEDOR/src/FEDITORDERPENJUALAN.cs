@@ -1682,7 +1682,7 @@ namespace TALDEDOR
 		}
 		private void Button2_Click(object sender, EventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari SI?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Ingin Keluar Dari SI?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 			{
 				base.Close();
 			}

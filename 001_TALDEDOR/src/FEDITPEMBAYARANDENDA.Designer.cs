@@ -725,7 +725,7 @@ namespace TALDEDOR
       catch (Exception ex)
       {
         ProjectData.SetProjectError(ex);
-        int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+        Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
         ProjectData.ClearProjectError();
       }
       int num3 = checked (this.ListView1.Items.Count - 1);
@@ -786,12 +786,12 @@ namespace TALDEDOR
       catch (Exception ex)
       {
         ProjectData.SetProjectError(ex);
-        int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+        Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
         ProjectData.ClearProjectError();
       }
       DevExpress.XtraEditors.LookUpEdit lookUpEdit1 = this.LookUpEdit1;
-      lookUpEdit1.Properties.DataSource = (object) null;
-      lookUpEdit1.Properties.DataSource = (object) dataTable;
+      lookUpEdit1.Properties.DataSource = null;
+      lookUpEdit1.Properties.DataSource = dataTable;
       lookUpEdit1.Properties.ValueMember = dataTable.Columns[0].ColumnName;
       lookUpEdit1.Properties.DisplayMember = dataTable.Columns[1].ColumnName;
       lookUpEdit1.Properties.AutoSearchColumnIndex = 1;
@@ -815,12 +815,12 @@ namespace TALDEDOR
       catch (Exception ex)
       {
         ProjectData.SetProjectError(ex);
-        int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+        Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
         ProjectData.ClearProjectError();
       }
       DevExpress.XtraEditors.LookUpEdit lookUpEdit2 = this.LookUpEdit2;
-      lookUpEdit2.Properties.DataSource = (object) null;
-      lookUpEdit2.Properties.DataSource = (object) dataTable;
+      lookUpEdit2.Properties.DataSource = null;
+      lookUpEdit2.Properties.DataSource = dataTable;
       lookUpEdit2.Properties.ValueMember = dataTable.Columns[0].ColumnName;
       lookUpEdit2.Properties.DisplayMember = dataTable.Columns[1].ColumnName;
       lookUpEdit2.Properties.AutoSearchColumnIndex = 1;
@@ -868,7 +868,7 @@ namespace TALDEDOR
 
     private void Button2_Click(object sender, EventArgs e)
     {
-      if (Conversions.ToDouble(Conversions.ToString((int) Interaction.MsgBox((object) "Apakah anda ingin keluar dari aplikasi?", MsgBoxStyle.YesNo, (object) "EXIT"))) != 6.0)
+      if (Interaction.MsgBox("Apakah anda ingin keluar dari aplikasi?", MsgBoxStyle.YesNo, "EXIT") != MsgBoxResult.Yes)
         return;
       this.Close();
     }
@@ -893,19 +893,19 @@ namespace TALDEDOR
         {
           Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trpembayarandenda(kodepembayarandenda, tanggal, kodepeminjam, total, kodeakunkas, kodeakunpiutang, tanggaledit) values(@kodepembayarandenda, @tanggal, @kodepeminjam, @total, @kodeakunkas, @kodeakunpiutang, @tanggaledit)", Koneksi.sqlConnection);
           Koneksi.sqlCommand.Parameters.AddWithValue("@kodepembayarandenda", this.txtkode.Text);
-          Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format( (object) this.DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
+          Koneksi.sqlCommand.Parameters.AddWithValue("@tanggal", Strings.Format(this.DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss"));
           Koneksi.sqlCommand.Parameters.AddWithValue("@kodepeminjam", this.LookUpEdit1.GetColumnValue("kodepeminjam").ToString());
           Koneksi.sqlCommand.Parameters.AddWithValue("@total", Conversions.ToDecimal(this.txttotaldenda.Text));
           Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakunkas", this.LookUpEdit2.GetColumnValue("kodeakun").ToString());
           Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakunpiutang", this.kodeakunpiutang);
-          Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format( (object) DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
+          Koneksi.sqlCommand.Parameters.AddWithValue("@tanggaledit", Strings.Format(DateAndTime.Now, "yyyy-MM-dd HH:mm:ss"));
           Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
           Koneksi.sqlReader.Read();
         }
         catch (Exception ex)
         {
           ProjectData.SetProjectError(ex);
-          int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+          Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
           ProjectData.ClearProjectError();
           return;
         }
@@ -920,7 +920,7 @@ namespace TALDEDOR
         catch (Exception ex)
         {
           ProjectData.SetProjectError(ex);
-          int num = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+          Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
           ProjectData.ClearProjectError();
         }
         Koneksi.sqlReader.Close();
@@ -943,7 +943,7 @@ namespace TALDEDOR
           {
             ProjectData.SetProjectError(ex);
             gagal[index1] = true;
-            int num2 = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+            Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
             ProjectData.ClearProjectError();
           }
           Koneksi.sqlReader.Close();
@@ -967,7 +967,7 @@ namespace TALDEDOR
           catch (Exception ex)
           {
             ProjectData.SetProjectError(ex);
-            int num2 = (int) Interaction.MsgBox((object) ex.ToString(), MsgBoxStyle.OkOnly);
+            Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
             ProjectData.ClearProjectError();
           }
           Koneksi.sqlReader.Close();
@@ -976,7 +976,7 @@ namespace TALDEDOR
         Koneksi.sqlReader.Close();
       }
       else
-        Interaction.MsgBox((object) "Data tidak bisa diedit, mohon request bagian teknis!", MsgBoxStyle.Critical);
+        Interaction.MsgBox("Data tidak bisa diedit, mohon request bagian teknis!", MsgBoxStyle.Critical);
       this.Close();
       MyProject.Forms.FLISTPEMBAYARANDENDA.data_record();
     }

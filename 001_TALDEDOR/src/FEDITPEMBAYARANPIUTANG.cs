@@ -403,7 +403,7 @@ namespace TALDEDOR
 
         private void Button2_Click(object sender, EventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari Pelunasan Piutang?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari Pelunasan Piutang?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

@@ -358,7 +358,7 @@ namespace TALDEDOR
 
         private void Button2_Click(object sender, EventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari SI?", Microsoft.VisualBasic.MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari SI?", Microsoft.VisualBasic.MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

@@ -2094,7 +2094,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 
 	private void Button2_Click(object sender, EventArgs e)
 	{
-		if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari SR?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+		if (Interaction.MsgBox("Yakin Ingin Keluar Dari SR?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 		{
 			Close();
 		}

@@ -426,7 +426,7 @@ namespace TALDEDOR
 
 		private void Button3_Click(object sender, EventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Keluar Dari Export Akuntansi?", MsgBoxStyle.YesNo, "Konfirmasi"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Keluar Dari Export Akuntansi?", MsgBoxStyle.YesNo, "Konfirmasi") == MsgBoxResult.Yes)
 			{
 				Close();
 			}

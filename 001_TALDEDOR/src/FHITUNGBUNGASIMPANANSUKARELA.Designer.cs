@@ -998,7 +998,7 @@ namespace TALDEDOR
 
 		private void Button2_Click(object sender, EventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari Form Hitung Bunga?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Ingin Keluar Dari Form Hitung Bunga?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 			{
 				Close();
 			}

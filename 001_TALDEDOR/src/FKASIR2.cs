@@ -2638,7 +2638,7 @@ namespace TALDEDOR
 
         private void SimpleButton8_Click(object sender, EventArgs e)
         {
-            if(Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Keluar Dari KASIR POS MEDICAL?", MsgBoxStyle.Question | MsgBoxStyle.YesNo, "Exit")))== 6.0)
+            if(Interaction.MsgBox("Yakin Keluar Dari KASIR POS MEDICAL?", MsgBoxStyle.Question | MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }
@@ -3184,11 +3184,9 @@ namespace TALDEDOR
             dt.Columns.Add("hbkonversi");
             dt.Columns.Add("kodeakunpotongan");
             GridControl1.ForceInitialize();
-            var gv1 = GridView1;
-            gv1.OptionsView.ShowFooter = false;
-            gv1.Columns["TotalHarga"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "TotalHarga", "{0:n2}");
-            gv1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "TotalHarga", gv1.Columns["TotalHarga"], "{0:n2}");
-            gv1 = null;
+            GridView1.OptionsView.ShowFooter = false;
+            GridView1.Columns["TotalHarga"].Summary.Add(DevExpress.Data.SummaryItemType.Sum, "TotalHarga", "{0:n2}");
+            GridView1.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "TotalHarga", GridView1.Columns["TotalHarga"], "{0:n2}");
             Read_only();
         }
 

@@ -202,7 +202,7 @@ namespace TALDEDOR
 
         private void Button2_Click(object sender, EventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah Anda Yakin Ingin Keluar Dari Aplikasi", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+            if (Interaction.MsgBox("Apakah Anda Yakin Ingin Keluar Dari Aplikasi", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

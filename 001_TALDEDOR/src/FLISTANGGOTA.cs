@@ -66,8 +66,7 @@ namespace TALDEDOR
 
         private void BTNKELUAR_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            var pilih = Convert.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List Anggota?", MsgBoxStyle.YesNo, "Exit")));
-            if (Conversions.ToDouble(pilih) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Anggota?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 this.Close();
             }
@@ -79,8 +78,7 @@ namespace TALDEDOR
             {
                 return;
             }
-            var pilih = Convert.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Anggota ", GridView1.GetFocusedDataRow()["namaanggota"]), " Akan dihapus?"), MsgBoxStyle.YesNo)));
-            if (Conversions.ToDouble(pilih) == 6d)
+            if (Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Anggota ", GridView1.GetFocusedDataRow()["namaanggota"]), " Akan dihapus?"), MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new MySqlCommand("Select * from mspelanggan where kodeanggota = @kodeanggota", Koneksi.sqlConnection);

@@ -1504,7 +1504,7 @@ namespace TALDEDOR
 			{
 				return;
 			}
-			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah Biaya Konsultasi Dokter " + Conversions.ToString(this.GridView1.GetFocusedDataRow()["kodekonsultasi"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null))) == 6)
+			if (Interaction.MsgBox("Apakah Biaya Konsultasi Dokter " + Conversions.ToString(this.GridView1.GetFocusedDataRow()["kodekonsultasi"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null) == MsgBoxResult.Yes)
 			{
 				Koneksi.sqlReader.Close();
 				try

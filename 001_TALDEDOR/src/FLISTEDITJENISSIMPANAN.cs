@@ -162,7 +162,7 @@ namespace TALDEDOR
 
 		private void btnkeluar_Click(object sender, EventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List Jenis Simpanan?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Jenis Simpanan?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 			{
 				base.Close();
 			}

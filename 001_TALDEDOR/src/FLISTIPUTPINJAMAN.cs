@@ -633,7 +633,7 @@ namespace TALDEDOR
 
 		private void BarButtonItem15_ItemClick(object sender, ItemClickEventArgs e)
 		{
-			if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari List Pinjaman?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+			if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Pinjaman?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 			{
 				Close();
 			}
@@ -646,7 +646,7 @@ namespace TALDEDOR
 				return;
 			}
 			Koneksi.sqlReader.Close();
-			if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah kodepinjaman " + Conversions.ToString(GridView1.GetFocusedDataRow()["kodepinjaman"]) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
+			if (Interaction.MsgBox("Apakah kodepinjaman " + Conversions.ToString(GridView1.GetFocusedDataRow()["kodepinjaman"]) + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
 			{
 				Koneksi.bukaDB();
 				Koneksi.sqlCommand = new MySqlCommand("Select * from trangsuran where kodepinjaman = @kodepinjaman and status = 'LUNAS'", Koneksi.sqlConnection);

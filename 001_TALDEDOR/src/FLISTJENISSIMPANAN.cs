@@ -399,7 +399,7 @@ namespace TALDEDOR
             Koneksi.sqlReader.Close();
             if (GridView1.GetFocusedDataRow() == null)
                 return;
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah jenissimpanan " + Conversions.ToString(GridView1.GetFocusedDataRow()["jenissimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null))) == 6d)
+            if (Interaction.MsgBox("Apakah jenissimpanan " + Conversions.ToString(GridView1.GetFocusedDataRow()["jenissimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo, null) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new MySqlCommand("Select * from trsimpanan where kodejenissimpanan = @kode", Koneksi.sqlConnection);
@@ -442,7 +442,7 @@ namespace TALDEDOR
 
         private void BTNKELUAR_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari List Jenis Simpanan?", MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Jenis Simpanan?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 this.Close();
             }

@@ -159,7 +159,7 @@ namespace TALDEDOR
         #region BrKeluar
         private void BarButtonItem15_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox((object)"Apakah ANda Ingin Keluar Dari List Angsuran?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+            if (Interaction.MsgBox("Apakah ANda Ingin Keluar Dari List Angsuran?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }
@@ -195,7 +195,7 @@ namespace TALDEDOR
             {
                 return;
             }
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Pembayaran Angsuran ", GridView1.GetFocusedDataRow()["kodepembayaran"]), " Akan dihapus?"), MsgBoxStyle.YesNo, null))) == 6.0)
+            if (Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Pembayaran Angsuran ", GridView1.GetFocusedDataRow()["kodepembayaran"]), " Akan dihapus?"), MsgBoxStyle.YesNo, null) == MsgBoxResult.Yes)
             {
                 My.MyProject.Forms.FKONFIRMASIPENGHAPUSANPEMBAYARAN.ShowDialog();
             }

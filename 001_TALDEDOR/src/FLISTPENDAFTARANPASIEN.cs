@@ -975,7 +975,7 @@ namespace TALDEDOR
                 return;
             }
 
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah Pendaftaran Pasien " + Conversions.ToString(Operators.ConcatenateObject("", GridView1.GetFocusedDataRow()["idpendaftaran"])) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
+            if (Interaction.MsgBox("Apakah Pendaftaran Pasien " + Conversions.ToString(Operators.ConcatenateObject("", GridView1.GetFocusedDataRow()["idpendaftaran"])) + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.sqlReader.Close();
                 try
@@ -1036,7 +1036,7 @@ namespace TALDEDOR
 
         void BRKELUAR_ItemClick(object sender, ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari List Pendaftaran Pasien?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Pendaftaran Pasien?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 this.Close();
             }

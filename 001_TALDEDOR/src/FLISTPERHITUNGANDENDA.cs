@@ -977,7 +977,7 @@ namespace TALDEDOR
 
         private void BarButtonItem15_ItemClick(object sender, global::DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah ANda Ingin Keluar Dari List Denda?", global::Microsoft.VisualBasic.MsgBoxStyle.YesNo, "Exit"))) == 6)
+            if (Interaction.MsgBox("Apakah ANda Ingin Keluar Dari List Denda?", global::Microsoft.VisualBasic.MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
                 this.Close();
         }
 
@@ -991,7 +991,7 @@ namespace TALDEDOR
         {
             if (this.GridView1.GetFocusedDataRow() == null)
                 return;
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah Denda " + this.GridView1.GetFocusedDataRow()["kodedenda"] + " Akan dihapus?", global::Microsoft.VisualBasic.MsgBoxStyle.YesNo))) == 6)
+            if (Interaction.MsgBox("Apakah Denda " + this.GridView1.GetFocusedDataRow()["kodedenda"] + " Akan dihapus?", global::Microsoft.VisualBasic.MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.sqlReader.Close();
                 try

@@ -168,7 +168,7 @@ namespace TALDEDOR
 
         private void BarButtonItem15_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah ANda Ingin Keluar Dari List Piutang?", MsgBoxStyle.YesNo, "Exit"))) == 6.0d)
+            if (Interaction.MsgBox("Apakah ANda Ingin Keluar Dari List Piutang?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
                 Close();
         }
 

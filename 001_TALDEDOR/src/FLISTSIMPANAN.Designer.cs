@@ -1607,7 +1607,7 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 		{
 			ProjectData.SetProjectError(ex);
 			Exception ex2 = ex;
-			int num = (int)Interaction.MsgBox(ex2.Message, MsgBoxStyle.OkOnly);
+			Interaction.MsgBox(ex2.Message, MsgBoxStyle.OkOnly);
 			ProjectData.ClearProjectError();
 		}
 		Read_only();
@@ -1627,8 +1627,8 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 
 	private void FLISTSIMPANAN_Load(object sender, EventArgs e)
 	{
-		CBOBULAN.EditValue = RuntimeHelpers.GetObjectValue(Strings.UCase(DateAndTime.Now.ToString("MMM", global::System.Globalization.CultureInfo.InvariantCulture)));
-		TXTTAHUN.EditValue = RuntimeHelpers.GetObjectValue(Strings.Format(DateAndTime.Now, "yyyy"));
+		CBOBULAN.EditValue = Strings.UCase(DateAndTime.Now.ToString("MMM", global::System.Globalization.CultureInfo.InvariantCulture));
+		TXTTAHUN.EditValue = Strings.Format(DateAndTime.Now, "yyyy");
 		data_record();
 		GridView1.OptionsView.ShowFooter = true;
 		if (GridView1.Columns["jumlah"] != null)
@@ -1653,7 +1653,7 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 		{
 			return;
 		}
-		if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah kodesimpanan " + RuntimeHelpers.GetObjectValue(GridView1.GetFocusedDataRow()["kodesimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6.0)
+		if (Interaction.MsgBox("Apakah kodesimpanan " + RuntimeHelpers.GetObjectValue(GridView1.GetFocusedDataRow()["kodesimpanan"]) + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
 		{
 			try
 			{
@@ -1666,7 +1666,7 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 			{
 				ProjectData.SetProjectError(ex);
 				Exception ex2 = ex;
-				int num = (int)Interaction.MsgBox(ex2.ToString());
+				Interaction.MsgBox(ex2.ToString());
 				ProjectData.ClearProjectError();
 			}
 			Koneksi.sqlReader.Close();
@@ -1696,7 +1696,7 @@ public partial class FLISTSIMPANAN : global::DevExpress.XtraEditors.XtraForm
 
 	private void BarButtonItem15_ItemClick(object sender, ItemClickEventArgs e)
 	{
-		if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List Simpanan?", MsgBoxStyle.YesNo, "Exit"))) == 6.0)
+		if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Simpanan?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
 		{
 			Close();
 		}

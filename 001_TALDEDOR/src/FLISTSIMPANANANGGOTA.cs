@@ -416,7 +416,7 @@ namespace TALDEDOR
 
         private void BTNKELUAR_ItemClick(object sender, ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah Anda Keluar Dari Simpanan Amggota?", MsgBoxStyle.YesNo))) == 6d)
+            if (Interaction.MsgBox("Apakah Anda Keluar Dari Simpanan Amggota?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Close();
             }

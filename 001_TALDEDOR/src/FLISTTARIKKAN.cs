@@ -995,7 +995,7 @@ namespace TALDEDOR
             }
 
             Koneksi.sqlReader.Close();
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Apakah kodetarikkan " + GridView1.GetFocusedDataRow()["kodetarikkan"] + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6d)
+            if (Interaction.MsgBox("Apakah kodetarikkan " + GridView1.GetFocusedDataRow()["kodetarikkan"] + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 try
                 {
@@ -1040,7 +1040,7 @@ namespace TALDEDOR
 
         private void BarButtonItem15_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString(Interaction.MsgBox("Yakin Ingin Keluar Dari List Tarikkan?", MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Tarikkan?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

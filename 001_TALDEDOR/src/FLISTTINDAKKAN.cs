@@ -633,7 +633,7 @@ namespace TALDEDOR
         {
             if (GridView1.GetFocusedDataRow() is null)
                 return;
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Apakah TINDAKKAN " + GridView1.GetFocusedDataRow()["tindakkan"] + " Akan dihapus?", MsgBoxStyle.YesNo))) == 6d)
+            if (Interaction.MsgBox("Apakah TINDAKKAN " + GridView1.GetFocusedDataRow()["tindakkan"] + " Akan dihapus?", MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new global::MySql.Data.MySqlClient.MySqlCommand("Select * from trkonsultasidetail where kodetindakkan = @kodetindakkan", Koneksi.sqlConnection);
@@ -677,7 +677,7 @@ namespace TALDEDOR
 
         private void brkeluar_ItemClick(object sender, ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List TINDAKKAN?", MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List TINDAKKAN?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

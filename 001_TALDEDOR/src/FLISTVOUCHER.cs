@@ -1571,7 +1571,7 @@ namespace TALDEDOR
             {
                 return;
             }
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Voucher ", GridView1.GetFocusedDataRow()["kodevoucher"]), " Akan dihapus?"), MsgBoxStyle.YesNo))) == (double)Constants.vbYes)
+            if (Interaction.MsgBox(Operators.ConcatenateObject(Operators.ConcatenateObject("Apakah Voucher ", GridView1.GetFocusedDataRow()["kodevoucher"]), " Akan dihapus?"), MsgBoxStyle.YesNo) == MsgBoxResult.Yes)
             {
                 Koneksi.bukaDB();
                 Koneksi.sqlCommand = new MySqlCommand("Select * from msvoucher where kodevoucher = @kodevoucher and status = 'N'", Koneksi.sqlConnection);
@@ -1613,7 +1613,7 @@ namespace TALDEDOR
 
         private void BarButtonItem15_ItemClick(object sender, ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List Voucher?", MsgBoxStyle.YesNo, "Exit"))) == (double)Constants.vbYes)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List Voucher?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

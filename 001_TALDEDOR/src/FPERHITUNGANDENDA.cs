@@ -146,7 +146,7 @@ namespace TALDEDOR
 
         private void Button2_Click(object sender, EventArgs e)
         {
-            if (Conversions.ToDouble(((int)Interaction.MsgBox("Apakah Anda mau keluar dari aplikasi perhitungan denda?", MsgBoxStyle.YesNo, "Exit")).ToString()) == 6)
+            if (Interaction.MsgBox("Apakah Anda mau keluar dari aplikasi perhitungan denda?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 this.Close();
             }

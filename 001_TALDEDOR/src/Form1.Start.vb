@@ -376,7 +376,7 @@ Partial Public Class Form1
             ") > @tol"
 
             Using cmd As New MySqlCommand(validateSql, sqlConnection)
-                cmd.Parameters.AddWithValue("@tol", 0.01D)
+                cmd.Parameters.AddWithValue("@tol", TOLERANSI_HBKONVERSI_CLOSE)
                 Using rd = cmd.ExecuteReader()
                     ' COUNT(*) without GROUP BY always yields one row. MIN(h.kodesi) is NULL when
                     ' nothing is found, and that becomes "".

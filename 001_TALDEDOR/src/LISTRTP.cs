@@ -132,7 +132,7 @@ namespace TALDEDOR
 
         private void BarButtonItem15_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Conversions.ToDouble(Conversions.ToString((int)Interaction.MsgBox("Yakin Ingin Keluar Dari List RTP?", MsgBoxStyle.YesNo, "Exit"))) == 6d)
+            if (Interaction.MsgBox("Yakin Ingin Keluar Dari List RTP?", MsgBoxStyle.YesNo, "Exit") == MsgBoxResult.Yes)
             {
                 Close();
             }

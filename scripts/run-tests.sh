@@ -4,7 +4,7 @@
 set -uo pipefail
 source "$(dirname "$0")/env.sh"
 cd "$root"
-bash 001_TALDEDOR/database/setup-db.sh --reset || exit 1
+bash TALDEDOR/database/setup-db.sh --reset || exit 1
 start_display
 dotnet build TALDEDOR.sln -nologo -v q || exit 1
 runner="$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)"

@@ -4,8 +4,8 @@
 set -euo pipefail
 source "$(dirname "$0")/env.sh"
 cd "$root"
-bash 001_TALDEDOR/database/setup-db.sh
+bash TALDEDOR/database/setup-db.sh
 start_display
-dotnet build 001_TALDEDOR/src/App.vbproj -nologo -v q
-cd 001_TALDEDOR/src/bin/Debug/net48
+dotnet build TALDEDOR/src/App.vbproj -nologo -v q
+cd TALDEDOR/src/bin/Debug/net48
 exec mono TALDEDOR.exe "$@"

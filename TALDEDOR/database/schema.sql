@@ -1,5 +1,5 @@
 -- TALDEDOR database schema (MariaDB 10.3+).
--- Written from the SQL of 001_TALDEDOR/src: every table that code reads or writes, with the
+-- Written from the SQL of TALDEDOR/src: every table that code reads or writes, with the
 -- columns it uses, and every vw... view it reads. Load into an empty database with the server
 -- settings of setup-db.sh (non-strict sql_mode, utf8mb4_general_ci, InnoDB).
 -- Conventions: codes varchar(30), money decimal(18,2), quantities decimal(18,4); columns the code

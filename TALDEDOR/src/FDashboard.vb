@@ -346,8 +346,7 @@ Public Class FDASHBOARD
     End Function
 
     ''' <summary>
-    ''' Any failure shows the error message and returns 0. The
-    ''' connection is closed in every case.
+    ''' Any failure shows the error message and returns 0. The connection is closed in every case.
     ''' </summary>
     Private Function GetSumDecimal(sql As String, ParamArray prms() As MySqlParameter) As Decimal
         Dim result As Decimal = 0D

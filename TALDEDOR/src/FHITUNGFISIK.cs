@@ -36,7 +36,6 @@ namespace TALDEDOR
         private string d;
         private string k;
         private string id;
-        private bool detailtersimpan;
 
         public FHITUNGFISIK()
         {
@@ -479,7 +478,7 @@ namespace TALDEDOR
             Koneksi.sqlReader.Close();
         }
 
-        private void simpandetail()
+        private bool simpandetail()
         {
             MySqlTransaction transaksi = Koneksi.sqlConnection.BeginTransaction();
             try
@@ -520,14 +519,13 @@ namespace TALDEDOR
                     Interaction.MsgBox(ex.ToString());
                     Koneksi.sqlReader.Close();
                     transaksi.Rollback();
-                    detailtersimpan = false;
-                    return;
+                    return false;
                 }
                 Koneksi.sqlReader.Close();
             }
             Koneksi.sqlReader.Close();
             transaksi.Commit();
-            detailtersimpan = true;
+            return true;
         }
 
         private void Button1_Click(object sender, EventArgs e)
@@ -561,8 +559,7 @@ namespace TALDEDOR
                     return;
                 }
                 Koneksi.sqlReader.Close();
-                simpandetail();
-                if (!detailtersimpan)
+                if (!simpandetail())
                 {
                     return;
                 }
@@ -589,8 +586,7 @@ namespace TALDEDOR
                     Interaction.MsgBox(ex.ToString());
                 }
                 Koneksi.sqlReader.Close();
-                simpandetail();
-                if (!detailtersimpan)
+                if (!simpandetail())
                 {
                     return;
                 }

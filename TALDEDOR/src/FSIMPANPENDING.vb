@@ -8,7 +8,6 @@ Namespace TALDEDOR
 ''' </summary>
 Public Class FSIMPANPENDING
     Dim dttable As DataTable
-    Private simpangagal As Boolean
     Public namaperusahaan, alamatperusahaan, telp, email As String
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FLISTPELANGGAN.Show()
@@ -26,8 +25,7 @@ Public Class FSIMPANPENDING
     ''' subtotal.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        SIMPAN()
-        If simpangagal Then Exit Sub
+        If Not SIMPAN() Then Exit Sub
         AccessControlHelper.RefreshOpenFormDataRecord(GetType(FLISTPENJUALAN))
         Me.Close()
         ' The cashier's cart is emptied for the next sale in place of the parked one.
@@ -38,10 +36,11 @@ Public Class FSIMPANPENDING
     ''' <summary>
     ''' Saves the header first and then the lines. Each statement runs in its own Try, so a failing
     ''' line statement shows its message and the rest still run. A failing header stops the save.
+    ''' Returns False when any statement failed.
     ''' </summary>
-    Sub SIMPAN()
+    Function SIMPAN() As Boolean
         Dim kodepelanggan As String
-        simpangagal = False
+        Dim gagal As Boolean = False
 
         ' A sale with no customer entered is stored under customer P00001.
         If txtkdpelanggan.Text = "" Then
@@ -84,9 +83,8 @@ Public Class FSIMPANPENDING
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
-                simpangagal = True
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
-                Exit Sub
+                Return False
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
 
@@ -131,7 +129,7 @@ Public Class FSIMPANPENDING
                     ' A bad line is skipped with a message and the loop moves on, so the saved
                     ' lines can differ from the cart.
                     MsgBox(ex.ToString)
-                    simpangagal = True
+                    gagal = True
                 End Try
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Next
@@ -158,9 +156,8 @@ Public Class FSIMPANPENDING
                 sqlReader.Read()
             Catch ex As Exception
                 MsgBox(ex.ToString)
-                simpangagal = True
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
-                Exit Sub
+                Return False
             End Try
             If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Try
@@ -198,7 +195,7 @@ Public Class FSIMPANPENDING
                     sqlReader.Read()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
-                    simpangagal = True
+                    gagal = True
                 End Try
                 If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
             Next
@@ -206,8 +203,8 @@ Public Class FSIMPANPENDING
 
         End If
         If Not sqlReader Is Nothing Then If Not sqlReader.IsClosed Then sqlReader.Close()
-
-    End Sub
+        Return Not gagal
+    End Function
     Sub BERSIH()
         TXTSUBTOTAL.Text = ""
         txtkdpelanggan.Text = ""

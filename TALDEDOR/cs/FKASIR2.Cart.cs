@@ -77,8 +77,7 @@ namespace TALDEDOR
                 return;
             }
 
-            // A scan starts a new line: the item left in the entry boxes (a line taken out of the cart, a pick) goes,
-            // so ISIDATA's txtnamabarang change runs no lookup of the old item while its reader is open.
+            // A scan starts a new line: the item left in the entry boxes (a line taken out of the cart, a pick) goes.
             Koneksi.kodebarang = "";
             lblnamabarang.Text = "";
             ISIDATA();

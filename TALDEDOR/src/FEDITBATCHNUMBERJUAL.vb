@@ -18,7 +18,7 @@ Public Class FEDITBATCHNUMBERJUAL
     Sub isibatchnumberedit()
         Try
             bukaDB()
-            Dim da As New MySqlDataAdapter("select a.batchnumber, a.tanggalproduksi, a.tanggalexpired, a.qty, a.satuan, a.konversi from msbarangbatchnumber a where a.kodetransaksi = @kodetransaksi and a.kodebarang = @kodebarang order by a.id", konek)
+            Dim da As New MySqlDataAdapter("select a.batchnumber, a.tanggalproduksi, a.tanggalexpired, -a.qty as qty, a.satuan, a.konversi from msbarangbatchnumber a where a.kodetransaksi = @kodetransaksi and a.kodebarang = @kodebarang order by a.id", konek)
             ' Lines come back in insertion order because the query sorts by id.
             da.SelectCommand.Parameters.AddWithValue("@kodetransaksi", kodetransaksi())
             da.SelectCommand.Parameters.AddWithValue("@kodebarang", lpbarang.EditValue)
@@ -110,7 +110,7 @@ Public Class FEDITBATCHNUMBERJUAL
             TutupDB()
             MsgBox(ex.ToString)
         End Try
-        cbosatuan.SelectedIndex = 0
+        If cbosatuan.Items.Count > 0 Then cbosatuan.SelectedIndex = 0
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem1.ItemClick

@@ -1474,9 +1474,10 @@ namespace TALDEDOR
 					return;
 				}
 				Koneksi.sqlReader.Close();
+				var trans = Koneksi.sqlConnection.BeginTransaction();
 				try
 				{
-					Koneksi.sqlCommand = new MySqlCommand("delete from trkonsultasidetail where kodekonsultasi = @kodekonsultasi", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySqlCommand("delete from trkonsultasidetail where kodekonsultasi = @kodekonsultasi", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodekonsultasi", this.txtkodekonsultasi.Text);
 					Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 					Koneksi.sqlReader.Read();
@@ -1487,6 +1488,9 @@ namespace TALDEDOR
 					Exception ex4 = ex3;
 					Interaction.MsgBox(ex4.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				int num = this.ListView1.Items.Count - 1;
@@ -1495,7 +1499,7 @@ namespace TALDEDOR
 					Koneksi.sqlReader.Close();
 					try
 					{
-						Koneksi.sqlCommand = new MySqlCommand("insert into trkonsultasidetail(kodekonsultasi, tindakkan, qty, biaya, ppn, total, kodetindakkan, kodeakunpendapatan, kodeakunppn) values (@kodekonsultasi, @tindakkan, @qty, @biaya, @ppn, @total, @kodetindakkan, @kodeakunpendapatan, @kodeakunppn)", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySqlCommand("insert into trkonsultasidetail(kodekonsultasi, tindakkan, qty, biaya, ppn, total, kodetindakkan, kodeakunpendapatan, kodeakunppn) values (@kodekonsultasi, @tindakkan, @qty, @biaya, @ppn, @total, @kodetindakkan, @kodeakunpendapatan, @kodeakunppn)", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodekonsultasi", this.txtkodekonsultasi.Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@tindakkan", this.ListView1.Items[i].SubItems[1].Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(this.ListView1.Items[i].SubItems[2].Text)));
@@ -1514,9 +1518,13 @@ namespace TALDEDOR
 						Exception ex6 = ex5;
 						Interaction.MsgBox(ex6.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 					Koneksi.sqlReader.Close();
 				}
+				trans.Commit();
 				this.tambahtrhistori();
 				Koneksi.sqlReader.Close();
 			}
@@ -1546,9 +1554,10 @@ namespace TALDEDOR
 				}
 				Koneksi.sqlReader.Close();
 				this.ambiledit();
+				var trans = Koneksi.sqlConnection.BeginTransaction();
 				try
 				{
-					Koneksi.sqlCommand = new MySqlCommand("delete from trkonsultasidetail where kodekonsultasi = @kodekonsultasi", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySqlCommand("delete from trkonsultasidetail where kodekonsultasi = @kodekonsultasi", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodekonsultasi", this.txtkodekonsultasi.Text);
 					Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 					Koneksi.sqlReader.Read();
@@ -1559,6 +1568,9 @@ namespace TALDEDOR
 					Exception ex10 = ex9;
 					Interaction.MsgBox(ex10.ToString(), MsgBoxStyle.OkOnly, null);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				int num2 = this.ListView1.Items.Count - 1;
@@ -1567,7 +1579,7 @@ namespace TALDEDOR
 					Koneksi.sqlReader.Close();
 					try
 					{
-						Koneksi.sqlCommand = new MySqlCommand("insert into trkonsultasidetail(kodekonsultasi, tindakkan, qty, biaya, ppn, total, kodetindakkan, kodeakunpendapatan, kodeakunppn) values (@kodekonsultasi, @tindakkan, @qty, @biaya, @ppn, @total, @kodetindakkan, @kodeakunpendapatan, @kodeakunppn)", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySqlCommand("insert into trkonsultasidetail(kodekonsultasi, tindakkan, qty, biaya, ppn, total, kodetindakkan, kodeakunpendapatan, kodeakunppn) values (@kodekonsultasi, @tindakkan, @qty, @biaya, @ppn, @total, @kodetindakkan, @kodeakunpendapatan, @kodeakunppn)", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodekonsultasi", this.txtkodekonsultasi.Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@tindakkan", this.ListView1.Items[j].SubItems[1].Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(this.ListView1.Items[j].SubItems[2].Text)));
@@ -1586,9 +1598,13 @@ namespace TALDEDOR
 						Exception ex12 = ex11;
 						Interaction.MsgBox(ex12.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 					Koneksi.sqlReader.Close();
 				}
+				trans.Commit();
 				this.edittrhistori();
 			}
 			Koneksi.sqlReader.Close();

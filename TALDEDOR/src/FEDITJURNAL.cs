@@ -1299,7 +1299,7 @@ namespace TALDEDOR
             {
                 return;
             }
-            if (Conversions.ToDouble(this.txtdebet.Text) == 0.0)
+            if (!Information.IsNumeric(this.txtdebet.Text) || Conversions.ToDouble(this.txtdebet.Text) == 0.0)
             {
                 this.LookUpEdit1.Focus();
                 return;
@@ -1315,7 +1315,7 @@ namespace TALDEDOR
             {
                 return;
             }
-            if (Conversions.ToDouble(this.txtkredit.Text) == 0.0)
+            if (!Information.IsNumeric(this.txtkredit.Text) || Conversions.ToDouble(this.txtkredit.Text) == 0.0)
             {
                 this.LookUpEdit2.Focus();
                 return;
@@ -1469,11 +1469,14 @@ namespace TALDEDOR
                     Exception ex = projectError;
                     Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trjurnaldetail where kodejurnal = @kodejurnal", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trjurnaldetail where kodejurnal = @kodejurnal", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -1483,6 +1486,9 @@ namespace TALDEDOR
                     Exception ex2 = projectError2;
                     Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 int num = checked(this.ListView1.Items.Count - 1);
@@ -1492,7 +1498,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, @D, 0, @kodedivisi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, @D, 0, @kodedivisi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakun", this.ListView1.Items[num2].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@D", Conversions.ToDecimal(this.ListView1.Items[num2].SubItems[2].Text));
@@ -1505,6 +1511,9 @@ namespace TALDEDOR
                         Exception ex3 = projectError3;
                         Interaction.MsgBox(ex3.ToString(), MsgBoxStyle.OkOnly);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     num2 = checked(num2 + 1);
@@ -1517,7 +1526,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, 0, @K, @kodedivisi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, 0, @K, @kodedivisi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakun", this.ListView2.Items[num4].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@K", Conversions.ToDecimal(this.ListView2.Items[num4].SubItems[2].Text));
@@ -1530,11 +1539,15 @@ namespace TALDEDOR
                         Exception ex4 = projectError4;
                         Interaction.MsgBox(ex4.ToString(), MsgBoxStyle.OkOnly);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     num4 = checked(num4 + 1);
                 }
                 Koneksi.sqlReader.Close();
+                trans.Commit();
                 this.tambahtrhistori();
             }
             else
@@ -1561,11 +1574,14 @@ namespace TALDEDOR
                     Exception ex5 = projectError5;
                     Interaction.MsgBox(ex5.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trjurnaldetail where kodejurnal = @kodejurnal", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trjurnaldetail where kodejurnal = @kodejurnal", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -1575,6 +1591,9 @@ namespace TALDEDOR
                     Exception ex6 = projectError6;
                     Interaction.MsgBox(ex6.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
                 Koneksi.sqlReader.Close();
@@ -1585,7 +1604,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, @D, 0, @kodedivisi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, @D, 0, @kodedivisi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakun", this.ListView1.Items[num6].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@D", Conversions.ToDecimal(this.ListView1.Items[num6].SubItems[2].Text));
@@ -1598,6 +1617,9 @@ namespace TALDEDOR
                         Exception ex7 = projectError7;
                         Interaction.MsgBox(ex7.ToString(), MsgBoxStyle.OkOnly);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     num6 = checked(num6 + 1);
@@ -1610,7 +1632,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, 0, @K, @kodedivisi)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trjurnaldetail(kodejurnal, kodeakun, D, K, kodedivisi) values(@kodejurnal, @kodeakun, 0, @K, @kodedivisi)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodejurnal", this.txtkodejurnal.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodeakun", this.ListView2.Items[num8].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@K", Conversions.ToDecimal(this.ListView2.Items[num8].SubItems[2].Text));
@@ -1623,10 +1645,14 @@ namespace TALDEDOR
                         Exception ex8 = projectError8;
                         Interaction.MsgBox(ex8.ToString(), MsgBoxStyle.OkOnly);
                         ProjectData.ClearProjectError();
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                     num8 = checked(num8 + 1);
                 }
+                trans.Commit();
             }
             Koneksi.sqlReader.Close();
             this.edittrhistori();

@@ -1864,11 +1864,14 @@ namespace TALDEDOR
 						Exception ex2 = ex;
 						Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						return;
 					}
 					Koneksi.sqlReader.Close();
+					var trans = Koneksi.sqlConnection.BeginTransaction();
 					try
 					{
-						Koneksi.sqlCommand = new MySqlCommand("delete from trsodetail where kodeso = @kodeso", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySqlCommand("delete from trsodetail where kodeso = @kodeso", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", this.txtkodepo.Text);
 						Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 						Koneksi.sqlReader.Read();
@@ -1879,6 +1882,9 @@ namespace TALDEDOR
 						Exception ex4 = ex3;
 						Interaction.MsgBox(ex4.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 					Koneksi.sqlReader.Close();
 					int num = this.ListView1.Items.Count - 1;
@@ -1887,7 +1893,7 @@ namespace TALDEDOR
 						Koneksi.sqlReader.Close();
 						try
 						{
-							Koneksi.sqlCommand = new MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodelokasi)", Koneksi.sqlConnection);
+							Koneksi.sqlCommand = new MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", this.txtkodepo.Text);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", this.ListView1.Items[i].SubItems[0].Text);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(this.ListView1.Items[i].SubItems[2].Text)));
@@ -1915,9 +1921,13 @@ namespace TALDEDOR
 							Exception ex6 = ex5;
 							Interaction.MsgBox(ex6.ToString(), MsgBoxStyle.OkOnly, null);
 							ProjectData.ClearProjectError();
+							Koneksi.sqlReader.Close();
+							trans.Rollback();
+							return;
 						}
 						Koneksi.sqlReader.Close();
 					}
+					trans.Commit();
 					this.tambahtrhistori();
 					Koneksi.sqlReader.Close();
 				}
@@ -1944,11 +1954,14 @@ namespace TALDEDOR
 						Exception ex8 = ex7;
 						Interaction.MsgBox(ex8.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						return;
 					}
 					Koneksi.sqlReader.Close();
+					var trans = Koneksi.sqlConnection.BeginTransaction();
 					try
 					{
-						Koneksi.sqlCommand = new MySqlCommand("delete from trsodetail where kodeso = @kodeso", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySqlCommand("delete from trsodetail where kodeso = @kodeso", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", this.txtkodepo.Text);
 						Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 						Koneksi.sqlReader.Read();
@@ -1959,6 +1972,9 @@ namespace TALDEDOR
 						Exception ex10 = ex9;
 						Interaction.MsgBox(ex10.ToString(), MsgBoxStyle.OkOnly, null);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 					Koneksi.sqlReader.Close();
 					int num2 = this.ListView1.Items.Count - 1;
@@ -1967,7 +1983,7 @@ namespace TALDEDOR
 						Koneksi.sqlReader.Close();
 						try
 						{
-							Koneksi.sqlCommand = new MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodelokasi)", Koneksi.sqlConnection);
+							Koneksi.sqlCommand = new MySqlCommand("insert into trsodetail(kodeso, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) values(@kodeso, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@kodeso", this.txtkodepo.Text);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", this.ListView1.Items[j].SubItems[0].Text);
 							Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(this.ListView1.Items[j].SubItems[2].Text)));
@@ -1995,10 +2011,14 @@ namespace TALDEDOR
 							Exception ex12 = ex11;
 							Interaction.MsgBox(ex12.ToString(), MsgBoxStyle.OkOnly, null);
 							ProjectData.ClearProjectError();
+							Koneksi.sqlReader.Close();
+							trans.Rollback();
+							return;
 						}
 						Koneksi.sqlReader.Close();
 					}
 					Koneksi.sqlReader.Close();
+					trans.Commit();
 					this.edittrhistori();
 				}
 				Koneksi.sqlReader.Close();

@@ -730,12 +730,15 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
 
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trsidetail where kodesi = @kodesi", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trsidetail where kodesi = @kodesi", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", txtkodepo.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -743,6 +746,9 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
 
@@ -751,6 +757,8 @@ namespace TALDEDOR
                 {
                     Koneksi.sqlReader.Close();
                     Koneksi.bukaDB();
+                    konversi = Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[15].Text);
+                    hbk = Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[16].Text);
                     Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                     Koneksi.sqlCommand.CommandType = CommandType.Text;
                     Koneksi.sqlCommand.CommandText = "select konversi, hjkonversi, hbkonversi from msbarangkonversi where kodebarang = @kodebarang and satuan = @satuan";
@@ -771,7 +779,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trsidetail(kodesi, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, PPN) values(@kodesi, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodeakunpotongan, @kodelokasi, @PPN)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trsidetail(kodesi, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, PPN) values(@kodesi, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodeakunpotongan, @kodelokasi, @PPN)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", txtkodepo.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", kodepelanggan.Items[i].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[2].Text)));
@@ -797,10 +805,14 @@ namespace TALDEDOR
                     catch (Exception ex)
                     {
                         MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                 }
                 Koneksi.sqlReader.Close();
+                trans.Commit();
                 tambahtrhistori();
             }
             else
@@ -827,12 +839,15 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                    Koneksi.sqlReader.Close();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
 
+                var trans = Koneksi.sqlConnection.BeginTransaction();
                 try
                 {
-                    Koneksi.sqlCommand = new MySqlCommand("delete from trsidetail where kodesi = @kodesi", Koneksi.sqlConnection);
+                    Koneksi.sqlCommand = new MySqlCommand("delete from trsidetail where kodesi = @kodesi", Koneksi.sqlConnection, trans);
                     Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", txtkodepo.Text);
                     Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
                     Koneksi.sqlReader.Read();
@@ -840,6 +855,9 @@ namespace TALDEDOR
                 catch (Exception ex)
                 {
                     MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                    Koneksi.sqlReader.Close();
+                    trans.Rollback();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
 
@@ -848,6 +866,8 @@ namespace TALDEDOR
                 {
                     Koneksi.sqlReader.Close();
                     Koneksi.bukaDB();
+                    konversi = Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[15].Text);
+                    hbk = Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[16].Text);
                     Koneksi.sqlCommand.Connection = Koneksi.sqlConnection;
                     Koneksi.sqlCommand.CommandType = CommandType.Text;
                     Koneksi.sqlCommand.CommandText = "select konversi, hjkonversi, hbkonversi from msbarangkonversi where kodebarang = @kodebarang and satuan = @satuan";
@@ -868,7 +888,7 @@ namespace TALDEDOR
                     Koneksi.sqlReader.Close();
                     try
                     {
-                        Koneksi.sqlCommand = new MySqlCommand("insert into trsidetail(kodesi, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, PPN) values(@kodesi, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodeakunpotongan, @kodelokasi, @PPN)", Koneksi.sqlConnection);
+                        Koneksi.sqlCommand = new MySqlCommand("insert into trsidetail(kodesi, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodeakunpotongan, kodelokasi, PPN) values(@kodesi, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @hbkonversi, @kodeakunpotongan, @kodelokasi, @PPN)", Koneksi.sqlConnection, trans);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodesi", txtkodepo.Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", kodepelanggan.Items[i].SubItems[0].Text);
                         Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(kodepelanggan.Items[i].SubItems[2].Text)));
@@ -894,10 +914,14 @@ namespace TALDEDOR
                     catch (Exception ex)
                     {
                         MsgBox(ex.ToString(), Microsoft.VisualBasic.MsgBoxStyle.OkOnly);
+                        Koneksi.sqlReader.Close();
+                        trans.Rollback();
+                        return;
                     }
                     Koneksi.sqlReader.Close();
                 }
                 Koneksi.sqlReader.Close();
+                trans.Commit();
 
                 edittrhistori();
             }

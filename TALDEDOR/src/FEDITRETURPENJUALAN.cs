@@ -1815,7 +1815,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 	{
 		if (CheckBox1.Checked)
 		{
-			kodepi = RuntimeHelpers.GetObjectValue(LookUpEdit1.GetColumnValue("kodesi")).ToString();
+			kodepi = Convert.ToString(LookUpEdit1.GetColumnValue("kodesi"));
 		}
 		else
 		{
@@ -2360,11 +2360,14 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Exception ex = projectError;
 				Interaction.MsgBox(ex.ToString(), MsgBoxStyle.OkOnly);
                 ProjectData.ClearProjectError();
+				Koneksi.sqlReader.Close();
+				return;
 			}
 			Koneksi.sqlReader.Close();
+			var trans = Koneksi.sqlConnection.BeginTransaction();
 			try
 			{
-				Koneksi.sqlCommand = new MySqlCommand("delete from trsrdetail where kodesr = @kodesr", Koneksi.sqlConnection);
+				Koneksi.sqlCommand = new MySqlCommand("delete from trsrdetail where kodesr = @kodesr", Koneksi.sqlConnection, trans);
 				Koneksi.sqlCommand.Parameters.AddWithValue("@kodesr", txtkodepo.Text);
 				Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 				Koneksi.sqlReader.Read();
@@ -2375,6 +2378,9 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Exception ex2 = projectError2;
 				Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
                 ProjectData.ClearProjectError();
+				Koneksi.sqlReader.Close();
+				trans.Rollback();
+				return;
 			}
 			Koneksi.sqlReader.Close();
 			int num = ListView1.Items.Count - 1;
@@ -2383,7 +2389,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Koneksi.sqlReader.Close();
 				try
 				{
-					Koneksi.sqlCommand = new MySqlCommand("insert into trsrdetail(kodesr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodesr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySqlCommand("insert into trsrdetail(kodesr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodesr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodesr", txtkodepo.Text);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", ListView1.Items[i].SubItems[0].Text);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(ListView1.Items[i].SubItems[2].Text)));
@@ -2410,9 +2416,13 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 					Exception ex3 = projectError3;
 					Interaction.MsgBox(ex3.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 			}
+			trans.Commit();
 			tambahtrhistori();
 			Koneksi.sqlReader.Close();
 		}
@@ -2447,11 +2457,14 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Exception ex4 = projectError4;
 				Interaction.MsgBox(ex4.ToString(), MsgBoxStyle.OkOnly);
                 ProjectData.ClearProjectError();
+				Koneksi.sqlReader.Close();
+				return;
 			}
 			Koneksi.sqlReader.Close();
+			var trans = Koneksi.sqlConnection.BeginTransaction();
 			try
 			{
-				Koneksi.sqlCommand = new MySqlCommand("delete from trsrdetail where kodesr = @kodesr", Koneksi.sqlConnection);
+				Koneksi.sqlCommand = new MySqlCommand("delete from trsrdetail where kodesr = @kodesr", Koneksi.sqlConnection, trans);
 				Koneksi.sqlCommand.Parameters.AddWithValue("@kodesr", txtkodepo.Text);
 				Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 				Koneksi.sqlReader.Read();
@@ -2462,6 +2475,9 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Exception ex5 = projectError5;
 				Interaction.MsgBox(ex5.ToString(), MsgBoxStyle.OkOnly);
                 ProjectData.ClearProjectError();
+				Koneksi.sqlReader.Close();
+				trans.Rollback();
+				return;
 			}
 			Koneksi.sqlReader.Close();
 			int num2 = ListView1.Items.Count - 1;
@@ -2470,7 +2486,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 				Koneksi.sqlReader.Close();
 				try
 				{
-					Koneksi.sqlCommand = new MySqlCommand("insert into trsrdetail(kodesr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodesr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySqlCommand("insert into trsrdetail(kodesr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodesr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodesr", txtkodepo.Text);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", ListView1.Items[j].SubItems[0].Text);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToString(Conversions.ToDecimal(ListView1.Items[j].SubItems[2].Text)));
@@ -2497,10 +2513,14 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 					Exception ex6 = projectError6;
 					Interaction.MsgBox(ex6.ToString(), MsgBoxStyle.OkOnly);
                     ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 			}
 			Koneksi.sqlReader.Close();
+			trans.Commit();
 		}
 		Koneksi.sqlReader.Close();
 		Koneksi.kodeprint = txtkodepo.Text;

@@ -1042,6 +1042,7 @@ namespace TALDEDOR
 					Exception ex2 = ex;
 					Interaction.MsgBox(ex2.ToString());
 					ProjectData.ClearProjectError();
+					return;
 				}
 				Koneksi.sqlReader.Close();
 				try
@@ -1087,6 +1088,7 @@ namespace TALDEDOR
 			}
 			else
 			{
+				Koneksi.sqlReader.Close();
 				Interaction.MsgBox("Data tidak bisa diedit, mohon request bagian teknis!", MsgBoxStyle.Critical);
 			}
 			MyProject.Forms.FLISTHITUNGBUNGA.data_record();

@@ -3215,7 +3215,7 @@ namespace TALDEDOR
                             while (enumerator.MoveNext())
                             {
                                 DataRow dataRow = (DataRow)enumerator.Current;
-                                if (Operators.CompareString(dataRow["kodebarang"].ToString(), Strings.UCase(Koneksi.kodebarang), false) == 0)
+                                if (Operators.CompareString(dataRow["kodebarang"].ToString(), Strings.UCase(Koneksi.kodebarang), false) == 0 && Operators.CompareString(dataRow["satuan"].ToString(), cbosatuan.Text, false) == 0)
                                 {
                                     dataRow["qty"] = Conversions.ToDecimal(dataRow["qty"]) + Conversions.ToDecimal(txtqty.Text);
                                     decimal d = Conversions.ToDecimal(dataRow["qty"]) * Conversions.ToDecimal(dataRow["hargasatuan"]);
@@ -3282,13 +3282,13 @@ namespace TALDEDOR
                 {
                     while (Koneksi.sqlReader.Read())
                     {
-                        txtnamabarang.Text = Conversions.ToString(Koneksi.sqlReader["kodebarang"]);
                         Koneksi.kodebarang = Conversions.ToString(Koneksi.sqlReader["kodebarang"]);
                         lblnamabarang.Text = Conversions.ToString(Koneksi.sqlReader["namabarang"]);
                         cbosatuan.Text = Conversions.ToString(Koneksi.sqlReader["satuan"]);
                         txtharga.Text = Conversions.ToString(Conversions.ToDecimal(Koneksi.sqlReader["HJ"]));
                         Koneksi.PPN = Conversions.ToString(Koneksi.sqlReader["ppn"]);
                     }
+                    txtnamabarang.Text = Koneksi.kodebarang;
                 }
 
                 Koneksi.TutupDB();

@@ -229,6 +229,7 @@ namespace TALDEDOR
                     var exception2 = exception1;
                     Interaction.MsgBox(exception2.ToString());
                     ProjectData.ClearProjectError();
+                    return;
                 }
                 Koneksi.sqlReader.Close();
             }
@@ -247,6 +248,7 @@ namespace TALDEDOR
                 var exception4 = exception3;
                 Interaction.MsgBox(exception4.ToString());
                 ProjectData.ClearProjectError();
+                return;
             }
             Koneksi.sqlReader.Close();
 

@@ -805,7 +805,7 @@ namespace TALDEDOR
 		{
 			if (CheckBox1.Checked)
 			{
-				kodepi = LookUpEdit1.GetColumnValue("kodepi").ToString();
+				kodepi = Convert.ToString(LookUpEdit1.GetColumnValue("kodepi"));
 			}
 			else
 			{
@@ -1259,12 +1259,15 @@ namespace TALDEDOR
 					var ex2 = ex;
 					Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					return;
 				}
 
 				Koneksi.sqlReader.Close();
+				var trans = Koneksi.sqlConnection.BeginTransaction();
 				try
 				{
-					Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("delete from trprdetail where kodepr = @kodepr", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("delete from trprdetail where kodepr = @kodepr", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodepr", txtkodepo.Text);
 					Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 					Koneksi.sqlReader.Read();
@@ -1275,6 +1278,9 @@ namespace TALDEDOR
 					var ex2 = ex;
 					Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 
 				Koneksi.sqlReader.Close();
@@ -1286,7 +1292,7 @@ namespace TALDEDOR
 					Koneksi.sqlReader.Close();
 					try
 					{
-						Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trprdetail(kodepr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trprdetail(kodepr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodepr", txtkodepo.Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", listview1.Items[a].SubItems[0].Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToDecimal(listview1.Items[a].SubItems[2].Text));
@@ -1313,12 +1319,16 @@ namespace TALDEDOR
 						var ex2 = ex;
 						Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 
 					Koneksi.sqlReader.Close();
 				}
 
 				Koneksi.sqlReader.Close();
+				trans.Commit();
 				tambahtrhistori();
 
 			}
@@ -1355,12 +1365,15 @@ namespace TALDEDOR
 					var ex2 = ex;
 					Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					return;
 				}
 
 				Koneksi.sqlReader.Close();
+				var trans = Koneksi.sqlConnection.BeginTransaction();
 				try
 				{
-					Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("delete from trprdetail where kodepr = @kodepr", Koneksi.sqlConnection);
+					Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("delete from trprdetail where kodepr = @kodepr", Koneksi.sqlConnection, trans);
 					Koneksi.sqlCommand.Parameters.AddWithValue("@kodepr", txtkodepo.Text);
 					Koneksi.sqlReader = Koneksi.sqlCommand.ExecuteReader();
 					Koneksi.sqlReader.Read();
@@ -1371,6 +1384,9 @@ namespace TALDEDOR
 					var ex2 = ex;
 					Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 					ProjectData.ClearProjectError();
+					Koneksi.sqlReader.Close();
+					trans.Rollback();
+					return;
 				}
 
 				Koneksi.sqlReader.Close();
@@ -1382,7 +1398,7 @@ namespace TALDEDOR
 					Koneksi.sqlReader.Close();
 					try
 					{
-						Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trprdetail(kodepr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection);
+						Koneksi.sqlCommand = new MySql.Data.MySqlClient.MySqlCommand("insert into trprdetail(kodepr, kodebarang, qty, satuan, hargasatuan, diskon1, diskon2, diskon3, potongan, hargatotal, PPN, pajakdetail, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, kodelokasi) values(@kodepr, @kodebarang, @qty, @satuan, @hargasatuan, @diskon1, @diskon2, @diskon3, @potongan, @hargatotal, @PPN, @pajakdetail, @kodeakunpenjualan, @kodeakunhpp, @kodeakunpersediaan, @konversi, @kodelokasi)", Koneksi.sqlConnection, trans);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodepr", txtkodepo.Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@kodebarang", listview1.Items[a].SubItems[0].Text);
 						Koneksi.sqlCommand.Parameters.AddWithValue("@qty", Conversions.ToDecimal(listview1.Items[a].SubItems[2].Text));
@@ -1409,12 +1425,16 @@ namespace TALDEDOR
 						var ex2 = ex;
 						Interaction.MsgBox(ex2.ToString(), MsgBoxStyle.OkOnly);
 						ProjectData.ClearProjectError();
+						Koneksi.sqlReader.Close();
+						trans.Rollback();
+						return;
 					}
 
 					Koneksi.sqlReader.Close();
 				}
 
 				Koneksi.sqlReader.Close();
+				trans.Commit();
 				edittrhistori();
 			}
 

@@ -95,6 +95,25 @@ namespace TALDEDOR.Tests
                 Raise(pane, "OnDoubleClick", EventArgs.Empty);
                 Assert.That(Cart(k), Is.EqualTo("BRG0000003x3=18000"));
                 Assert.That(decimal.Parse(k.TXTNILAITOTAL.Text), Is.EqualTo(18000m));
+                // The same item picked in another unit is a line of its own, at that unit's price.
+                Query("insert into msbarangkonversi (kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat) values ('BRG0000003', 'LUSIN', 12, 48000, 70000, 'T00001')");
+                try
+                {
+                    k.txtkodebarang.Text = "STOK B";
+                    k.SimpleButton2.PerformClick();
+                    Pump();
+                    var picker = Opened<FLISTBARANGKASIR>();
+                    picker.GridView1.FocusedRowHandle = Enumerable.Range(0, picker.GridView1.RowCount).First(i => picker.GridView1.GetDataRow(i)["KodeBarang"].ToString() == "BRG0000003");
+                    Raise(picker.GridControl1, "OnKeyPress", new KeyPressEventArgs('\r'));
+                    k.cbosatuan.Text = "LUSIN";
+                    k.txtqty.Text = "1";
+                    Raise(k.txtqty, "OnKeyPress", new KeyPressEventArgs('\r'));
+                    Assert.That(Cart(k), Is.EqualTo("BRG0000003x3=18000 BRG0000003x1=70000"));
+                }
+                finally
+                {
+                    Query("delete from msbarangkonversi where kodebarang = 'BRG0000003' and satuan = 'LUSIN'");
+                }
             });
         }
 

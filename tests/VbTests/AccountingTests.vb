@@ -144,6 +144,9 @@ Public Class AccountingTests
         ' then a digit, leave the journal open.
         ClickThenKeys(e.txtdebet)
         ClickThenKeys(e.txtkredit)
+        ' A letter typed into either amount and Enter add no line.
+        TypeAmount(e.txtdebet, "x")
+        TypeAmount(e.txtkredit, "x")
         Dim kode = Save(e)
         Assert.That(kode, Does.StartWith("JU" & Format(Now, "yyMM")))
         Assert.That(Scalar("select concat(jurnal, ' ', tipe, ' ', D, ' ', K, ' ', subjek, ' ', kodepengguna) from trjurnalheader where kodejurnal = @p0", kode),

@@ -146,6 +146,16 @@ Public Class PurchasingTests
         Assert.That(Scalar("select sum(qty_sisa) from trfifo_layer where kodebarang = 'PBL0000003'"), [Is].EqualTo(3D))
         Assert.That(Scalar("select netto from vwhutangdasar2 where kodepi = 'PIBL-RET'"), [Is].EqualTo(15000D))
         Assert.That(Codes(list.GridView1, "kodepr"), Has.Member(kodepr))
+        ' A supplier with no credit invoice: the cut-invoice box ticked, the return is saved without one.
+        Query("delete from mssupplier where kodesupplier = 'SUPRET2'; insert into mssupplier (kodesupplier, namasupplier) values ('SUPRET2', 'SUPPLIER TANPA FAKTUR')")
+        Click(list.brtambah)
+        pr = Opened(Of FEDITRETURPEMBELIAN)()
+        kodepr = pr.txtkodepo.Text
+        pr.lookupsupplier.EditValue = "SUPRET2"
+        pr.CheckBox1.Checked = True
+        pr.Button1.PerformClick()
+        Pump()
+        Assert.That(Query("select kodesupplier, kodepi from trprheader where kodepr = @p0", kodepr).Rows(0).ItemArray, [Is].EqualTo({"SUPRET2", ""}))
     End Sub
 
     <Test>

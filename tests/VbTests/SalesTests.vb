@@ -62,21 +62,25 @@ Public Class SalesTests
         Query("insert into trsoheader (kodeso, tanggalcreated, kodepelanggan, status, subtotal, total) values ('SOSLS-T02', now(), @p0, 'ORDER', 24000, 24000)", Pelanggan)
         Query("insert into trsodetail (kodeso, kodebarang, qty, satuan, hargasatuan, hargatotal, PPN, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) " &
               "values ('SOSLS-T02', @p0, 2, 'PCS', 12000, 24000, 'N', '4101', '5101', '1301', 1, 10000, 'GDNG03')", Barang)
+        ' A second line in a unit the conversion table no longer holds keeps its own conversion and cost.
+        Query("insert into trsodetail (kodeso, kodebarang, qty, satuan, hargasatuan, hargatotal, PPN, kodeakunpenjualan, kodeakunhpp, kodeakunpersediaan, konversi, hbkonversi, kodelokasi) " &
+              "values ('SOSLS-T02', @p0, 1, 'LUSIN', 60000, 60000, 'N', '4101', '5101', '1301', 12, 48000, 'GDNG03')", Barang2)
         Login("ADMIN", "admin")
         Click(MainForm().BRORDERPENJUALAN)
         Dim list = Opened(Of FLISTORDERPENJUALAN)()
         list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodeso", "SOSLS-T02")
         Click(list.brpenjualan)
         Dim si = Opened(Of FEDITPENJUALAN)()
-        Assert.That(si.kodepelanggan.Items.Count, [Is].EqualTo(1))
+        Assert.That(si.kodepelanggan.Items.Count, [Is].EqualTo(2))
         si.CheckBox1.Checked = True
         Dim kodesi = si.txtkodepo.Text
         si.Button1.PerformClick()
         Pump()
         Dim h = Query("select kodepelanggan, status, kodesales from trsiheader where kodesi = @p0", kodesi).Rows(0)
         Assert.That({h(0), h(1), h(2)}, [Is].EqualTo({Pelanggan, "KREDIT", "SLS001"}))
-        Dim d = Query("select kodebarang, qty, hargatotal, kodelokasi, hbkonversi from trsidetail where kodesi = @p0", kodesi).Rows(0)
+        Dim d = Query("select kodebarang, qty, hargatotal, kodelokasi, hbkonversi from trsidetail where kodesi = @p0 order by kodebarang", kodesi).Rows(0)
         Assert.That({d(0), CDec(d(1)), CDec(d(2)), d(3), CDec(d(4))}, [Is].EqualTo({Barang, 2D, 24000D, "GDNG03", 10000D}))
+        Assert.That(Query("select konversi, hbkonversi from trsidetail where kodesi = @p0 and kodebarang = @p1", kodesi, Barang2).Rows(0).ItemArray, [Is].EqualTo({12D, 48000D}))
         Assert.That(Query("select status, kodesi from trsoheader where kodeso = 'SOSLS-T02'").Rows(0).ItemArray, [Is].EqualTo({"FINISH", kodesi}))
         ' The open list shows the order invoiced: HAPUS refuses it.
         list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodeso", "SOSLS-T02")
@@ -91,8 +95,9 @@ Public Class SalesTests
     ''' <summary>An item kept by batch number takes its batches on the invoice (FEDITBATCHNUMBERJUAL) under the invoice's number.</summary>
     <Test>
     Public Sub BatchItemIsInvoicedWithItsBatchNumbers()
-        Query("delete from msbarang where kodebarang = 'BRGSLSB001'; delete from msbarangkonversi where kodebarang = 'BRGSLSB001'; delete from msbarangbatchnumber where kodebarang = 'BRGSLSB001'")
-        Query("insert into msbarang (kodebarang, namabarang, satuan, hj, ppn, aktif, batchnumber) values ('BRGSLSB001', 'OBAT UJI BATCH', 'PCS', 5000, 'N', 'AKTIF', 'Y'); " &
+        Query("delete from msbarang where kodebarang in ('BRGSLSB001', 'BRGSLSB002'); delete from msbarangkonversi where kodebarang = 'BRGSLSB001'; delete from msbarangbatchnumber where kodebarang = 'BRGSLSB001'")
+        ' BRGSLSB002 is a batch item with no unit.
+        Query("insert into msbarang (kodebarang, namabarang, satuan, hj, ppn, aktif, batchnumber) values ('BRGSLSB001', 'OBAT UJI BATCH', 'PCS', 5000, 'N', 'AKTIF', 'Y'), ('BRGSLSB002', 'OBAT UJI TANPA SATUAN', 'PCS', 5000, 'N', 'AKTIF', 'Y'); " &
               "insert into msbarangkonversi (kodebarang, satuan, konversi, hbkonversi, hjkonversi, kodetingkat) values ('BRGSLSB001', 'PCS', 1, 4000, 5000, 'T00001'); " &
               "insert into msbarangbatchnumber (kodetransaksi, kodebarang, batchnumber, tanggalproduksi, tanggalexpired, qty, satuan) values ('PISLS-B', 'BRGSLSB001', 'BATCH-UJI-1', '2026-01-02', '2028-03-04', 10, 'PCS')")
         Login("ADMIN", "admin")
@@ -102,13 +107,22 @@ Public Class SalesTests
         si.lookupsupplier.Text = "PELANGGAN UJI JUAL"
         si.txtnmbarang.Text = "UJI BATCH"
         PilihBarang(Of FLISTBARANGJUAL)(si.txtnmbarang, "KodeBarang", "BRGSLSB001")
+        Dim tanpaSatuan As Exception = Nothing
         WhenDialog(Of FEDITBATCHNUMBERJUAL)(Sub(b)
+                                                 ' An item with no unit chosen first leaves the unit empty.
+                                                 Try
+                                                     b.lpbarang.EditValue = "BRGSLSB002"
+                                                 Catch ex As Exception
+                                                     tanpaSatuan = ex
+                                                 End Try
+                                                 b.lpbarang.EditValue = "BRGSLSB001"
                                                  b.txtqty.Text = "4"
                                                  Enter(b.txtqty)
                                                  Click(b.BarButtonItem1)
                                              End Sub)
         Raise(si.txtqty, "Leave", EventArgs.Empty)
         Pump(500)
+        Assert.That(tanpaSatuan, [Is].Null)
         Assert.That(si.txtqty.Text, [Is].EqualTo("4"))
         Enter(si.txtpotongan)
         Dim kodesi = si.txtkodepo.Text
@@ -134,6 +148,14 @@ Public Class SalesTests
         Enter(sr.txtpotongan)
         sr.LookUpEdit2.Text = "Piutang Dagang"
         Dim kodesr = sr.txtkodepo.Text
+        ' With no sales person chosen the header is refused, and no line is stored without it.
+        Dim sales = sr.lookupsales.EditValue
+        sr.lookupsales.EditValue = Nothing
+        sr.Button1.PerformClick()
+        Pump()
+        pesan = Messages.Count
+        Assert.That(Scalar("select count(*) from trsrdetail where kodesr = @p0", kodesr), [Is].EqualTo(0))
+        sr.lookupsales.EditValue = sales
         sr.Button1.PerformClick()
         Pump()
         Dim h = Query("select kodepelanggan, kodesi, total, kodeakunretur, kodesales, kodeakuntotal from trsrheader where kodesr = @p0", kodesr).Rows(0)

@@ -2317,7 +2317,7 @@ public partial class FEDITRETURPENJUALAN : XtraForm
 
 	private void Button1_Click(object sender, EventArgs e)
 	{
-		if (totalfaktur < Conversions.ToDecimal(lbltotal.Text))
+		if (CheckBox1.Checked && totalfaktur < Conversions.ToDecimal(lbltotal.Text))
 		{
 			Interaction.MsgBox("Mohon Perhatikan Kembali Nilai Returan!", MsgBoxStyle.Information);
 			return;

@@ -180,6 +180,24 @@ Public Class SalesTests
         Click(list.brhapus)
         pesan = Messages.Count
         Assert.That(StokGudang(), [Is].EqualTo(stok))
+        ' With the box left unticked the return is tied to no invoice, so no invoice's total holds it back.
+        Click(MainForm().BRRETURPENJUALAN)
+        list = Opened(Of FLISTRETURPENJUALAN)()
+        Click(list.brtambah)
+        sr = Opened(Of FEDITRETURPENJUALAN)()
+        sr.lookupsupplier.Text = "PELANGGAN UJI JUAL"
+        PilihBarang(Of FLISTBARANGRETURJUAL)(sr.txtnmbarang, "KodeSI", "SISLS-T04")
+        sr.txtqty.Text = "500"
+        Enter(sr.txtpotongan)
+        sr.LookUpEdit2.Text = "Piutang Dagang"
+        kodesr = sr.txtkodepo.Text
+        sr.Button1.PerformClick()
+        Pump()
+        Assert.That(Scalar("select concat(kodesi, '|', total) from trsrheader where kodesr = @p0", kodesr), [Is].EqualTo("|6000000.00"))
+        list.GridView1.FocusedRowHandle = Baris(list.GridControl1, "kodesr", kodesr)
+        Click(list.brhapus)
+        pesan = Messages.Count
+        Assert.That(StokGudang(), [Is].EqualTo(stok))
     End Sub
 
     <Test>
